@@ -1,0 +1,4 @@
+Partial Class frm_inicial
+    Inherits System.Windows.Forms.Form
+
+End Class

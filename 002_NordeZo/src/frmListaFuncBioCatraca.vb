@@ -1,0 +1,36 @@
+Public Class frmListaFuncBioCatraca
+
+    Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportarTxt.Click
+        Try
+            For Each Linha In lstFunc.Items
+                ' Append mode keeps earlier exports in the file, and it is reopened and closed for
+                ' every entry.
+                FileOpen(25, Application.StartupPath & "\Func_Com_Bio_Catraca.txt", OpenMode.Append)
+                ' Mid keeps at most the first four characters of the device text; shorter text is
+                ' used whole.
+                PrintLine(25, Mid(frmManutencaoBiometria.cmbEquipamentos.Text, 1, 4) & " - " & Linha & IIf(False, Chr(13) & Chr(10), ""))
+                FileClose(25)
+                lstFunc.SelectedIndex.ToString()
+            Next
+            MsgBox("Processo concluído com sucesso.", MsgBoxStyle.Information, "Êxito")
+        Catch
+        End Try
+    End Sub
+
+    Private Sub btnFechar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFechar.Click
+        Me.Dispose()
+    End Sub
+
+    Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        moverForm(Me)
+        ' Detached after one call, so each left MouseDown yields exactly one moverForm call.
+        RemoveHandler hdrManutencao.MouseMove, AddressOf arrastaFormulario
+    End Sub
+
+    Private Sub hdkFuncionarios_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdrManutencao.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            AddHandler hdrManutencao.MouseMove, AddressOf arrastaFormulario
+        End If
+    End Sub
+
+End Class
