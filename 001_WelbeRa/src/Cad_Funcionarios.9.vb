@@ -758,4 +758,64 @@ Partial Public Class Cad_Funcionarios
         dudQtdAcessos.Enabled = True
     End Sub
 
+    ' Shows the access, quantity and schedule combos of the equipment slots that CarregaEquipamentos filled.
+    Private Sub Acesso_visible()
+        For n As Integer = 1 To 10
+            For Each nome As String In {"cmbAcesso", "cmbQtdAcessos", "cmbEscalaAcesso"}
+                Krypiton.Controls(nome & n).Visible = n <= cmbEquipamentos.Items.Count
+            Next
+        Next
+    End Sub
+
+    Private Sub Desabilita()
+        KryptonPanel1.Enabled = False
+        Krypiton.Enabled = False
+        KryptonPanel4.Enabled = False
+        KryptonPanel5.Enabled = False
+    End Sub
+
+    Private Sub Habilita()
+        KryptonPanel1.Enabled = True
+        Krypiton.Enabled = True
+        KryptonPanel4.Enabled = True
+        KryptonPanel5.Enabled = True
+    End Sub
+
+    ' A new employee has no saved code yet, so its occasional accesses wait until it is saved.
+    Private Sub Habilita_Novo()
+        Habilita()
+        KryptonPanel4.Enabled = False
+    End Sub
+
+    Private Sub Desabilitatxt()
+        KryptonGroupBox3.Enabled = False
+    End Sub
+
+    ' The buffer m_ip stays with the picture until the next capture frees it.
+    Private Sub FecharConexaoWebcam()
+        Try
+            cam.Dispose()
+            cam = Nothing
+        Catch
+        End Try
+    End Sub
+
+    ' Loads the occasional accesses and provisional badges of the employee in txtCodigo.
+    Private Sub CarregaFunc_DadosAdicionais()
+        dgvOcasional.DataSource = TabelaDoFuncionario("select DATA,HORARIO_INI,HORARIO_FIM,HORARIO,EQUIPAMENTO_OCA from LIB_OCASIONAL where CODFUNC = ?")
+        DataGridView_Provisorios.DataSource = TabelaDoFuncionario("select CRACHA,DATA_INI,DATA_FIM from CAD_FUNCIONARIOS_PROV where CODFUNCIONARIO = ?")
+    End Sub
+
+    Private Function TabelaDoFuncionario(ByVal sqlFunc As String) As DataTable
+        Dim ds As New DataSet
+        Dim con As New OleDbConnection(RetornaStrConexao())
+        con.Open()
+        Dim adapt As New OleDbDataAdapter
+        adapt.SelectCommand = New OleDbCommand(sqlFunc, con)
+        adapt.SelectCommand.Parameters.AddWithValue("?", txtCodigo.Text)
+        adapt.Fill(ds)
+        con.Close()
+        Return ds.Tables(0)
+    End Function
+
 End Class

@@ -17,6 +17,8 @@ Partial Class Cad_Funcionarios
         MyBase.Dispose(disposing)
     End Sub
 
+    Private components As System.ComponentModel.IContainer
+
     Friend WithEvents FotoFuncionario As System.Windows.Forms.PictureBox
     Friend WithEvents txtcracha As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator

@@ -19,6 +19,8 @@ Partial Public Class Cad_Funcionarios
   ''' not fit.
   ''' </summary>
   Private hHwnd As Integer
+  Dim cam As Capture
+  Dim m_ip As IntPtr
 
   Declare Function SendMessage Lib "user32" Alias _
       "SendMessageA" (ByVal hwnd As Integer, _

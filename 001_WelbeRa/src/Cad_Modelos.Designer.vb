@@ -74,7 +74,7 @@ Partial Class Cad_Modelos
         Me.hdkModelos.TabIndex = 5
         Me.hdkModelos.Values.Description = ""
         Me.hdkModelos.Values.Heading = "Modelos"
-        Me.hdkModelos.Values.Image = Global.WelbeRa.My.Resources.Resources.car_icon
+        Me.hdkModelos.Values.Image = My.Resources.Resources.car_icon
         '
         'gpbModelosCadastrados
         '
@@ -298,7 +298,7 @@ Partial Class Cad_Modelos
         Me.btnFechar.PaletteMode = ComponentFactory.Krypton.Toolkit.PaletteMode.SparkleBlue
         Me.btnFechar.Size = New System.Drawing.Size(29, 23)
         Me.btnFechar.TabIndex = 13
-        Me.btnFechar.Values.Image = Global.WelbeRa.My.Resources.Resources.Close
+        Me.btnFechar.Values.Image = My.Resources.Resources.Close
         Me.btnFechar.Values.Text = ""
         '
         'txtPesquisa

@@ -487,7 +487,7 @@ Partial Public Class Cad_Visitantes
 
 #Region "Botao de fechar o form"
 
-    Private Sub Cad_Visitantes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Cad_Visitantes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         FecharConexaoWebcam()
     End Sub
 #End Region

@@ -1,7 +1,23 @@
 Imports System.Drawing.Image
 Partial Public Class Cad_Visitantes
 
-    Private Sub Cad_Visitantes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Const WM_CAP_DRIVER_CONNECT As Integer = 1034
+    Private Const WM_CAP_DRIVER_DISCONNECT As Integer = 1035
+    Private Const WM_CAP_EDIT_COPY As Integer = 1054
+    Private Const WM_CAP_SET_PREVIEW As Integer = 1074
+    Private Const WM_CAP_SET_PREVIEWRATE As Integer = 1076
+    Private Const WM_CAP_SET_SCALE As Integer = 1077
+    Private Const WS_CHILD As Integer = &H40000000
+    Private Const WS_VISIBLE As Integer = &H10000000
+    Private hHwnd As Integer
+
+    Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Integer, ByVal hWndInsertAfter As Integer, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
+    Declare Function DestroyWindow Lib "user32" (ByVal hndw As Integer) As Boolean
+    Declare Function capCreateCaptureWindowA Lib "avicap32.dll" (ByVal lpszWindowName As String, ByVal dwStyle As Integer, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Short, ByVal hWndParent As Integer, ByVal nID As Integer) As Integer
+    Declare Function capGetDriverDescriptionA Lib "avicap32.dll" (ByVal wDriver As Short, ByVal lpszName As String, ByVal cbName As Integer, ByVal lpszVer As String, ByVal cbVer As Integer) As Boolean
+
+    Private Sub Cad_Visitantes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cmbTipoDoc.SelectedIndex = 0
         txtfiltro.SelectedIndex = 0
         FecharBanco()
@@ -135,7 +151,7 @@ Partial Public Class Cad_Visitantes
     End Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
-    Private Sub btnnovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnnovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNovo.Click
         txtData.Text = Today.ToShortDateString
         cmbTipoDoc.SelectedIndex = 0
         TabControl1.Enabled = True
@@ -171,7 +187,7 @@ Partial Public Class Cad_Visitantes
     End Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
-    Private Sub btn_alterar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_alterar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlterar.Click
         If dgvVisitantesCadastrados.RowCount = 0 Then
         Else
 
@@ -205,7 +221,7 @@ Partial Public Class Cad_Visitantes
     End Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
-    Private Sub btn_salvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_salvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalvar.Click
         ' The webcam connection is closed before saving, so the preview does not stay over the
         ' picture box.
         FecharConexaoWebcam()
@@ -216,31 +232,31 @@ Partial Public Class Cad_Visitantes
             Equipamento1.Checked = True
         End If
         If Equipamento2.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento2.Checked = True
         End If
         If Equipamento3.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento3.Checked = True
         End If
         If Equipamento4.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento4.Checked = True
         End If
         If Equipamento5.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento5.Checked = True
         End If
         If Equipamento6.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento6.Checked = True
         End If
         If Equipamento7.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento7.Checked = True
         End If
         If Equipamento8.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento8.Checked = True
         End If
         If Equipamento9.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento9.Checked = True
         End If
         If Equipamento10.Enabled = True Then
-            Equipamento1.Checked = True
+            Equipamento10.Checked = True
         End If
         If txtNome.Text = "" Then
             MsgBox("Campo Nome não pode ficar em Branco", MsgBoxStyle.Critical, "Atenção")
@@ -292,12 +308,12 @@ Partial Public Class Cad_Visitantes
             sql = sql & " '" & SalvaEquipamento8 & "',"
             sql = sql & " '" & SalvaEquipamento9 & "',"
             sql = sql & " '" & SalvaEquipamento10 & "',"
-            ' The stored Codigo is padded to 7 digits, e.g. "42" becomes "0000042".
-            sql = sql & " '" & Format(Val(txtCodigo.Text), "0000000") & "',"
+            ' The stored Codigo is padded to 8 digits, e.g. "42" becomes "00000042".
+            sql = sql & " '" & Format(Val(txtCodigo.Text), "00000000") & "',"
             sql = sql & " '" & EscapaAspas(txtRg.Text) & "',"
-            ' On insert only the first 4 characters of txtEmpresa are stored. CodEmpresa ties the
+            ' txtEmpresa is stored whole, as on update. CodEmpresa ties the
             ' visitor to the current Empresa, which is the filter used by the grid.
-            sql = sql & " '" & EscapaAspas(Strings.Left(txtEmpresa.Text, 4)) & "','" & Empresa & "',"
+            sql = sql & " '" & EscapaAspas(txtEmpresa.Text) & "','" & Empresa & "',"
             sql = sql & " '" & IIf(Strings.Left(txtescala.Text, 4) = "", "Null", "Null") & "')   "
             ExecutarComando(sql)
             Salva_Log(frm_inicial.txtusuario.Text, "Cad. Visitantes", "Foi Adicionado o visitante " & txtNome.Text & "Com o Documento " & txtRg.Text)
@@ -419,7 +435,7 @@ Partial Public Class Cad_Visitantes
     End Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
-    Private Sub btn_cancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_cancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         ' Cancel closes the webcam, relocks editing and reloads the stored photo for the current
         ' code.
         FecharConexaoWebcam()
@@ -441,7 +457,7 @@ Partial Public Class Cad_Visitantes
     End Sub
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
-    Private Sub btn_excluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_excluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcluir.Click
         ' 4 + 32 is a Yes/No box with a question icon. 7 is the value returned for No.
         If MsgBox("Confirma a exclusão do visitante selecionado?", _
                   4 + 32, "Atenção") = 7 Then
@@ -457,10 +473,10 @@ Partial Public Class Cad_Visitantes
             ExecutarComando(sql)
             sql = ""
             sql = sql & " UPDATE Cad_Crachas"
-            ' Marks the badge held in Cracha as unused again, so it can be handed out once the
+            ' Marks the badge loaded into txtcracha as unused again, so it can be handed out once the
             ' visitor row is gone.
             sql = sql & " SET Usado = 'N'  "
-            sql = sql & " WHERE CodigoCracha  = '" & Cracha & "'  "
+            sql = sql & " WHERE CodigoCracha  = '" & txtcracha.Text & "'  "
             ExecutarComando(sql)
 
         Else

@@ -335,6 +335,7 @@ Public Class ChamaRelatorioEspelhoDeAcessos
             GeraRelatorio()
             'Crio o Arquivo para gerar o relatório
         End Try
+        AbrirBanco()
         ' Default period is the last 10 days, ending today.
         Me.dtpDataIni.Text = DateAdd("d", -10, Today.ToShortDateString)
         Me.dtpDataFim.Text = Today.ToShortDateString

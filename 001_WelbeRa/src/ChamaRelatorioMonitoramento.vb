@@ -404,6 +404,7 @@ Public Class ChamaRelatorioMonitoramento
 
 
         End Try
+        AbrirBanco()
 
         ' The default period runs from ten days ago through today.
         dtpDataIni.Text = DateAdd("d", -10, System.DateTime.Today.ToShortDateString)
@@ -439,7 +440,7 @@ Public Class ChamaRelatorioMonitoramento
 
         cbEquipamento.Items.Add("Todos")
         For Each linha_Equipamento As DataRow In tabela_Equipamento.Rows
-            cbEquipamento.Items.Add(Format(Val(linha_Equipamento("Codigo").ToString), "00") & " - " & linha_Equipamento("Descricao").ToString)
+            cbEquipamento.Items.Add(Format(Val(linha_Equipamento("NumeroEquipamento").ToString), "00") & " - " & linha_Equipamento("Descricao").ToString)
         Next
         cbEquipamento.EndUpdate()
         cbEquipamento.Text = "Todos"

@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Imports System.Data
 Imports System.Data.OleDb.OleDbConnection
-Imports System.IO.File
 Imports System.IO.StreamReader
 Imports System.IO.Directory
 
@@ -311,7 +310,7 @@ Public Class ChamaRelatorioTotalRefeicoes
 
 
         Dim stringexconexao As String
-        stringexconexao = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=<password>"
+        stringexconexao = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
         Dim aplicavel As OleDbConnection
         aplicavel = New OleDbConnection(stringexconexao) 'passando como parametro, a stringexconexao
         aplicavel.Open()

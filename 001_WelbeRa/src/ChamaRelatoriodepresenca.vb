@@ -484,7 +484,7 @@ Public Class ChamaRelatoriodepresenca
 
         ' The connection built above is replaced: duplicates are looked up in the temporary
         ' Relatorios.fdb file, where SalvaBaseTEMP writes, not in the main database.
-        myst = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=<PASSWORD>"
+        myst = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
 
         mycn = New OleDb.OleDbConnection(myst)
         mycn.Open()

@@ -464,14 +464,7 @@ Module Module1
             ExecutarComando(Criar)
 
             Criar = ""
-            ' This column layout differs from the one GeraBDTemp creates under the same name.
-            ' Whichever routine creates the table first fixes its columns, since later CREATEs on
-            ' it fail silently.
-            Criar = "CREATE TABLE RELATORIO_TOTALREFEITORIOFUNC (H1ID VARCHAR(5), H1FD VARCHAR(5), H2ID VARCHAR(5), " _
-                    & "H2FD VARCHAR(5), H3ID VARCHAR(5), H3FD VARCHAR(5), H1IR VARCHAR(5), H1FR VARCHAR(5), H2IR VARCHAR(5), " _
-                    & "H2FR VARCHAR(5), H3IR VARCHAR(5), H3FR VARCHAR(5), H1IC VARCHAR(5), H1FC VARCHAR(5), H2IC VARCHAR(5), " _
-                    & "H2FC VARCHAR(5), H3IC VARCHAR(5), H3FC VARCHAR(5), H1IJ VARCHAR(5), H1FJ VARCHAR(5), H2IJ VARCHAR(5), " _
-                    & "H2FJ VARCHAR(5), H3IJ VARCHAR(5), H3FJ VARCHAR(5))"
+            Criar = "create TABLE RELATORIO_TOTALREFEITORIOFUNC (CODIGOFUNC VARCHAR(100),NOME VARCHAR(100),SETOR VARCHAR(100),CODIGOSETOR VARCHAR(100),DESJEJUM VARCHAR(100),REFEICAO VARCHAR(100),CAFE VARCHAR(100),JANTA VARCHAR(100),TOTAL VARCHAR(100))"
             ExecutarComando(Criar)
         Else
 
@@ -939,8 +932,7 @@ Module Module1
 
 #Region "Apaga dados da base temporaria"
     ''' <summary>
-    ''' Unlike CriaTabela and GeraBDTemp, this leaves oDB open on the report database. The caller
-    ''' must call AbrirBanco before running commands meant for the main database.
+    ''' Like CriaTabela and GeraBDTemp, this hands oDB back to the main database when done.
     ''' </summary>
     Sub LimpaBDTemp()
         Dim Criar As String
@@ -998,7 +990,7 @@ Module Module1
         Criar = ""
         Criar = "Delete from RELATORIO_CRACHAS_NAO_USADO"
         ExecutarComando(Criar)
-
+        AbrirBanco()
     End Sub
 
 #End Region
@@ -1075,6 +1067,8 @@ Module Module1
     Public Funcao As String
     Public UTILIZAURNA As String
     Public x As String
+    Public dadosArray() As String = {"11111111111", "22222222222", "33333333333", "44444444444", "55555555555", "66666666666", "77777777777", "88888888888", "99999999999"}
+    Public V_FotoVisitante As String = String.Empty
     Public CodigoFuncionario As String
     Public NOMEMARCACAOFUNCIONARIO As String
 #End Region

@@ -32,4 +32,32 @@ Public UFRelatorio As String
 Public VerificaDados(,,,) As String = New String(1, 1, 1, 1) {}
 
 
+''' <summary>
+''' Reads sql from the main database (valores bound to its ? markers in order) and writes each row, plus
+''' the program version, into tabela of the report database; colunas follow the select's order. Leaves oDB
+''' on the report database.
+''' </summary>
+Public Sub GeraTabelaRelatorio(ByVal tabela As String, ByVal colunas As String, ByVal sql As String, ByVal ParamArray valores() As Object)
+    Dim cn As New OleDb.OleDbConnection(RetornaStrConexao())
+    Dim cmd As New OleDb.OleDbCommand(sql, cn)
+    Dim da As New OleDb.OleDbDataAdapter
+    Dim dt As New DataTable
+    For Each v As Object In valores
+        cmd.Parameters.AddWithValue("?", v)
+    Next
+    cn.Open()
+    da.SelectCommand = cmd
+    da.Fill(dt)
+    cn.Close()
+    GeraRelatorio()
+    For Each r As DataRow In dt.Rows
+        cmd = New OleDb.OleDbCommand("INSERT INTO " & tabela & " (" & colunas & ", VERSAO) VALUES (" & New String("?"c, dt.Columns.Count).Replace("?", "?, ") & "?)", oDB)
+        For Each v As Object In r.ItemArray
+            cmd.Parameters.AddWithValue("?", v.ToString)
+        Next
+        cmd.Parameters.AddWithValue("?", "WelbeRa V." & strMajorVersion & "." & strMinorVersion & "." & strRevisionVersion)
+        cmd.ExecuteNonQuery()
+    Next
+End Sub
+
 End Module

@@ -46,8 +46,8 @@ Public Class RelatorioEspelhodePresenca
             cmd.Parameters.AddWithValue("?", Format(CDate(ChamaRelatorioEspelhoDeAcessos.dtpDataFim.Text), "MM/dd/yyyy"))
             ' Val gives 0 for non-numeric text, and padding to six digits makes the text compare
             ' work, e.g. 42 becomes "000042".
-            cmd.Parameters.AddWithValue("?", Format(Val(ChamaRelatorioMonitoramento.txtSetorIni.Text), "000000"))
-            cmd.Parameters.AddWithValue("?", Format(Val(ChamaRelatorioMonitoramento.txtSetorFim.Text), "000000"))
+            cmd.Parameters.AddWithValue("?", Format(Val(ChamaRelatorioEspelhoDeAcessos.txtSetorIni.Text), "000000"))
+            cmd.Parameters.AddWithValue("?", Format(Val(ChamaRelatorioEspelhoDeAcessos.txtSetorFim.Text), "000000"))
             .SelectCommand = cmd
             .Fill(ds, "Resultado")
         End With

@@ -81,7 +81,7 @@ Public Class RelatorioTotalRefeitorioFunc
         ' Closed before the connection string is replaced, because ADO.NET refuses the change on
         ' an open connection.
         Conexao2.Close()
-        Conexao2.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=YOUR_PASSWORD"
+        Conexao2.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
 
         Comando2.Connection = Conexao2
 
@@ -308,7 +308,7 @@ Public Class RelatorioTotalRefeitorioFunc
         verificaequipR()
         ArmazenarTabelaTotalRefeitorioFunc(relRelatorio)
 
-        strConn = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=YOUR_PASSWORD"
+        strConn = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
         dbConn = New OleDb.OleDbConnection(strConn)
         dbConn.Open()
 
@@ -558,7 +558,7 @@ Public Class RelatorioTotalRefeitorioFunc
             ' 1 start, window 1 end, window 2 start, window 2 end, window 3 start, window 3 end,
             ' followed by the employee code, to match the ? marks in the text above. The device
             ' numbers are already written into the text.
-            AdicionaParametros(Comando3, H1ID, H1FD, H2ID, H2FD, H3ID, H3FD, DR("CODIGO").ToString, equip1, equip2, equip3, equip4, equip5, equip6)
+            AdicionaParametros(Comando3, H1ID, H1FD, H2ID, H2FD, H3ID, H3FD, DR("CODIGO").ToString)
 
             Conexao3.Open()
 
@@ -591,7 +591,7 @@ Public Class RelatorioTotalRefeitorioFunc
                                                                                                                                                                       "EQUIPAMENTOUSADO = '" & equip6 & "') AND " & _
                                                                                                                                                                       "equipamento.ENTRADASAIDA = 'Entrada')"
 
-            AdicionaParametros(Comando4, H1IR, H1FR, H2IR, H2FR, H3IR, H3FR, DR("CODIGO").ToString, equip1, equip2, equip3, equip4, equip5, equip6)
+            AdicionaParametros(Comando4, H1IR, H1FR, H2IR, H2FR, H3IR, H3FR, DR("CODIGO").ToString)
 
             Conexao4.Open()
 
@@ -621,7 +621,7 @@ Public Class RelatorioTotalRefeitorioFunc
                                                                                                                                                                         "EQUIPAMENTOUSADO = '" & equip6 & "') AND " & _
                                                                                                                                                                         "equipamento.ENTRADASAIDA = 'Entrada')"
 
-            AdicionaParametros(Comando5, H1IC, H1FC, H2IC, H2FC, H3IC, H3FC, DR("CODIGO").ToString, equip1, equip2, equip3, equip4, equip5, equip6)
+            AdicionaParametros(Comando5, H1IC, H1FC, H2IC, H2FC, H3IC, H3FC, DR("CODIGO").ToString)
 
             Conexao5.Open()
             DR5 = Comando5.ExecuteReader()
@@ -650,7 +650,7 @@ Public Class RelatorioTotalRefeitorioFunc
                                                                                                                                                                        "EQUIPAMENTOUSADO = '" & equip6 & "') AND " & _
                                                                                                                                                                        "equipamento.ENTRADASAIDA = 'Entrada')"
 
-            AdicionaParametros(Comando6, H1IJ, H1FJ, H2IJ, H2FJ, H3IJ, H3FJ, DR("CODIGO").ToString, equip1, equip2, equip3, equip4, equip5, equip6)
+            AdicionaParametros(Comando6, H1IJ, H1FJ, H2IJ, H2FJ, H3IJ, H3FJ, DR("CODIGO").ToString)
 
             Conexao6.Open()
             DR6 = Comando6.ExecuteReader()

@@ -130,7 +130,7 @@ Public Class frm_Abertura
         Dim codigo As String
         With dataadapter
             .TableMappings.Add("Table", "CAD_CONFIG_CATRACA")
-            codigo = "Select * from CAD_CONFIG_CATRACA where EQUIPAMENTO = '" & catraca & "'"
+            codigo = "Select * from CAD_CONFIG_CATRACA where EQUIPAMENTO = '" & 1 & "'"
             Dim comando As New OleDbCommand(codigo, conex)
             comando.CommandType = CommandType.Text
             .SelectCommand = comando

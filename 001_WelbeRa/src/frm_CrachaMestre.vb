@@ -229,7 +229,7 @@ Public Class frm_CrachaMestre
         ExecutarComando("Delete from CAD_CRACHAMESTRE_EQUIP WHERE CODCRACHAMESTRE = '" & Format(Val(txtCodigo.Text), "0000") & "'")
 
         If Me.lbEquipamentos.Items.Count > 0 Then
-            For x = 0 To lbEquipamentos.Items.Count - 1
+            For x As Integer = 0 To lbEquipamentos.Items.Count - 1
                 ' The first four characters are the zero-padded number built as "0007 - Desc", so
                 ' this relies on that format.
                 ExecutarComando("Insert into CAD_CRACHAMESTRE_EQUIP (CODCRACHAMESTRE,CODEQUIPAMENTO) VALUES ('" & Format(Val(txtCodigo.Text), "0000") & "','" & Microsoft.VisualBasic.Left(lbEquipamentos.Items.Item(x).ToString, 4) & "')")
@@ -346,7 +346,7 @@ Public Class frm_CrachaMestre
         End If
 
         If Me.lbEquipamentos.Items.Count > 0 Then
-            For x = 0 To lbEquipamentos.Items.Count - 1
+            For x As Integer = 0 To lbEquipamentos.Items.Count - 1
                 ' Duplicates are detected by comparing the full "number - description" text.
                 If Me.lbEquipamentos.Items.Item(x).ToString = cmbEquipamento.Text Then
                     MsgBox("Equipamento já está cadastrado", MsgBoxStyle.Information, "Atenção")

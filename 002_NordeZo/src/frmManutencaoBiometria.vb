@@ -546,7 +546,7 @@ Public Class frmManutencaoBiometria
     End Sub
 
     Private Function RetornarSegundosSys() As Single
-        RetornarSegundosSys = GetTickCount() / 1000
+        RetornarSegundosSys = Variaveis.GetTickCount() / 1000
     End Function
 
 

@@ -546,4 +546,13 @@ Module Module1
     Public Sub Salva_Log(ByVal Log_Usuario As String, ByVal Log_Tela As String, ByVal Log_Descricao As String)
         ExecutarComando("Insert Into Log (Usuario,Data,Hora,Tela,Descricao) Values('" & Replace(Log_Usuario, "'", "''") & "','" & Today.ToShortDateString & "','" & Replace(cad_visitas.txthora.Text, "'", "''") & "','" & Replace(Log_Tela, "'", "''") & "','" & Replace(Log_Descricao, "'", "''") & "')")
     End Sub
+
+    Private Declare Function ReleaseCapture Lib "user32" () As Boolean
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+
+    ' Lets the mouse drag a borderless form (WM_SYSCOMMAND, SC_MOVE + HTCAPTION).
+    Public Sub moverForm(ByRef form As Form)
+        ReleaseCapture()
+        SendMessage(form.Handle, &H112, &HF012, 0)
+    End Sub
 End Module

@@ -69,7 +69,6 @@ Public Class PesquisaVisitado
         End If
 
 
-        sql = BD.RemoveContaining(sql)
         Dim dt As New DataTable
 
         comando = New OleDbDataAdapter(sql, oDB)

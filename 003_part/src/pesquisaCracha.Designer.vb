@@ -64,7 +64,7 @@ Partial Class PesquisaCracha
         Me.KryptonHeader3.TabIndex = 47
         Me.KryptonHeader3.Values.Description = ""
         Me.KryptonHeader3.Values.Heading = "Pesquisa"
-        Me.KryptonHeader3.Values.Image = Global.My.Resources.Resources.Cartoes_48x483
+        Me.KryptonHeader3.Values.Image = My.Resources.Resources.Cartoes_48x483
         '
         'DataGridView1
         '

@@ -214,12 +214,12 @@ Module Biblioteca_Brimeno
 	Public Declare Function TemProximoUsuario Lib "EasyInner.dll" () As Integer
 	Public Declare Function TemProximoPacote Lib "EasyInner.dll" () As Integer
 	Public Declare Sub SetarBioLight Lib "EasyInner.dll" (ByVal Light As Integer)
-	Public Declare Function SolicitarUsuarioCadastradoBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByRef Usuario As String) As Byte
+	Public Declare Function SolicitarUsuarioCadastradoBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal Usuario As String) As Byte
 	''' <summary>
-	''' The template comes back through the ByRef string. Pass a variable so the result is kept.
+	''' The template is written into the caller's 844-byte array.
 	''' </summary>
-	Public Declare Function ReceberUsuarioCadastradoBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte, ByRef Template As String) As Byte
-	Public Declare Function SolicitarExclusaoUsuario Lib "EasyInner.dll" (ByVal Inner As Integer, ByRef Usuario As String) As Byte
+	Public Declare Function ReceberUsuarioCadastradoBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte, ByVal Template() As Byte) As Byte
+	Public Declare Function SolicitarExclusaoUsuario Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal Usuario As String) As Byte
 	Public Declare Function UsuarioFoiExcluido Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte) As Byte
 	Public Declare Function InserirUsuarioLeitorBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal Tipo As Byte, ByRef Usuario As String) As Byte
 	Public Declare Function ResultadoInsercaoUsuarioLeitorBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte) As Byte
@@ -228,13 +228,13 @@ Module Biblioteca_Brimeno
 	Public Declare Function FazerIdentificacaoBiometricaBio Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
 	Public Declare Function ResultadoIdentificacaoBiometrica Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte, ByRef Usuario As String) As Byte
 	Public Declare Function SolicitarTemplateLeitor Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
-	Public Declare Function ReceberTemplateLeitor Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte, ByRef Template As String) As Byte
-	Public Declare Function ReceberTemplateCapturadoInner Lib "EasyInner.dll" (ByVal Inner As Integer, ByRef Template As String) As Byte
+	Public Declare Function ReceberTemplateLeitor Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte, ByVal Template() As Byte) As Byte
+	Public Declare Function ReceberTemplateCapturadoInner Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal Template() As Byte) As Byte
 	Public Declare Function ConfigurarBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal HabilitaIdentificacao As Byte, ByVal HabilitaVerificacao As Byte) As Byte
 	Public Declare Function ResultadoConfiguracaoBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte) As Byte
-	Public Declare Function EnviarUsuarioBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByRef Template As String) As Byte
+	Public Declare Function EnviarUsuarioBio Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal Template() As Byte) As Byte
 	Public Declare Function UsuarioFoiEnviado Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte) As Byte
-	Public Declare Function CompararDigitalLeitor Lib "EasyInner.dll" (ByVal Inner As Integer, ByRef Template As String) As Byte
+	Public Declare Function CompararDigitalLeitor Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal Template() As Byte) As Byte
 	Public Declare Function ResultadoComparacaoDigitalLeitor Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal OnLine As Byte) As Byte
 	Public Declare Function IncluirUsuarioSemDigitalBio Lib "EasyInner.dll" (ByRef Cartao As String) As Byte
 	Public Declare Function EnviarListaUsuariosSemDigitalBio Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte

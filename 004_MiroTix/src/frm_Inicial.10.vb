@@ -2,7 +2,6 @@ Imports System.IO.Ports
 Imports System.IO.File
 Imports System.Drawing.Printing
 Imports System.Data.SqlClient
-Imports System.Data.SqlDbType
 Imports System.Data.Sql
 Imports Microsoft.VisualBasic
 Imports System.Data.OleDb

@@ -10,7 +10,6 @@ Imports System.Data.OleDb
 Partial Public Class frm_Inicial
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
 #Region "Funcoes"
 

@@ -12,7 +12,6 @@ Imports System.Math
 Imports System.Drawing
 Imports System.Net.Sockets
 Imports ComponentFactory.Krypton
-Imports System.String
 Imports System.Windows.Forms
 Imports System.Runtime.InteropServices.Marshal
 Imports System.Threading.Thread

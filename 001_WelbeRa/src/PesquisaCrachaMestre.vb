@@ -1,0 +1,34 @@
+Imports System.Data.OleDb
+
+Public Class PesquisaCrachaMestre
+
+    'Lista os crachás livres (Usado = 'N'); o escolhido vai para o cartão do Crachá Mestre
+    Private Sub Carrega()
+        Dim dt As New DataTable
+        Using cn As New OleDbConnection(funcoes.RetornaStrConexao), cmd As New OleDbCommand("Select CodigoCracha, Referencia_Cracha from Cad_Crachas where Usado = 'N' and CodigoCracha CONTAINING ? order by CodigoCracha", cn)
+            cmd.Parameters.AddWithValue("?", txtpesquisa.Text)
+            cn.Open()
+            Dim da As New OleDbDataAdapter
+            da.SelectCommand = cmd
+            da.Fill(dt)
+        End Using
+        DataGridView1.DataSource = dt
+        DataGridView1.Columns(0).HeaderText = "Código (ID)"
+        DataGridView1.Columns(1).HeaderText = "Crachá Nº"
+    End Sub
+
+    Private Sub PesquisaCrachaMestre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Carrega()
+    End Sub
+
+    Private Sub txtpesquisa_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtpesquisa.TextChanged
+        Carrega()
+    End Sub
+
+    Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        frm_CrachaMestre.cmbCartao.Text = DataGridView1.CurrentRow.Cells(0).Value.ToString
+        Me.Dispose()
+    End Sub
+
+End Class

@@ -1,0 +1,24 @@
+' Main form of the visitor desk: opens the database and the visit screen.
+Public Class frm_inicial
+
+    Private Sub frm_inicial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Dir(Application.StartupPath & "\WelbeRa.ini") = "" Then configBd.ShowDialog()
+        BaseFirebird = 1
+        Empresa = "0001"
+        V_ExFuncVis = "S"
+        V_VerificacaoSimples = "0"
+        txtusuario.Text = Environment.UserName
+        AbrirBanco()
+        btn_pesquisaaServico.PerformClick()
+    End Sub
+
+    Private Sub btn_pesquisaaServico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_pesquisaaServico.Click
+        cad_visitas.MdiParent = Me
+        cad_visitas.Show()
+    End Sub
+
+    Private Sub btnBaixaCartao_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBaixaCartao.Click
+        frm_BaixaCartao.MdiParent = Me
+        frm_BaixaCartao.Show()
+    End Sub
+End Class

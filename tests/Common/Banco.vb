@@ -1,0 +1,53 @@
+Imports System.IO
+Imports FirebirdSql.Data.FirebirdClient
+
+' The tests' own database: a fresh set made from the shipped schema by scripts/db.sh, with WelbeRa.ini beside the program.
+Public Module Banco
+    Public ReadOnly Raiz As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
+    Public Pasta As String
+
+    ' Makes the fresh databases and points WelbeRa.ini (in the program's StartupPath) at them.
+    Public Sub Novo()
+        Pasta = Path.Combine(Path.GetTempPath(), "welbera-teste")
+        Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Raiz, "scripts", "db.sh") & """ fresh """ & Pasta & """") With {.UseShellExecute = False})
+        p.WaitForExit()
+        If p.ExitCode <> 0 Then Throw New Exception("scripts/db.sh fresh failed")
+        File.Copy(Path.Combine(Pasta, "WelbeRa.ini"), Path.Combine(Application.StartupPath, "WelbeRa.ini"), True)
+    End Sub
+
+    ' Runs SQL on the fresh main database, values bound to @p0, @p1 ...
+    Public Function Sql(ByVal comando As String, ByVal ParamArray valores() As Object) As DataTable
+        Using cn As New FbConnection("DataSource=localhost;Database=" & Path.Combine(Pasta, "Welbera.fdb") & ";User=SYSDBA;Password=masterkey;Charset=UTF8")
+            cn.Open()
+            Using cmd As New FbCommand(comando, cn)
+                For i = 0 To valores.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, valores(i))
+                Next
+                Dim dt As New DataTable
+                Using r = cmd.ExecuteReader()
+                    dt.Load(r)
+                End Using
+                Return dt
+            End Using
+        End Using
+    End Function
+
+    ' Answers every message box that opens while the test's code runs, as a person would.
+    Public Sub Responder(ByVal resposta As DialogResult)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = resposta : f.Close()
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Public Sub Espera(ByVal ms As Integer)
+        Dim fim = Now.AddMilliseconds(ms)
+        While Now < fim
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+End Module
