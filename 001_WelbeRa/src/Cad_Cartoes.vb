@@ -572,7 +572,7 @@ Public Class Cad_Cartoes
             MostraCrachaCadastrado = 1
         Next
     End Sub
-    Private Sub ProcuraCrachaCadastrado2()
+    Private Sub ProcuraCrachaCadastrado2(ByVal i As Long)
         Dim strConexao As String = RetornaStrConexao()
         Dim conexaoOLE As New OleDb.OleDbConnection(strConexao)
         conexaoOLE.Open()
@@ -580,7 +580,7 @@ Public Class Cad_Cartoes
         Dim adpDados As New System.Data.OleDb.OleDbDataAdapter
         With adpDados
             .TableMappings.Add("Table", "CAD_CRACHAS")
-            Dim comando As String = "Select * from CAD_CRACHAS where CODIGOCRACHA  = '" & Format(Val(i), "0000000000000000") & "' or Referencia_Cracha = '" & Format(Val(txtNumReferenciaCracha.Text), "0000000000000000") & "'"
+            Dim comando As String = "Select * from CAD_CRACHAS where CODIGOCRACHA  = '" & Format(i, "0000000000000000") & "' or Referencia_Cracha = '" & Format(Val(txtNumReferenciaCracha.Text), "0000000000000000") & "'"
             Dim cmdSelect As New OleDb.OleDbCommand(comando, conexaoOLE)
             cmdSelect.CommandType = CommandType.Text
             .SelectCommand = cmdSelect
@@ -842,7 +842,7 @@ Public Class Cad_Cartoes
         Dim d As Integer = 1
 
         For d = CInt(Val(txtInicio.Text)) To CInt(Val(txtFim.Text))
-            ProcuraCrachaCadastrado2()
+            ProcuraCrachaCadastrado2(d)
             If MostraCrachaCadastrado = 0 Then
                 AumentaCodigo()
                 sqlcad = ""
@@ -1121,7 +1121,7 @@ Public Class Cad_Cartoes
     ''' row into the edit fields and into the baixa field.
     ''' </summary>
     Private Sub DataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCartoesCadastrados.SelectionChanged
-        If dgvCartoesCadastrados.RowCount = 0 Then
+        If dgvCartoesCadastrados.CurrentRow Is Nothing Then
             Exit Sub
         End If
         Dim DtbContador As DataTable
@@ -1163,7 +1163,7 @@ Public Class Cad_Cartoes
             MsgBox("O Campo Início não pode ser maior que o campo Fim", MsgBoxStyle.Information, "Atenção")
             Exit Sub
         End If
-        If MsgBox("Tem certeza que deseja incluir " & CInt(txtFim.Text) - CInt(txtInicio.Text) & " Cartões?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Atenção") = MsgBoxResult.No Then
+        If MsgBox("Tem certeza que deseja incluir " & CLng(txtFim.Text) - CLng(txtInicio.Text) + 1 & " Cartões?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Atenção") = MsgBoxResult.No Then
             Exit Sub
         End If
         Dim sqlcad As String
@@ -1176,13 +1176,12 @@ Public Class Cad_Cartoes
         ' 6 times against a maximum of 7.
         ProgressBar1.Maximum = conta
 
-        Dim d As Integer = 1
-        ' CInt needs both ends within Integer range and throws OverflowException above
-        ' 2,147,483,647. Each pass checks through ProcuraCrachaCadastrado2 and inserts only when
+        Dim d As Long = 1
+        ' Long holds 16-digit codes. Each pass checks through ProcuraCrachaCadastrado2 and inserts only when
         ' MostraCrachaCadastrado is 0, so codes already present are skipped without a message.
-        For d = CInt(Val(txtInicio.Text)) To CInt(Val(txtFim.Text))
+        For d = CLng(txtInicio.Text) To CLng(txtFim.Text)
             ProgressBar1.Value = ProgressBar1.Value + 1
-            ProcuraCrachaCadastrado2()
+            ProcuraCrachaCadastrado2(d)
             If MostraCrachaCadastrado = 0 Then
                 ' AumentaCodigo runs once per inserted card, so a range with n new cards advances
                 ' CrachaAcesso by n.
@@ -1202,8 +1201,8 @@ Public Class Cad_Cartoes
                 ' Len on an Integer gives its size in bytes, 4, never 16, so this always takes the
                 ' padded branch: d = 1234 is stored as 0000000000001234 in both Referencia_Cracha
                 ' and CodigoCracha.
-                sqlcad += " '" & IIf(Len(d) = 16, d, Format(Val(d), "0000000000000000")) & "',"
-                sqlcad += " '" & IIf(Len(d) = 16, d, Format(Val(d), "0000000000000000")) & "')   "
+                sqlcad += " '" & IIf(Len(d) = 16, d, Format(d, "0000000000000000")) & "',"
+                sqlcad += " '" & IIf(Len(d) = 16, d, Format(d, "0000000000000000")) & "')   "
                 ExecutarComando(sqlcad)
                 ' DoEvents lets the progress bar repaint between inserts, but it also lets the
                 ' user click other controls while the loop is still running.

@@ -634,7 +634,7 @@ Public Class Cad_Empresasvisitantes
     ''' </summary>
     Private Sub KryptonDataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvEmpresasVisitantesCadastradas.SelectionChanged
         If carregagrid = 1 Then Exit Sub
-        If dgvEmpresasVisitantesCadastradas.RowCount = 0 Then
+        If dgvEmpresasVisitantesCadastradas.CurrentRow Is Nothing Then
             Exit Sub
         End If
         Dim dataTable As New DataTable

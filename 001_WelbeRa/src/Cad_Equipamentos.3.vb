@@ -359,6 +359,53 @@ Partial Public Class Cad_Equipamentos
         Next
     End Sub
 
+    ' Writes the device in the columns that Carregaconfig/CarregaConfigCatraca (and 004) read back.
+    Private Sub salvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles salvar.Click
+        If txtNumeroEquipamento.Text = "" Or txtDescricao.Text = "" Then
+            MsgBox("Informe o número e a descrição do equipamento", MsgBoxStyle.Information, "Atenção")
+            Exit Sub
+        End If
+        Dim Novo As Boolean = txtcodigo.Text = ""
+        If Novo Then
+            ProcuraEquipamento()
+            If MostraEquipamentoCadastrado = 1 Then Exit Sub
+            AumentaCodigo()
+        End If
+        Dim SN = Function(c As Boolean) IIf(c, "S", "N")
+        Dim Campos() As String = {"NUMEROEQUIPAMENTO", "DESCRICAO", "ATIVO", "GRUPO", "ANTIPASSBACK", "TIPOLEITOR", "QTDDIGITOS", "BIOMETRICO", "UTILIZARELE", "UTILIZAURNA",
+            "LOGICASENSORES", "RELEUSADO", "RELEUSADO2", "MENSAGEM", "MENSAGEMENTRADA", "MENSAGEMSAIDA", "ACIONAMENTO1", "ACIONAMENTO2", "TIPOEQUIPAMENTO", "HABILITATECLADO",
+            "TEMPOACIONAMENTO1", "TEMPOACIONAMENTO2", "DEACORDOCOMCRACHA", "LIBERAAMBOSENTIDOS", "HABILITATECLADOOFFILINE", "CATRACA", "EQUIPAMENTOVISITANTE", "REFEITORIO",
+            "IPEQUIPAMENTO", "CARTAOMESTRE", "CONTROLASOMENTEENT", "CAMINHOARQ", "MENSAGEMOFF", "PLACANOVA", "CODIGO"}
+        Dim Valores() As Object = {Format(Val(txtNumeroEquipamento.Text), "0000"), txtDescricao.Text, SN(checkAtivo.Checked), Trim(Strings.Left(cmbGrupoEquipamento.Text, 4)),
+            IIf(checkantipassback.Checked, "1", "0"), CStr(Math.Max(txttipoLeitor.SelectedIndex, 0)), txtqtddigitos.Text, SN(ckBiometrico.Checked), IIf(checkLiberaAcionamento.Checked, "1", "0"),
+            SN(checkUrna.Checked), IIf(checkInvertida.Checked, "0", "1"), IIf(checkRele2.Checked, "2", "1"), IIf(checkReleAc2.Checked, "2", "1"), txtmensagempadrao.Text,
+            txtmsgentrada.Text, txtmsgsaida.Text, CStr(Math.Max(cmbAcionamento1.SelectedIndex, 0)), CStr(Math.Max(cmbAcionamento2.SelectedIndex, 0)),
+            IIf(checkCatraca.Checked, "Catraca", IIf(checkTorniquete.Checked, "Torniquete", IIf(checkRelogio.Checked, "Relogio", IIf(checkPorta.Checked, "Porta", "Cancela")))),
+            CStr(Math.Max(txtHabilitaTeclado.SelectedIndex, 0)), dudTempoAcionamento1.Text, dudTempoAcionamento2.Text, "0", IIf(checkAmbosSentidosSim.Checked, "1", "0"),
+            CStr(Math.Max(txtHabilitaTeclado.SelectedIndex, 0)), IIf(checkCatraca.Checked Or checkTorniquete.Checked, "Sim", "Não"), SN(checkVisitanteEquipamento.Checked),
+            IIf(checkRefeitorio.Checked, "Sim", "Não"), txtIpEquipamento.Text, txtMestre.Text, SN(ckSomenteEnt.Checked), txtCaminhoSaida.Text, txtMensagemOff.Text,
+            SN(chkPlacaNova.Checked), txtcodigo.Text}
+        Dim conn As New OleDbConnection(RetornaStrConexao())
+        conn.Open()
+        Dim cmd As New OleDbCommand(IIf(Novo, "Insert Into Cad_Equipamento (" & Join(Campos, ",") & ") Values (" & Join(Enumerable.Repeat("?", Campos.Length).ToArray(), ",") & ")",
+            "Update Cad_Equipamento Set " & Join(Campos.Take(Campos.Length - 1).ToArray(), " = ?, ") & " = ? Where CODIGO = ?"), conn)
+        For Each v In Valores
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        cmd.ExecuteNonQuery()
+        If Novo Then
+            cmd = New OleDbCommand("Update Parametros Set EQUIPAMENTO = ?", conn)
+            cmd.Parameters.AddWithValue("?", txtcodigo.Text)
+            cmd.ExecuteNonQuery()
+        End If
+        conn.Close()
+        Salva_Log(frm_inicial.txtusuario.Text, "Cad. Equipamentos", IIf(Novo, "Foi Incluso", "Foi Alterado") & " o Equipamento  : " & txtNumeroEquipamento.Text & " - " & txtDescricao.Text)
+
+        dgvEquipamentosCadastrados.DataSource = BD.retTabela("select NumeroEquipamento,Descricao,Codigo from Cad_Equipamento where Descricao <> 'usuarioteste' order by NumeroEquipamento")
+        dgvEquipamentosCadastrados.Columns(2).Visible = False
+        cancelar_Click(sender, e)
+    End Sub
+
     ''' <summary>
     ''' Loads the relay, keyboard, timing and reader settings of the device in txtcodigo.
     ''' </summary>
@@ -442,6 +489,7 @@ Partial Public Class Cad_Equipamentos
 
         ' The lines after the loop read the last row left in dr, so this method expects txtcodigo
         ' to match at least one row.
+        If dr Is Nothing Then Exit Sub
         txttipoLeitor.SelectedIndex = dr("TIPOLEITOR").ToString
         ' Antipassback is made visible only when it is set. Otherwise its visibility is left as it
         ' was.

@@ -477,7 +477,7 @@ Partial Public Class Cad_Equipamentos
     Private Sub KryptonDataGridView1_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvEquipamentosCadastrados.SelectionChanged
         If carregagrid = 1 Then Exit Sub
 
-        If dgvEquipamentosCadastrados.RowCount = 0 Then Exit Sub
+        If dgvEquipamentosCadastrados.CurrentRow Is Nothing Then Exit Sub
 
         Dim dt As DataTable = New DataTable("tabela")
         Dim item As Int32 = dgvEquipamentosCadastrados.CurrentRow.Index

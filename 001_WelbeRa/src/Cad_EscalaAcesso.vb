@@ -924,7 +924,7 @@ Public Class Cad_EscalaAcesso
             Exit Sub
         End If
 
-        If dgvEscalasCadastradas.RowCount = 0 Then
+        If dgvEscalasCadastradas.CurrentRow Is Nothing Then
             Exit Sub
         End If
 

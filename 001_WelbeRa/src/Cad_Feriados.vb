@@ -41,7 +41,7 @@ Public Class Cad_Feriados
 
         ' This sets MostraFeriadoCadastrado to 1 and shows a message when the date is already
         ' used; the save stops on that flag.
-        VerificaCadastroFeriado()
+        If Funcao = "Novo" Then VerificaCadastroFeriado() Else MostraFeriadoCadastrado = 0
 
         If MostraFeriadoCadastrado = 1 Then
             Exit Sub
@@ -69,7 +69,7 @@ Public Class Cad_Feriados
                 ' Single quotes are doubled so a description such as D'Ouro stays inside the SQL
                 ' literal as 'D''Ouro'.
                 sql &= " VALUES ('" & Replace(txtDescricao.Text, "'", "''") & "','" & Empresa & "','" & txtcodigo.Text & "',"
-                sql &= " '" & Format(CDate(txtData.Text), "dd/MM/yyyy") & "')   "
+                sql &= " '" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "')   "
             Else
 
                 sql = ""
@@ -99,10 +99,10 @@ Public Class Cad_Feriados
                 sql &= " UPDATE Cad_Feriados"
                 sql &= " SET Descricao = '" & Replace(txtDescricao.Text, "'", "''") & "', "
                 sql &= "     CodEmpresa = '" & Empresa & "', "
-                sql &= "     Dia = '" & txtData.Text & "', "
+                sql &= "     Dia = '" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "', "
                 ' The code is padded to four digits, e.g. "7" becomes "0007".
                 sql &= "     Codigo = '" & Format(Val(txtcodigo.Text), "0000") & "' "
-                sql &= " WHERE Dia    = '" & Format(CDate(txtData.Text), "dd/MM/yyyy") & "'"
+                sql &= " WHERE Dia    = '" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "'"
             Else
                 sql = ""
                 sql &= " UPDATE Cad_Feriados"
@@ -171,6 +171,7 @@ Public Class Cad_Feriados
     Private Sub Cad_Feriados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The year is the last four characters of today's date, e.g. 15/03/2016 gives "2016".
+        If txtAno2.FindStringExact(CStr(Today.Year)) < 0 Then txtAno2.Items.Add(CStr(Today.Year))
         txtAno2.Text = Microsoft.VisualBasic.Right(Format(CDate(Today.ToShortDateString), "dd/MM/yyyy"), 4)
         Call Carrega()
 
@@ -536,7 +537,7 @@ Public Class Cad_Feriados
         Dim da As OleDbDataAdapter = New OleDbDataAdapter
         With da
             .TableMappings.Add("Table", "Cad_Feriados")
-            sql = "Select * from Cad_Feriados where Dia  Like '" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "'"
+            sql = "Select * from Cad_Feriados where Dia  = '" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "'"
             Dim cmd As OleDbCommand = New OleDbCommand(sql, DbConexao)
             cmd.CommandType = CommandType.Text
             .SelectCommand = cmd
@@ -730,7 +731,7 @@ Public Class Cad_Feriados
         retDado = dt.Rows(i)
         txtDescricao.Text = retDado("Descricao").ToString
         If BaseFirebird = 1 Then
-            txtData.Text = retDado("Dia").ToString
+            txtData.Value = retDado("Dia")
         Else
             txtData.Text = retDado("Data").ToString
 
@@ -748,7 +749,7 @@ Public Class Cad_Feriados
     ''' </summary>
     Private Sub KryptonDataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvFeriadosCadastrados.SelectionChanged
 
-        If dgvFeriadosCadastrados.RowCount = 0 Then Exit Sub
+        If dgvFeriadosCadastrados.CurrentRow Is Nothing Then Exit Sub
 
         Dim dt As New DataTable
         Dim i As Integer
@@ -762,7 +763,7 @@ Public Class Cad_Feriados
         txtDescricao.Text = retDado("Descricao").ToString
 
         If BaseFirebird = 1 Then
-            txtData.Text = retDado("Dia").ToString
+            txtData.Value = retDado("Dia")
         Else
             txtData.Text = retDado("Data").ToString
 
@@ -865,6 +866,7 @@ Public Class Cad_Feriados
 
             If txtfiltro.SelectedIndex = 0 Then
                 sql = "select Descricao,Dia from Cad_Feriados  where Dia >= '" & Format(CDate("01/01/" & txtAno2.Text), "MM/dd/yyyy") & "' and Dia <= '" & Format(CDate("31/12/" & txtAno2.Text), "MM/dd/yyyy") & "' and Descricao CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' order by Dia"
+                confirma = 1
 
             Else
                 If IsDate(txtPesquisa.Text) = True Then

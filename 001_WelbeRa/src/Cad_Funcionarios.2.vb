@@ -76,7 +76,7 @@ Partial Public Class Cad_Funcionarios
             comando = ""
             ' The log entry is written before any SQL runs, so it exists even if a later command
             ' fails.
-            Salva_Log(frm_inicial.txtusuario.Text, "Cad. Feriado", "Foi Excluído o Funcionario  : " & txtCodigo.Text & " - " & txtNome.Text)
+            Salva_Log(frm_inicial.txtusuario.Text, "Cad. Funcionarios", "Foi Excluído o Funcionario  : " & txtCodigo.Text & " - " & txtNome.Text)
 
             ' Setting Usado back to 'N' returns the badge to the free list that CarregaCracha
             ' loads. The badge text is padded to 16 digits, so "1234" becomes "0000000000001234".
@@ -87,10 +87,10 @@ Partial Public Class Cad_Funcionarios
             ExecutarComando(comando)
 
             comando = ""
-            ' Equipment links are matched on COD_FUNCIONARIO against the 16-digit badge number,
-            ' not against the employee code.
+            ' Equipment links are matched on COD_FUNCIONARIO against the 8-digit employee code,
+            ' as Salvar writes them.
             comando = comando & " DELETE FROM CAD_FUNCIONARIOS_EQUIP"
-            comando = comando & " WHERE COD_FUNCIONARIO    = '" & Format(Val(cmbCartao.Text), "0000000000000000") & "'  "
+            comando = comando & " WHERE COD_FUNCIONARIO    = '" & Format(Val(txtCodigo.Text), "00000000") & "'  "
 
             ExecutarComando(comando)
 
@@ -117,7 +117,7 @@ Partial Public Class Cad_Funcionarios
             End If
 
         Else
-            MsgBox("Selecione algum equipamento Para excluir", _
+            MsgBox("Selecione algum funcionário Para excluir", _
                     MsgBoxStyle.Information, "Atenção")
         End If
 

@@ -56,7 +56,7 @@ Partial Public Class Cad_Funcionarios
                 If dr11("RECEBEVISITAS").ToString = "S" Then
                     checkRecebeVisita.Checked = True
                 Else
-
+                    checkRecebeVisita.Checked = False
                 End If
                 txtObservacao.Text = dr11("RecebeVisitasDescri").ToString
                 ' CDate and CDbl throw on an empty or unparsable value, and a NULL column reads as
@@ -460,9 +460,13 @@ Partial Public Class Cad_Funcionarios
 
 
     End Sub
-    Private Sub txtcracha2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtcracha2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCartao.Click
 
+        ' The employee's own card is not free, so it is put back after the reload.
+        Dim atual As String = cmbCartao.Text
         CarregaCracha()
+        If atual <> "" And Not cmbCartao.Items.Contains(atual) Then cmbCartao.Items.Add(atual)
+        cmbCartao.Text = atual
 
     End Sub
 
@@ -473,7 +477,7 @@ Partial Public Class Cad_Funcionarios
         cmbCartao.Text = Format(Val(cmbCartao.Text), "0000000000000000")
     End Sub
 
-    Private Sub btn_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFechar.Click
         Me.Dispose()
     End Sub
 

@@ -337,7 +337,7 @@ Partial Public Class Cad_Funcionarios
 
 
 
-    Private Sub txtpesquisa_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtpesquisa_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPesquisa.TextChanged
 
     End Sub
 

@@ -540,18 +540,17 @@ Partial Public Class Cad_Funcionarios
         OpenFileDialog1.ShowDialog()
 
 
-        ' The stored photo for this code is deleted before the dialog result is checked, so it is
-        ' removed even when no file is chosen.
-        If Dir(CaminhoFoto & "\Fotos\" & txtCodigo.Text & ".bmp") <> "" Then
-            Kill(CaminhoFoto & "\Fotos\" & txtCodigo.Text & ".bmp")
-
-        End If
-
         If Dir(OpenFileDialog1.FileName) = "" Then
             Exit Sub
         End If
 
-        ' This handler only shows the chosen file; it does not copy it into the Fotos folder.
+        ' Only a chosen file replaces the stored photo file; the picture goes to the photo database on save.
+        If Dir(CaminhoFoto & "\Fotos\" & Format(Val(txtCodigo.Text), "00000000") & ".bmp") <> "" Then
+            Kill(CaminhoFoto & "\Fotos\" & Format(Val(txtCodigo.Text), "00000000") & ".bmp")
+
+        End If
+        FileCopy(OpenFileDialog1.FileName, CaminhoFoto & "\Fotos\" & Format(Val(txtCodigo.Text), "00000000") & ".bmp")
+
         FotoFuncionario.ImageLocation = OpenFileDialog1.FileName
 
 
@@ -800,22 +799,164 @@ Partial Public Class Cad_Funcionarios
         End Try
     End Sub
 
-    ' Loads the occasional accesses and provisional badges of the employee in txtCodigo.
+    ' Loads the occasional accesses, provisional badges and status of the employee in txtCodigo.
     Private Sub CarregaFunc_DadosAdicionais()
-        dgvOcasional.DataSource = TabelaDoFuncionario("select DATA,HORARIO_INI,HORARIO_FIM,HORARIO,EQUIPAMENTO_OCA from LIB_OCASIONAL where CODFUNC = ?")
-        DataGridView_Provisorios.DataSource = TabelaDoFuncionario("select CRACHA,DATA_INI,DATA_FIM from CAD_FUNCIONARIOS_PROV where CODFUNCIONARIO = ?")
+        dgvOcasional.DataSource = Consulta("select DATA,HORARIO_INI,HORARIO_FIM,HORARIO,EQUIPAMENTO_OCA from LIB_OCASIONAL where CODFUNC = ?", txtCodigo.Text)
+        DataGridView_Provisorios.DataSource = Consulta("select CRACHA,DATA_INI,DATA_FIM from CAD_FUNCIONARIOS_PROV where CODFUNCIONARIO = ?", txtCodigo.Text)
+        For Each linha As DataRow In Consulta("select STATUS from Cad_Funcionarios where Codigo = ?", txtCodigo.Text).Rows
+            cmbStatusFunc.SelectedIndex = Val(linha("STATUS").ToString)
+        Next
     End Sub
 
-    Private Function TabelaDoFuncionario(ByVal sqlFunc As String) As DataTable
+    ' Runs SQL whose values go as "?" parameters on the open connection; a select returns its rows.
+    Private Function Consulta(ByVal sqlFunc As String, ByVal ParamArray valores() As Object) As DataTable
         Dim ds As New DataSet
-        Dim con As New OleDbConnection(RetornaStrConexao())
-        con.Open()
+        Dim cmd As New OleDbCommand(sqlFunc, oDB)
+        For Each valor As Object In valores
+            cmd.Parameters.AddWithValue("?", valor)
+        Next
+        If Not sqlFunc.StartsWith("select") Then
+            cmd.ExecuteNonQuery()
+            Return Nothing
+        End If
         Dim adapt As New OleDbDataAdapter
-        adapt.SelectCommand = New OleDbCommand(sqlFunc, con)
-        adapt.SelectCommand.Parameters.AddWithValue("?", txtCodigo.Text)
+        adapt.SelectCommand = cmd
         adapt.Fill(ds)
-        con.Close()
         Return ds.Tables(0)
     End Function
+
+    ' Lists the company's employees matching the search box, without the dismissed ones while the filter is ticked.
+    Private Sub CarregaLista()
+        Dim busca As String = IIf(txtPesquisa.Text = " Busca Avançada", "", txtPesquisa.Text)
+        dgvFuncionariosCadastrados.DataSource = Consulta("select Codigo,Nome from Cad_Funcionarios where Nome <> '' and CodEmpresa = ?" & IIf(chkOcultarDemitidos.Checked, " and RECISAO = '0'", "") & " and (Nome containing ? or Codigo containing ?) order by Codigo", Empresa, busca, busca)
+        dgvFuncionariosCadastrados.Columns(0).Width = 75
+        dgvFuncionariosCadastrados.Columns(1).Width = 190
+        dgvFuncionariosCadastrados.Columns(0).HeaderText = "Código"
+        dgvFuncionariosCadastrados.Columns(1).HeaderText = "Nome"
+    End Sub
+
+    Private Sub btnSalvar_Click(sender As Object, e As EventArgs) Handles btnSalvar.Click
+        If Funcao = "Novo" Then
+            ' A blank code takes the next free one after Parametros.Funcionario.
+            If txtCodigo.Text = "" Then
+                AumentaCodigo()
+                AlmentaCodigoCadastrado()
+                Do While confirma = 1
+                    AumentaCodigoParametros = AumentaCodigoParametros + 1
+                    txtCodigo.Text = AumentaCodigoParametros
+                    AlmentaCodigoCadastrado()
+                Loop
+                Consulta("update Parametros set Funcionario = ?", AumentaCodigoParametros)
+            End If
+            If Not VerificaCodigoCadastrado() OrElse Not VerificaCodigoCadastradoVisitante() Then Exit Sub
+            txtCodigo.Text = Format(Val(txtCodigo.Text), "00000000")
+            Consulta("insert into Cad_Funcionarios (Codigo, CodEmpresa) values (?, ?)", txtCodigo.Text, Empresa)
+        ElseIf CrachaCadastrado <> cmbCartao.Text Then
+            Consulta("update Cad_Crachas set Usado = 'N' where CodigoCracha = ?", CrachaCadastrado)
+        End If
+        Consulta("update Cad_Funcionarios set Nome = ?, Setor = ?, Cracha = ?, RECEBEVISITAS = ?, RecebeVisitasDescri = ?, INCLUSAO = ?, RECISAO = ?, ATIVAANTIPASSBACK = ?, Folga_Feriados = ?, Status = ? where Codigo = ?",
+                 txtNome.Text, Split(cmbSetor.Text, " - ")(0), cmbCartao.Text, IIf(checkRecebeVisita.Checked, "S", "N"), txtObservacao.Text, dtpDataIni.Value.ToShortDateString,
+                 IIf(checkRecisao.Checked, "1", "0"), IIf(checkAntiReEntrada.Checked, "1", "0"), txttrabalhaferiado.Text, cmbStatusFunc.SelectedIndex, txtCodigo.Text)
+        Consulta("update Cad_Crachas set Usado = 'S' where CodigoCracha = ?", cmbCartao.Text)
+        ' Salvar only inserts, so the employee's old terminal rows go first.
+        Consulta("delete from CAD_FUNCIONARIOS_EQUIP where COD_FUNCIONARIO = ?", txtCodigo.Text)
+        Salvar()
+        If FotoFuncionario.Image IsNot Nothing Then SalvarFotoFuncVis(txtCodigo.Text, FotoFuncionario.Image)
+        Salva_Log(frm_inicial.txtusuario.Text, "Cad. Funcionarios", "Foi Salvo o Funcionario  : " & txtCodigo.Text & " - " & txtNome.Text)
+        btn_cancelar_Click(sender, e)
+        CarregaLista()
+        DataGridView1_CellClick1(sender, New DataGridViewCellEventArgs(0, -1))
+    End Sub
+
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        FecharConexaoWebcam()
+        FotoFuncionario.Image = MostrarFotoFuncVis(Format(Val(txtCodigo.Text), "00000000"))
+        btnIniciar.Enabled = True
+        btnCapturar.Enabled = False
+        btnCancel.Enabled = False
+    End Sub
+
+    Private Sub chkOcultarDemitidos_CheckedChanged(sender As Object, e As EventArgs) Handles chkOcultarDemitidos.CheckedChanged
+        CarregaLista()
+    End Sub
+
+    Private Sub btnPesquisa_Click(sender As Object, e As EventArgs) Handles btnPesquisa.Click
+        CarregaLista()
+    End Sub
+
+    Private Sub txtPesquisa_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPesquisa.KeyPress
+        If e.KeyChar = Chr(13) Then CarregaLista()
+    End Sub
+
+    Private Sub txtPesquisa_GotFocus(sender As Object, e As EventArgs) Handles txtPesquisa.GotFocus
+        If txtPesquisa.Text = " Busca Avançada" Then txtPesquisa.Text = ""
+    End Sub
+
+    Private Sub txtPesquisa_LostFocus(sender As Object, e As EventArgs) Handles txtPesquisa.LostFocus
+        If txtPesquisa.Text = "" Then txtPesquisa.Text = " Busca Avançada"
+    End Sub
+
+    ' Loads the row reached with the keyboard; a mouse click loads through CellClick.
+    Private Sub dgvFuncionariosCadastrados_SelectionChanged(sender As Object, e As EventArgs) Handles dgvFuncionariosCadastrados.SelectionChanged
+        If MouseButtons <> MouseButtons.None OrElse Not dgvFuncionariosCadastrados.Focused OrElse dgvFuncionariosCadastrados.CurrentRow Is Nothing Then Exit Sub
+        DataGridView1_CellClick1(sender, New DataGridViewCellEventArgs(0, dgvFuncionariosCadastrados.CurrentRow.Index))
+    End Sub
+
+    Private Sub dgvOcasional_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvOcasional.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim linha As DataGridViewRow = dgvOcasional.Rows(e.RowIndex)
+        checkBloqueado.Checked = linha.Cells("HORARIO").Value.ToString = "Blo"
+        checkControlado.Checked = linha.Cells("HORARIO").Value.ToString = "Con"
+        checkLiberado.Checked = linha.Cells("HORARIO").Value.ToString = "Liv"
+        dtpDataOcasional.Text = linha.Cells("DATA").Value.ToString
+        cmbEquipamentos.SelectedIndex = cmbEquipamentos.FindString(linha.Cells("EQUIPAMENTO_OCA").Value.ToString)
+        txtHoraIniOcasional.Text = linha.Cells("HORARIO_INI").Value.ToString
+        txtHoraFimOcasional.Text = linha.Cells("HORARIO_FIM").Value.ToString
+    End Sub
+
+    Private Sub btnExcluirOcasional_Click(sender As Object, e As EventArgs) Handles btnExcluirOcasional.Click
+        If dgvOcasional.CurrentRow Is Nothing Then Exit Sub
+        Dim linha As DataGridViewRow = dgvOcasional.CurrentRow
+        Consulta("delete from LIB_OCASIONAL where CODFUNC = ? and DATA = ? and HORARIO = ? and EQUIPAMENTO_OCA = ? and HORARIO_INI = ?", Format(Val(txtCodigo.Text), "00000000"),
+                 linha.Cells("DATA").Value, linha.Cells("HORARIO").Value, linha.Cells("EQUIPAMENTO_OCA").Value, linha.Cells("HORARIO_INI").Value)
+        CarregaFunc_DadosAdicionais()
+    End Sub
+
+    Private Sub DataGridView_Provisorios_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView_Provisorios.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        txtcracha_oca.Text = DataGridView_Provisorios.Rows(e.RowIndex).Cells("CRACHA").Value.ToString
+        txtdata_ini.Text = DataGridView_Provisorios.Rows(e.RowIndex).Cells("DATA_INI").Value.ToString
+        txtdata_fim.Text = DataGridView_Provisorios.Rows(e.RowIndex).Cells("DATA_FIM").Value.ToString
+    End Sub
+
+    Private Sub btn_incluir_prov_Click(sender As Object, e As EventArgs) Handles btn_incluir_prov.Click
+        Consulta("insert into CAD_FUNCIONARIOS_PROV (CODFUNCIONARIO, CRACHA, DATA_INI, DATA_FIM, CODEMPRESA) values (?, ?, ?, ?, ?)", txtCodigo.Text, txtcracha_oca.Text, txtdata_ini.Text, txtdata_fim.Text, Empresa)
+        CarregaFunc_DadosAdicionais()
+    End Sub
+
+    Private Sub btn_excluir_prov_Click(sender As Object, e As EventArgs) Handles btn_excluir_prov.Click
+        Consulta("delete from CAD_FUNCIONARIOS_PROV where CODFUNCIONARIO = ? and CRACHA = ?", txtCodigo.Text, txtcracha_oca.Text)
+        CarregaFunc_DadosAdicionais()
+    End Sub
+
+    Dim Mover As Integer
+    Private Sub btnBarra_Click(sender As Object, e As EventArgs) Handles btnBarra.Click
+        If Mover = 1 Then
+            Mover = 0
+            Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+        Else
+            Mover = 1
+            Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+        End If
+    End Sub
+
+    Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As MouseEventArgs)
+        moverForm(Me)
+        RemoveHandler hdkFuncionarios.MouseMove, AddressOf arrastaFormulario
+    End Sub
+
+    Private Sub hdkFuncionarios_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles hdkFuncionarios.MouseDown
+        If e.Button = MouseButtons.Left Then AddHandler hdkFuncionarios.MouseMove, AddressOf arrastaFormulario
+    End Sub
 
 End Class

@@ -560,7 +560,7 @@ Public Class Cad_Grupo_Equipamentos
 
         Else
 
-            If Me.dgvGruposCadastrados.RowCount = 0 Then
+            If Me.dgvGruposCadastrados.CurrentRow Is Nothing Then
                 Exit Sub
             Else
                 dt = New DataTable

@@ -45,6 +45,7 @@ Public Class Cad_Marcas
     End Sub
 
     Private Sub btnSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalvar.Click
+        AbrirBanco()
 
         If txtMarca.Text = "" Then
             MsgBox("O campo Marca não pode ficar em branco", MsgBoxStyle.Information, "Atenção")
@@ -83,6 +84,7 @@ Public Class Cad_Marcas
     End Sub
 
     Private Sub btnExcluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcluir.Click
+        AbrirBanco()
 
         If txtIdMarca.Text = "" Then
             MsgBox("Selecione alguma Marca para excluir.", MsgBoxStyle.Information, "Atenção")

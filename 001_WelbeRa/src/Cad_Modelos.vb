@@ -54,6 +54,7 @@ Public Class Cad_Modelos
     End Sub
 
     Private Sub btnSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalvar.Click
+        AbrirBanco()
         If Me.cmbMarca.SelectedIndex = -1 Then
             MsgBox("O campo Marca não pode ficar em branco.", MsgBoxStyle.Information, "Atenção")
             Me.cmbMarca.Focus()
@@ -88,6 +89,7 @@ Public Class Cad_Modelos
     End Sub
 
     Private Sub btnExcluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcluir.Click
+        AbrirBanco()
         If Me.txtIdModelo.Text = "" Then
             MsgBox("Selecione algum Modelo para excluir.", MsgBoxStyle.Information, "Atenção")
         ElseIf MsgBox("Deseja realmente excluir esse Modelo?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Atenção") = MsgBoxResult.No Then

@@ -85,7 +85,7 @@ Public Class Cad_Setor1
                     sql = sql & "WHERE Codigo = '" & Format(Val(txtCodigoSetor.Text), "000000") & "' and CodEmpresa = '" & Empresa & "'"
                     ExecutarComando(sql)
                 End If
-                Call Carrega()
+                Dim Salvo As String = Format(Val(txtCodigoSetor.Text), "000000")
                 Module1.sql = ""
                 ' This reload hides rows whose Descricao is 'usuario.teste'. The load and search
                 ' queries do not.
@@ -95,7 +95,7 @@ Public Class Cad_Setor1
                 Me.dgvSetoresCadastrados.Columns(1).Width = 240
                 Me.dgvSetoresCadastrados.Columns(0).HeaderText = "Código"
                 Me.dgvSetoresCadastrados.Columns(1).HeaderText = "Setor"
-                ContadorLinhas = DataGridView1.RowCount
+                ContadorLinhas = dgvSetoresCadastrados.RowCount
                 Contador = 0
                 ' This walks the rows and selects the one just saved. The comparison uses the
                 ' six-digit form, so "42" matches "000042". The text box is then rewritten in that
@@ -109,12 +109,12 @@ Public Class Cad_Setor1
 
                     dt = Me.dgvSetoresCadastrados.DataSource
                     retDado = dt.Rows(Contador)
-                    If retDado("Codigo").ToString = Format((Val(txtCodigoSetor.Text)), "000000") Then
+                    If retDado("Codigo").ToString = Salvo Then
                         txtCodigoSetor.Text = retDado("Codigo").ToString
                         ' Clears the first-row selection the grid gives by default before the
                         ' matching row is selected.
                         Me.dgvSetoresCadastrados.Rows(0).Selected = False
-                        Me.dgvSetoresCadastrados.Rows(Contador).Selected = True
+                        Me.dgvSetoresCadastrados.CurrentCell = Me.dgvSetoresCadastrados.Rows(Contador).Cells(0)
                     End If
                     Contador = Contador + 1
                 End While
@@ -171,11 +171,11 @@ Public Class Cad_Setor1
         btnSalvar.Enabled = False
         btnCancelar.Enabled = False
         btnNovo.Enabled = True
-        If Me.DataGridView1.RowCount = 0 Then
+        If Me.dgvSetoresCadastrados.RowCount = 0 Then
         Else
             Dim dt As New DataTable
-            Dim i As Integer = Me.DataGridView1.CurrentRow.Index
-            dt = Me.DataGridView1.DataSource
+            Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
+            dt = Me.dgvSetoresCadastrados.DataSource
             retDado = dt.Rows(i)
             txtCodigoSetor.Text = retDado("Codigo").ToString
             txtDescricaoSetor.Text = retDado("Descricao").ToString
@@ -331,13 +331,13 @@ Public Class Cad_Setor1
     ''' fields keep their text.
     ''' </summary>
     Private Sub Carrega()
-        If Me.DataGridView1.RowCount = 0 Then
+        If Me.dgvSetoresCadastrados.RowCount = 0 Then
             Exit Sub
         End If
 
         Dim dt As New DataTable
-        Dim i As Integer = Me.DataGridView1.CurrentRow.Index
-        dt = Me.DataGridView1.DataSource
+        Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
+        dt = Me.dgvSetoresCadastrados.DataSource
         retDado = dt.Rows(i)
         txtCodigoSetor.Text = retDado("Codigo").ToString
         txtDescricaoSetor.Text = retDado("Descricao").ToString
@@ -509,7 +509,7 @@ Public Class Cad_Setor1
     End Sub
 
     Private Sub DataGridViewSetores_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvSetoresCadastrados.SelectionChanged
-        If Me.dgvSetoresCadastrados.RowCount = 0 Then
+        If Me.dgvSetoresCadastrados.CurrentRow Is Nothing Then
             Exit Sub
         End If
         Dim dt As New DataTable

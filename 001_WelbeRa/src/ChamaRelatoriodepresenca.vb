@@ -260,11 +260,12 @@ Public Class ChamaRelatoriodepresenca
             Application.DoEvents()
             ' BuscaFuncionario reads CrachaCadastrado, so it must be set before the call.
             CrachaCadastrado = DR("CRACHA").ToString
+            CodigoFuncionario = ""
 
             BuscaFuncionario()
 
             ' Both bounds are padded to eight digits, the width the LostFocus handlers give the
-            ' code boxes. CodigoFuncionario still holds the last employee found if
+            ' code boxes. CodigoFuncionario is empty (so the row is skipped) if
             ' BuscaFuncionario matched nothing for this badge.
             If (CodigoFuncionario >= Format(Val(txtCodigoIni.Text), "00000000")) And (CodigoFuncionario <= Format(Val(txtCodigoFim.Text), "00000000")) Then
 
@@ -494,7 +495,7 @@ Public Class ChamaRelatoriodepresenca
         With mydac
             .TableMappings.Add("Table", "RELATORIO_PRESENCA")
             'Create new Command
-            mySqlstring = "Select * from RELATORIO_PRESENCA where DATA = '" & EscapaSql(DataMarcacao) & "' and NOME = '" & EscapaSql(NOMEMARCACAOFUNCIONARIO) & " '"
+            mySqlstring = "Select * from RELATORIO_PRESENCA where DATA = '" & Format(CDate(DataMarcacao), "dd/MM/yyyy") & "' and NOME = '" & EscapaSql(NOMEMARCACAOFUNCIONARIO) & " '"
             mycmd = New OleDb.OleDbCommand(mySqlstring, mycn)
             mycmd.CommandType = CommandType.Text
 

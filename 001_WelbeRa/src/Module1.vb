@@ -777,7 +777,7 @@ Module Module1
         If Dir("C:\Torrazo\WELBERA\BD\Relatorios.fdb", FileAttribute.Normal) = "" Then
 
             'VERIFICA SE JA EXISTE PASTA C:\DPAECESSO
-            If Dir("C:\Torrazo\Welbera\BD", FileAttribute.Directory) = "" Then
+            If Not IO.Directory.Exists("C:\Torrazo\Welbera\BD") Then
                 MkDir("C:\Torrazo\Welbera\BD")
             End If
             'COPIA A BASE DORSANEX_000 LOCALIZADA DENTRO DA PASTA ONDE ESTA INSTALADO O APLICATIVO

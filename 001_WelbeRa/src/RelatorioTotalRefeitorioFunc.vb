@@ -508,12 +508,12 @@ Public Class RelatorioTotalRefeitorioFunc
                                                           "equipamento.entradasaida = 'Entrada' and " & _
                                                           "equipamento.codigofunc >= '" & Replace(ChamaRelatorioTotalRefeitorioFunc.txtCodigoIni.Text, "'", "''") & "' and " & _
                                                           "equipamento.codigofunc <= '" & Replace(ChamaRelatorioTotalRefeitorioFunc.txtCodigoFim.Text, "'", "''") & "' and " & _
-                                                          "(equipamentousado = '" & Val(equip1) & "' or " & _
-                                                          "equipamentousado = '" & Val(equip2) & "' or " & _
-                                                          "equipamentousado = '" & Val(equip3) & "' or " & _
-                                                          "equipamentousado = '" & Val(equip4) & "' or " & _
-                                                          "equipamentousado = '" & Val(equip5) & "' or " & _
-                                                          "equipamentousado = '" & Val(equip6) & "')) "
+                                                          "(equipamentousado = '" & equip1 & "' or " & _
+                                                          "equipamentousado = '" & equip2 & "' or " & _
+                                                          "equipamentousado = '" & equip3 & "' or " & _
+                                                          "equipamentousado = '" & equip4 & "' or " & _
+                                                          "equipamentousado = '" & equip5 & "' or " & _
+                                                          "equipamentousado = '" & equip6 & "')) "
 
         ExecultaPesquisaFireBird(sql)
         GeraBDTemp()

@@ -129,10 +129,10 @@ Public Class frmAcessoOcasionalColetivo
         cmbQtdAcessos.Items.Add("LIVRE")
 
         Dim tabEquipamentos As DataTable
-        tabEquipamentos = retTable("SELECT CODIGO, DESCRICAO FROM CAD_EQUIPAMENTO")
+        tabEquipamentos = retTable("SELECT NUMEROEQUIPAMENTO, DESCRICAO FROM CAD_EQUIPAMENTO")
         If tabEquipamentos.Rows.Count > 0 Then
             For i As Integer = 0 To tabEquipamentos.Rows.Count - 1 Step 1
-                cmbEquipamentos.Items.Add(Format(Val(tabEquipamentos.Rows(i)("CODIGO").ToString()), "0000") & " - " & tabEquipamentos.Rows(i)("DESCRICAO").ToString())
+                cmbEquipamentos.Items.Add(Format(Val(tabEquipamentos.Rows(i)("NUMEROEQUIPAMENTO").ToString()), "0000") & " - " & tabEquipamentos.Rows(i)("DESCRICAO").ToString())
             Next
         End If
 

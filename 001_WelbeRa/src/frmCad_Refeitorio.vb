@@ -202,7 +202,7 @@ Public Class frmCad_Refeitorio
         sSQL = "Delete from Cad_Refeitorio"
         ' Runs on the shared connection oDB, which must already be open. ExecuteNonQuery throws on
         ' a closed connection, and the catch below turns that into the error message.
-        objCommand = New OleDb.OleDbCommand(sSQL, oDB)
+        objCommand = New OleDb.OleDbCommand(sSQL, cnnConexao)
         Try
             With objCommand
                 .CommandType = CommandType.Text
@@ -297,6 +297,7 @@ Public Class frmCad_Refeitorio
         Dim sSQL As String
 
         sSQL = "Delete from Cad_Refeitorio"
+        AbrirBanco()
         objCommand = New OleDb.OleDbCommand(sSQL, oDB)
         Try
             With objCommand

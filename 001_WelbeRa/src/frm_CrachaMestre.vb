@@ -53,7 +53,7 @@ Public Class frm_CrachaMestre
             Me.cmbEquipamento.Items.Add(Format(Val(DR("NUMEROEQUIPAMENTO")), "0000") & " - " & DR("DESCRICAO"))
         End While
         ' Needs at least one equipment row; with none, index 0 throws.
-        Me.cmbEquipamento.SelectedIndex = 0
+        If Me.cmbEquipamento.Items.Count > 0 Then Me.cmbEquipamento.SelectedIndex = 0
 
         cmbCartao.Items.Clear()
 
@@ -260,6 +260,12 @@ Public Class frm_CrachaMestre
         If txtCodigo.Text = "" Then
             MsgBox("Selecione Algum para Alterar , Atenção", MsgBoxStyle.Information, "Atenção")
         Else
+            ' Frees the badge's card and drops its equipment rows before the badge itself.
+            For Each s As String In {"Update CAD_CRACHAS set USADO = 'N' where CODIGOCRACHA in (select CRACHA from CAD_CRACHAMESTRE where CODCRACHAMESTRE = ?)", "Delete from CAD_CRACHAMESTRE_EQUIP where CODCRACHAMESTRE = ?"}
+                Dim cmd As New OleDb.OleDbCommand(s, oDB)
+                cmd.Parameters.AddWithValue("?", Format(Val(txtCodigo.Text), "0000"))
+                cmd.ExecuteNonQuery()
+            Next
             ExecutarComando("Delete from CAD_CRACHAMESTRE where CODCRACHAMESTRE = '" & Format(Val(txtCodigo.Text), "0000") & "'")
         End If
         Carrega()

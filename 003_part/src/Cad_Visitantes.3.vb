@@ -421,4 +421,7 @@ Partial Public Class Cad_Visitantes
         Next
     End Sub
 
+    Private Sub txtrg_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtrg.GotFocus
+        txtrg.SelectAll()
+    End Sub
 End Class

@@ -334,4 +334,52 @@ Partial Public Class Cad_Visitantes
         End Try
     End Sub
 
+    Private Sub btnIniciar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIniciar.Click
+        Try
+            cam = New Capture(0, 640, 480, 24, FotoFuncionario)
+            btnIniciar.Enabled = False
+            btn_capturar.Enabled = True
+            btncaminho.Enabled = False
+            btn_CancelarVisualizacao.Enabled = True
+        Catch ex As Exception
+            btnIniciar.Enabled = True
+            btn_capturar.Enabled = False
+            btncaminho.Enabled = True
+            btn_CancelarVisualizacao.Enabled = False
+            MsgBox(ex.Message, MsgBoxStyle.Information, "Atenção")
+        End Try
+    End Sub
+
+    Private Sub btn_capturar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_capturar.Click
+        Cursor.Current = Cursors.WaitCursor
+        If m_ip <> IntPtr.Zero Then
+            Marshal.FreeCoTaskMem(m_ip)
+            m_ip = IntPtr.Zero
+        End If
+        m_ip = cam.Click()
+        ' Copied into a bitmap of its own, since the frame buffer is freed below.
+        Dim b As New Bitmap(New Bitmap(cam.Width, cam.Height, cam.Stride, Imaging.PixelFormat.Format24bppRgb, m_ip))
+        b.RotateFlip(RotateFlipType.RotateNoneFlipY)
+        FotoFuncionario.Image = b
+        FotoFuncionario.Visible = True
+        FotoFuncionario.Refresh()
+        If txtcodigo.Text = "" Then
+            AumentaCodigo()
+        End If
+        Cursor.Current = Cursors.Default
+        FecharConexaoWebcam()
+        btnIniciar.Enabled = True
+        btncaminho.Enabled = True
+        btn_capturar.Enabled = False
+        btn_CancelarVisualizacao.Enabled = False
+    End Sub
+
+    Private Sub btn_CancelarVisualizacao_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_CancelarVisualizacao.Click
+        FecharConexaoWebcam()
+        btnIniciar.Enabled = True
+        btn_capturar.Enabled = False
+        btncaminho.Enabled = True
+        btn_CancelarVisualizacao.Enabled = False
+        FotoFuncionario.Image = MostrarFotoFuncVis(Format(Val(txtcodigo.Text), "00000000"))
+    End Sub
 End Class

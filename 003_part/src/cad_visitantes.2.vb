@@ -145,7 +145,7 @@ Partial Public Class Cad_Visitantes
         formOrigemEmpVis = "cadvisitanteAServico"
         PesquisaEmpresasVisitantes.ShowDialog()
     End Sub
-    Private Sub Cad_Visitantes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Cad_Visitantes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         FecharConexaoWebcam()
     End Sub
     Private Sub carregaDispositivos()

@@ -139,7 +139,7 @@ Public Class frm_BaixaCartao
             Comando += " '1')   "
             ExecutarComando(Comando)
 
-            sql = "INSERT INTO AUX_MONITORAMENTO (EQUIPAMENTO,CRACHA,CODFUNCIONARIO,NOME,DATA,HORA,ENTRADASAIDA,DESCRICAO) Values ('" + "1" + "','" + CodigoParaBaixa + "','" + Format(Val(dados3.Rows(0).Item("Codigo").ToString), "00000000") + "','" + nomeSql + "','" + Format(Today, "MM/dd/yyyy") + "','" + Format(CDate(Now.Hour.ToString + ":" + Now.Minute.ToString), "HH:mm") + "','" + "Entrada" + "','" + "Girou a catraca!" + "')"
+            sql = "INSERT INTO AUX_MONITORAMENTO (EQUIPAMENTO,CRACHA,CODFUNCIONARIO,NOME,DATA,HORA,ENTRADASAIDA,DESCRICAO) Values ('" + "1" + "','" + CodigoParaBaixa + "','" + Format(Val(dados3.Rows(0).Item("Codigo").ToString), "00000000") + "','" + nomeSql + "','" + Format(Today, "MM/dd/yyyy") + "','" + Format(CDate(Now.Hour.ToString + ":" + Now.Minute.ToString), "HH:mm") + "','" + "Saida" + "','" + "Girou a catraca!" + "')"
             ExecutarComando(sql)
 
             Comando = ""

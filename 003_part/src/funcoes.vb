@@ -208,7 +208,7 @@ Module funcoes
             If BuscaFoto(Codigo, "0") = False Then
                 CmdFdb.CommandText = "Insert Into FUNCVISIT (Codigo, Foto) Values (?Codigo,?Foto)"
             Else
-                CmdFdb.CommandText = "Update FUNCVISIT set Codigo = ?Codigo, Foto = ?Foto where Codigo = ?Codigo"
+                CmdFdb.CommandText = "Update FUNCVISIT set Foto = ?Foto where Codigo = ?Codigo"
             End If
 
             CmdFdb.CommandType = CommandType.Text
@@ -305,7 +305,7 @@ Module funcoes
             If BuscaFoto(Codigo, "1") = False Then
                 CmdFdb.CommandText = "Insert Into VISITAS (Codigo, Foto) Values (?Codigo,?Foto)"
             Else
-                CmdFdb.CommandText = "Update VISITAS set Codigo = ?Codigo, Foto = ?Foto where Codigo = ?Codigo"
+                CmdFdb.CommandText = "Update VISITAS set Foto = ?Foto where Codigo = ?Codigo"
             End If
 
             CmdFdb.CommandType = CommandType.Text

@@ -150,11 +150,11 @@ Module Biblioteca_Brimeno
 	''' </summary>
 	Public Declare Function InserirUsuarioListaAcesso Lib "EasyInner.dll" (ByRef Cartao As String, ByVal Horario As Byte) As Byte
 	Public Declare Function EnviarListaAcesso Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
-	Public Declare Function EnviarMensagemPadraoOnLine Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
-	Public Declare Function EnviarMensagemTemporariaOnLine Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal ExibirData As Byte, ByRef Mensagem As String, ByVal Tempo As Byte) As Byte
-	Public Declare Function DefinirMensagemEntradaOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
-	Public Declare Function DefinirMensagemSaidaOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
-	Public Declare Function DefinirMensagemPadraoOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
+	Public Declare Function EnviarMensagemPadraoOnLine Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal ExibirData As Byte, ByVal Mensagem As String) As Byte
+	Public Declare Function EnviarMensagemTemporariaOnLine Lib "EasyInner.dll" (ByVal Inner As Integer, ByVal ExibirData As Byte, ByVal Mensagem As String, ByVal Tempo As Byte) As Byte
+	Public Declare Function DefinirMensagemEntradaOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByVal Mensagem As String) As Byte
+	Public Declare Function DefinirMensagemSaidaOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByVal Mensagem As String) As Byte
+	Public Declare Function DefinirMensagemPadraoOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByVal Mensagem As String) As Byte
 	Public Declare Function DefinirMensagemFuncaoOffLine Lib "EasyInner.dll" (ByRef Mensagem As String, ByVal Funcao As Byte, ByVal Habilitada As Byte) As Byte
 	Public Declare Function EnviarMensagensOffLine Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
 	Public Declare Function ApagarMensagensOffLine Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
@@ -183,8 +183,8 @@ Module Biblioteca_Brimeno
 	Public Declare Function HabilitarMudancaOnLineOffLine Lib "EasyInner.dll" (ByVal Habilita As Byte, ByVal Tempo As Byte) As Byte
 	Public Declare Function DefinirEntradasMudancaOffLine Lib "EasyInner.dll" (ByVal Teclado As Byte, ByVal Leitor1 As Byte, ByVal Leitor2 As Byte, ByVal Catraca As Byte) As Byte
 	Public Declare Function DefinirEntradasMudancaOffLineComBiometria Lib "EasyInner.dll" (ByVal Teclado As Byte, ByVal Leitor1 As Byte, ByVal Leitor2 As Byte, ByVal Verificacao As Byte, ByVal identificacao As Byte) As Byte
-	Public Declare Function DefinirMensagemPadraoMudancaOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
-	Public Declare Function DefinirMensagemPadraoMudancaOnLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
+	Public Declare Function DefinirMensagemPadraoMudancaOffLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByVal Mensagem As String) As Byte
+	Public Declare Function DefinirMensagemPadraoMudancaOnLine Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByVal Mensagem As String) As Byte
 	Public Declare Function DefinirEntradasMudancaOnLine Lib "EasyInner.dll" (ByVal Entrada As Byte) As Byte
 	Public Declare Function DefinirConfiguracaoTecladoOnLine Lib "EasyInner.dll" (ByVal Digitos As Byte, ByVal EcoDisplay As Byte, ByVal Tempo As Byte, ByVal PosicaoCursor As Byte) As Byte
 	Public Declare Function EnviarConfiguracoesMudancaAutomaticaOnLineOffLine Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte

@@ -411,7 +411,7 @@ Partial Public Class frm_Inicial
             If EquipConfig(CInt(Relogio), 22) = "S" Then
                 ExecutaPesquisaFireBird("Select * from CAD_FERIADOS where Dia  = '" & Format(CDate(Today.ToShortDateString), "MM/dd/yyyy") & "'")
             Else
-                ExecutaPesquisa("Select * from CAD_FERIADOS where Data  = #" & Format(CDate(Today.ToShortDateString), "MM/dd/yyyy") & "#")
+                ExecutaPesquisa("Select * from CAD_FERIADOS where Data  = '" & Format(CDate(Today.ToShortDateString), "MM/dd/yyyy") & "'")
             End If
             If DR.Read Then
                 Motivo(CInt(Relogio)) = "    FERIADO.    "

@@ -169,7 +169,7 @@ Partial Public Class frm_Inicial
 
 
     Private Sub PesquisaHorarioOcasional()
-        ExecutaPesquisa("Select * from Cad_Funcionarios_Oca where CodFuncionario  = '" & DadosFunc(2) & "' and CodEmpresa = '" & DadosFunc(7) & "' and Data = #" & Format(CType(Today.ToShortDateString(), Date), "MM/dd/yyyy") & "#")
+        ExecutaPesquisa("Select * from Cad_Funcionarios_Oca where CodFuncionario  = '" & DadosFunc(2) & "' and CodEmpresa = '" & DadosFunc(7) & "' and Data = '" & Format(CType(Today.ToShortDateString(), Date), "MM/dd/yyyy") & "'")
         If DR.Read Then
             HorarioUsado = DR("Horario")
         End If
@@ -238,48 +238,48 @@ Partial Public Class frm_Inicial
         End If
         'CLOSE DO DR E CONEXÃO EST'A SENDO FEITO NA FUNÇÃO LIMPA FUNCIONARIO
     End Sub
-    Private Sub carregaAcessoOcasional()
+    Private Sub carregaAcessoOcasional(ByVal Relogio As Integer)
         If EquipConfigPadrao(3) = "N" Then
-            ExecutaPesquisa("Select * from LIB_OCASIONAL where Data  = '" & Today.ToShortDateString & "' and CODFUNC = '" + DadosFunc(2) + "' and EQUIPAMENTO_OCA = '" & Format(Val(typInnersCadastrados(NumEquipamentos(Contador)).Numero), "0000") & "' ")
+            ExecutaPesquisa("Select * from LIB_OCASIONAL where Data  = '" & Today.ToShortDateString & "' and CODFUNC = '" + DadosFunc(2) + "' and EQUIPAMENTO_OCA = '" & Format(Val(Relogio), "0000") & "' ")
         Else
-            ExecutaPesquisa("Select * from LIB_OCASIONAL where Data  = #" & Format(CType(Today.ToShortDateString(), Date), "MM/dd/yyyy") & "# and CODFUNC = '" + DadosFunc(2) + "' and EQUIPAMENTO_OCA = '" & Format(Val(typInnersCadastrados(NumEquipamentos(Contador)).Numero), "0") & "' ")
+            ExecutaPesquisa("Select * from LIB_OCASIONAL where Data  = #" & Format(CType(Today.ToShortDateString(), Date), "MM/dd/yyyy") & "# and CODFUNC = '" + DadosFunc(2) + "' and EQUIPAMENTO_OCA = '" & Format(Val(Relogio), "0") & "' ")
         End If
-
+        HorarioOcasional = ""
         If DR.Read Then
-            HorarioInicial = tRow("HORARIO_INI").ToString()
-            HorarioFinal = tRow("HORARIO_FIM").ToString()
-            HorarioOcasional = tRow("Horario").ToString()
+            HorarioInicial = DR("HORARIO_INI").ToString()
+            HorarioFinal = DR("HORARIO_FIM").ToString()
+            HorarioOcasional = DR("Horario").ToString()
 
             If HorarioInicial <= HoraGiro And HorarioFinal >= HoraGiro Then
-                If tRow("QTD_ACESSOS").ToString() = "Liv" Then
-                    If Format(Val(typInnersCadastrados(NumEquipamentos(Contador)).Numero), "0000") = Format(Val(tRow("EQUIPAMENTO_OCA").ToString()), "0") Then
+                If DR("QTD_ACESSOS").ToString() = "Liv" Then
+                    If Format(Val(Relogio), "0000") = Format(Val(DR("EQUIPAMENTO_OCA").ToString()), "0") Then
                         ConfirmaCrachaCadastrado = 1
-                        LiberaAcesso(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = True
+                        LiberaAcesso(Relogio) = True
                     Else
                         HorarioOcasional = "Blo"
                         ConfirmaCrachaCadastrado = 0
-                        LiberaAcesso(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = False
-                        Motivo(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = "FORA DO HORARIO "
+                        LiberaAcesso(Relogio) = False
+                        Motivo(Relogio) = "FORA DO HORARIO "
                     End If
                 Else
                     ConfirmaCrachaCadastrado = 0
-                    LiberaAcesso(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = False
-                    Motivo(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = "ACESSOS EXCEDIDO"
+                    LiberaAcesso(Relogio) = False
+                    Motivo(Relogio) = "ACESSOS EXCEDIDO"
                 End If
             Else
                 ConfirmaCrachaCadastrado = 0
-                LiberaAcesso(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = False
-                Motivo(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = "FORA DO HORARIO "
+                LiberaAcesso(Relogio) = False
+                Motivo(Relogio) = "FORA DO HORARIO "
             End If
         End If
 
         If HorarioOcasional = "Liv" Or HorarioOcasional = "Lib" Then
             ConfirmaCrachaCadastrado = 1
-            LiberaAcesso(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = True
+            LiberaAcesso(Relogio) = True
         ElseIf HorarioOcasional = "Blo" Then
             ConfirmaCrachaCadastrado = 0
-            LiberaAcesso(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = False
-            Motivo(typInnersCadastrados(NumEquipamentos(Contador)).Numero) = "    BLOQUEADO   "
+            LiberaAcesso(Relogio) = False
+            Motivo(Relogio) = "    BLOQUEADO   "
         End If
     End Sub
 #End Region

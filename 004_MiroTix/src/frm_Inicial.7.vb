@@ -23,7 +23,7 @@ Partial Public Class frm_Inicial
         Dim HorarioFinalMenosTolerancia As String
         Dim HorarioFinalMaisTolerancia As String
         Dim CalculoTimeDiffDataHora As String
-        CarregaAcessoOcasional()
+        CarregaAcessoOcasional(Relogio)
         ' Only 0 and 1 are handled, and any other value leaves LiberaAcesso(Relogio) as it was.
         If HorarioNoturno = 0 Then
             HorarioInicialMenosTolerancia = MintoHor(ConverteMin(Entrada) - ConverteMin(ToleranciaEntradaAntes))

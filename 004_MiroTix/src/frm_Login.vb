@@ -7,7 +7,7 @@ Public Class frm_login
         FileClose(1)
 
         oDB.Close()
-        If VerificaSolicitacoSenha("abrir") = True Then
+        If VerificaSolicitacoSenha("abrir") = True Or VerificaSolicitacoSenha("fechar") = True Then
             If Not Me.txtversao.Text.Length > 18 Then
                 Me.txtversao.Text = Me.txtversao.Text + My.Application.Info.Version.ToString
             End If

@@ -145,6 +145,13 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Sub New()
             StateCommon = New PaletteState(Me)
         End Sub
+
+        ' The code hides columns with Width = 0, which Mono refuses below the column's minimum width.
+        Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
+            Dim minimo = GetType(DataGridViewColumn).GetField("minimumWidth", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If minimo IsNot Nothing Then minimo.SetValue(e.Column, 0)
+            MyBase.OnColumnAdded(e)
+        End Sub
     End Class
 
     Public Class KryptonPanel

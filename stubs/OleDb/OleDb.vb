@@ -1,4 +1,4 @@
-' Stands in for System.Data.OleDb (absent under Mono): the OLE DB classes the programs call, handed on to the Firebird server (FirebirdSql.Data.FirebirdClient).
+' Stands in for System.Data.OleDb (absent under Mono): the OLE DB members the programs call, handed on to the Firebird server (FirebirdSql.Data.FirebirdClient).
 Imports System.Data.Common
 Imports System.IO
 Imports System.Text.RegularExpressions
@@ -12,7 +12,7 @@ Namespace Global.System.Data.OleDb
     End Enum
 
     Public Class OleDbConnection
-        Inherits DbConnection
+        Implements IDisposable
         Friend ReadOnly Fb As New FbConnection()
         Private ole As String = ""
 
@@ -23,7 +23,7 @@ Namespace Global.System.Data.OleDb
             Me.ConnectionString = connectionString
         End Sub
 
-        Public Overrides Property ConnectionString As String
+        Public Property ConnectionString As String
             Get
                 Return ole
             End Get
@@ -66,60 +66,35 @@ Namespace Global.System.Data.OleDb
             Return r
         End Function
 
-        Public Overrides ReadOnly Property Database As String
-            Get
-                Return Fb.Database
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property DataSource As String
-            Get
-                Return Fb.DataSource
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property ServerVersion As String
-            Get
-                Return Fb.ServerVersion
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property State As ConnectionState
+        Public ReadOnly Property State As ConnectionState
             Get
                 Return Fb.State
             End Get
         End Property
 
-        Public Overrides Sub Open()
+        Public Sub Open()
             Fb.Open()
         End Sub
 
-        Public Overrides Sub Close()
+        Public Sub Close()
             Fb.Close()
         End Sub
 
-        Public Overrides Sub ChangeDatabase(databaseName As String)
-            Fb.ChangeDatabase(databaseName)
-        End Sub
-
-        Protected Overrides Function BeginDbTransaction(isolationLevel As IsolationLevel) As DbTransaction
-            Return Fb.BeginTransaction(isolationLevel)
-        End Function
-
-        Protected Overrides Function CreateDbCommand() As DbCommand
+        Public Function CreateCommand() As OleDbCommand
             Return New OleDbCommand("", Me)
         End Function
 
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then Fb.Close()
-            MyBase.Dispose(disposing)
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Fb.Close()
         End Sub
     End Class
 
     Public Class OleDbCommand
-        Inherits DbCommand
-        Private cn As OleDbConnection
-        Private ReadOnly ps As New OleDbParameterCollection()
+        Implements IDisposable
+        Public Property CommandText As String = ""
+        Public Property CommandType As CommandType = CommandType.Text
+        Public Property Connection As OleDbConnection
+        Public ReadOnly Property Parameters As New OleDbParameterCollection()
 
         Public Sub New()
         End Sub
@@ -130,97 +105,47 @@ Namespace Global.System.Data.OleDb
 
         Public Sub New(cmdText As String, connection As OleDbConnection)
             CommandText = cmdText
-            cn = connection
+            Me.Connection = connection
         End Sub
-
-        Public Overrides Property CommandText As String = ""
-        Public Overrides Property CommandTimeout As Integer = 30
-        Public Overrides Property CommandType As CommandType = CommandType.Text
-        Public Overrides Property UpdatedRowSource As UpdateRowSource
-        Public Overrides Property DesignTimeVisible As Boolean
-        Protected Overrides Property DbTransaction As DbTransaction
-
-        Public Shadows Property Connection As OleDbConnection
-            Get
-                Return cn
-            End Get
-            Set(value As OleDbConnection)
-                cn = value
-            End Set
-        End Property
-
-        Protected Overrides Property DbConnection As DbConnection
-            Get
-                Return cn
-            End Get
-            Set(value As DbConnection)
-                cn = CType(value, OleDbConnection)
-            End Set
-        End Property
-
-        Public Shadows ReadOnly Property Parameters As OleDbParameterCollection
-            Get
-                Return ps
-            End Get
-        End Property
-
-        Protected Overrides ReadOnly Property DbParameterCollection As DbParameterCollection
-            Get
-                Return ps
-            End Get
-        End Property
-
-        Public Overrides Sub Cancel()
-        End Sub
-
-        Public Overrides Sub Prepare()
-        End Sub
-
-        Protected Overrides Function CreateDbParameter() As DbParameter
-            Return New OleDbParameter()
-        End Function
 
         ' Each ? marker becomes @p0, @p1...: ?Name takes the parameter of that name, a bare ? the next one in order; quoted text stays.
-        Private Function ToFirebird() As FbCommand
-            Dim c As New FbCommand("", cn.Fb, TryCast(DbTransaction, FbTransaction)) With {.CommandType = CommandType, .CommandTimeout = CommandTimeout}
+        Friend Function ToFirebird() As FbCommand
+            Dim c As New FbCommand("", Connection.Fb) With {.CommandType = CommandType}
             Dim n = 0
             c.CommandText = Regex.Replace(CommandText, "'[^']*'|""[^""]*""|\?(\w*)",
                 Function(m)
                     If m.Value(0) <> "?"c Then Return m.Value
-                    Dim p = ps.Find(m.Groups(1).Value)
-                    If p Is Nothing Then p = ps.List(n) : n += 1
+                    Dim p = Parameters.Find(Function(x) m.Groups(1).Value <> "" AndAlso String.Equals(x.ParameterName.TrimStart("?"c, "@"c), m.Groups(1).Value, StringComparison.OrdinalIgnoreCase))
+                    If p Is Nothing Then p = Parameters(n) : n += 1
                     c.Parameters.AddWithValue("@p" & c.Parameters.Count, If(p.Value, DBNull.Value))
                     Return "@p" & (c.Parameters.Count - 1)
                 End Function)
             Return c
         End Function
 
-        Public Overrides Function ExecuteNonQuery() As Integer
+        Public Function ExecuteNonQuery() As Integer
             Using c = ToFirebird()
                 Return c.ExecuteNonQuery()
             End Using
         End Function
 
-        Public Overrides Function ExecuteScalar() As Object
+        Public Function ExecuteScalar() As Object
             Using c = ToFirebird()
                 Return c.ExecuteScalar()
             End Using
         End Function
 
-        Public Shadows Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(ToFirebird().ExecuteReader(), CommandText)
+        Public Function ExecuteReader() As OleDbDataReader
+            Return New OleDbDataReader(ToFirebird().ExecuteReader())
         End Function
 
-        Protected Overrides Function ExecuteDbDataReader(behavior As CommandBehavior) As DbDataReader
-            Return New OleDbDataReader(ToFirebird().ExecuteReader(behavior), CommandText)
-        End Function
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class OleDbParameter
-        Inherits DbParameter
-
-        Public Sub New()
-        End Sub
+        Public Property ParameterName As String
+        Public Property Value As Object
 
         Public Sub New(name As String, value As Object)
             ParameterName = name
@@ -229,291 +154,74 @@ Namespace Global.System.Data.OleDb
 
         Public Sub New(name As String, dataType As OleDbType, size As Integer)
             ParameterName = name
-            Me.Size = size
-        End Sub
-
-        Public Overrides Property DbType As DbType = DbType.Object
-        Public Overrides Property Direction As ParameterDirection = ParameterDirection.Input
-        Public Overrides Property IsNullable As Boolean
-        Public Overrides Property ParameterName As String = ""
-        Public Overrides Property Size As Integer
-        Public Overrides Property SourceColumn As String = ""
-        Public Overrides Property SourceColumnNullMapping As Boolean
-        Public Overrides Property SourceVersion As DataRowVersion = DataRowVersion.Current
-        Public Overrides Property Value As Object
-
-        Public Overrides Sub ResetDbType()
         End Sub
     End Class
 
     Public Class OleDbParameterCollection
-        Inherits DbParameterCollection
-        Friend ReadOnly List As New List(Of OleDbParameter)
+        Inherits List(Of OleDbParameter)
 
         Public Function AddWithValue(parameterName As String, value As Object) As OleDbParameter
             Dim p As New OleDbParameter(parameterName, value)
-            List.Add(p)
+            Add(p)
             Return p
         End Function
-
-        ' The parameter named ?Name (or @Name, Name); none for an empty name.
-        Friend Function Find(name As String) As OleDbParameter
-            Return List.FirstOrDefault(Function(p) name <> "" AndAlso String.Equals(p.ParameterName.TrimStart("?"c, "@"c), name, StringComparison.OrdinalIgnoreCase))
-        End Function
-
-        Public Overrides ReadOnly Property Count As Integer
-            Get
-                Return List.Count
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property SyncRoot As Object
-            Get
-                Return List
-            End Get
-        End Property
-
-        Public Overrides Function Add(value As Object) As Integer
-            List.Add(CType(value, OleDbParameter))
-            Return List.Count - 1
-        End Function
-
-        Public Overrides Sub AddRange(values As Array)
-            For Each p In values
-                Add(p)
-            Next
-        End Sub
-
-        Public Overrides Sub Clear()
-            List.Clear()
-        End Sub
-
-        Public Overrides Function Contains(value As Object) As Boolean
-            Return List.Contains(TryCast(value, OleDbParameter))
-        End Function
-
-        Public Overrides Function Contains(value As String) As Boolean
-            Return IndexOf(value) >= 0
-        End Function
-
-        Public Overrides Sub CopyTo(array As Array, index As Integer)
-            CType(List, ICollection).CopyTo(array, index)
-        End Sub
-
-        Public Overrides Function GetEnumerator() As IEnumerator
-            Return List.GetEnumerator()
-        End Function
-
-        Protected Overrides Function GetParameter(index As Integer) As DbParameter
-            Return List(index)
-        End Function
-
-        Protected Overrides Function GetParameter(parameterName As String) As DbParameter
-            Return List(IndexOf(parameterName))
-        End Function
-
-        Public Overrides Function IndexOf(value As Object) As Integer
-            Return List.IndexOf(TryCast(value, OleDbParameter))
-        End Function
-
-        Public Overrides Function IndexOf(parameterName As String) As Integer
-            Return List.FindIndex(Function(p) p.ParameterName = parameterName)
-        End Function
-
-        Public Overrides Sub Insert(index As Integer, value As Object)
-            List.Insert(index, CType(value, OleDbParameter))
-        End Sub
-
-        Public Overrides Sub Remove(value As Object)
-            List.Remove(TryCast(value, OleDbParameter))
-        End Sub
-
-        Public Overrides Sub RemoveAt(index As Integer)
-            List.RemoveAt(index)
-        End Sub
-
-        Public Overrides Sub RemoveAt(parameterName As String)
-            List.RemoveAt(IndexOf(parameterName))
-        End Sub
-
-        Protected Overrides Sub SetParameter(index As Integer, value As DbParameter)
-            List(index) = CType(value, OleDbParameter)
-        End Sub
-
-        Protected Overrides Sub SetParameter(parameterName As String, value As DbParameter)
-            List(IndexOf(parameterName)) = CType(value, OleDbParameter)
-        End Sub
-    End Class
-
-    Public Class OleDbDataAdapter
-        Inherits DbDataAdapter
-
-        Public Shadows Property SelectCommand As OleDbCommand
-            Get
-                Return CType(MyBase.SelectCommand, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.SelectCommand = value
-            End Set
-        End Property
     End Class
 
     Public Class OleDbDataReader
-        Inherits DbDataReader
-        Private ReadOnly r As FbDataReader, sql As String
+        Implements IDisposable
+        Private ReadOnly r As FbDataReader
 
-        Friend Sub New(reader As FbDataReader, commandText As String)
+        Friend Sub New(reader As FbDataReader)
             r = reader
-            sql = commandText
         End Sub
 
-        ' A column keeps the spelling the command text gives it (the grids look columns up by that name), else the server's.
-        Public Overrides Function GetName(ordinal As Integer) As String
-            Dim n = r.GetName(ordinal), m = Regex.Match(sql, "(?<![\w$])" & Regex.Escape(n) & "(?![\w$])", RegexOptions.IgnoreCase)
-            Return If(m.Success, m.Value, n)
-        End Function
-
-        Default Public Overrides ReadOnly Property Item(ordinal As Integer) As Object
-            Get
-                Return r(ordinal)
-            End Get
-        End Property
-
-        Default Public Overrides ReadOnly Property Item(name As String) As Object
+        Default Public ReadOnly Property Item(name As String) As Object
             Get
                 Return r(name)
             End Get
         End Property
 
-        Public Overrides ReadOnly Property Depth As Integer
-            Get
-                Return r.Depth
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property FieldCount As Integer
-            Get
-                Return r.FieldCount
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property HasRows As Boolean
-            Get
-                Return r.HasRows
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property IsClosed As Boolean
-            Get
-                Return r.IsClosed
-            End Get
-        End Property
-
-        Public Overrides ReadOnly Property RecordsAffected As Integer
-            Get
-                Return r.RecordsAffected
-            End Get
-        End Property
-
-        Public Overrides Function Read() As Boolean
+        Public Function Read() As Boolean
             Return r.Read()
         End Function
 
-        Public Overrides Function NextResult() As Boolean
-            Return r.NextResult()
-        End Function
-
-        Public Overrides Sub Close()
+        Public Sub Close()
             r.Close()
         End Sub
 
-        Public Overrides Function GetSchemaTable() As DataTable
-            Return r.GetSchemaTable()
+        Public Sub Dispose() Implements IDisposable.Dispose
+            r.Close()
+        End Sub
+    End Class
+
+    Public Class OleDbDataAdapter
+        Inherits DbDataAdapter
+        Public Shadows Property SelectCommand As OleDbCommand
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(selectCommandText As String, selectConnection As OleDbConnection)
+            SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
+        End Sub
+
+        Protected Overrides Function Fill(dataSet As DataSet, startRecord As Integer, maxRecords As Integer, srcTable As String, command As IDbCommand, behavior As CommandBehavior) As Integer
+            Fill = MyBase.Fill(dataSet, startRecord, maxRecords, srcTable, SelectCommand.ToFirebird(), behavior)
+            Spell(dataSet.Tables(If(TableMappings.Contains(srcTable), TableMappings(srcTable).DataSetTable, srcTable)))
         End Function
 
-        Public Overrides Function GetEnumerator() As IEnumerator
-            Return r.GetEnumerator()
+        Protected Overrides Function Fill(dataTables As DataTable(), startRecord As Integer, maxRecords As Integer, command As IDbCommand, behavior As CommandBehavior) As Integer
+            Fill = MyBase.Fill(dataTables, startRecord, maxRecords, SelectCommand.ToFirebird(), behavior)
+            Spell(dataTables(0))
         End Function
 
-        Public Overrides Function GetOrdinal(name As String) As Integer
-            Return r.GetOrdinal(name)
-        End Function
-
-        Public Overrides Function GetFieldType(ordinal As Integer) As Type
-            Return r.GetFieldType(ordinal)
-        End Function
-
-        Public Overrides Function GetDataTypeName(ordinal As Integer) As String
-            Return r.GetDataTypeName(ordinal)
-        End Function
-
-        Public Overrides Function GetValue(ordinal As Integer) As Object
-            Return r.GetValue(ordinal)
-        End Function
-
-        Public Overrides Function GetValues(values As Object()) As Integer
-            Return r.GetValues(values)
-        End Function
-
-        Public Overrides Function IsDBNull(ordinal As Integer) As Boolean
-            Return r.IsDBNull(ordinal)
-        End Function
-
-        Public Overrides Function GetBoolean(ordinal As Integer) As Boolean
-            Return r.GetBoolean(ordinal)
-        End Function
-
-        Public Overrides Function GetByte(ordinal As Integer) As Byte
-            Return r.GetByte(ordinal)
-        End Function
-
-        Public Overrides Function GetBytes(ordinal As Integer, dataOffset As Long, buffer As Byte(), bufferOffset As Integer, length As Integer) As Long
-            Return r.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length)
-        End Function
-
-        Public Overrides Function GetChar(ordinal As Integer) As Char
-            Return r.GetChar(ordinal)
-        End Function
-
-        Public Overrides Function GetChars(ordinal As Integer, dataOffset As Long, buffer As Char(), bufferOffset As Integer, length As Integer) As Long
-            Return r.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
-        End Function
-
-        Public Overrides Function GetDateTime(ordinal As Integer) As Date
-            Return r.GetDateTime(ordinal)
-        End Function
-
-        Public Overrides Function GetDecimal(ordinal As Integer) As Decimal
-            Return r.GetDecimal(ordinal)
-        End Function
-
-        Public Overrides Function GetDouble(ordinal As Integer) As Double
-            Return r.GetDouble(ordinal)
-        End Function
-
-        Public Overrides Function GetFloat(ordinal As Integer) As Single
-            Return r.GetFloat(ordinal)
-        End Function
-
-        Public Overrides Function GetGuid(ordinal As Integer) As Guid
-            Return r.GetGuid(ordinal)
-        End Function
-
-        Public Overrides Function GetInt16(ordinal As Integer) As Short
-            Return r.GetInt16(ordinal)
-        End Function
-
-        Public Overrides Function GetInt32(ordinal As Integer) As Integer
-            Return r.GetInt32(ordinal)
-        End Function
-
-        Public Overrides Function GetInt64(ordinal As Integer) As Long
-            Return r.GetInt64(ordinal)
-        End Function
-
-        Public Overrides Function GetString(ordinal As Integer) As String
-            Return r.GetString(ordinal)
-        End Function
+        ' A column keeps the spelling the command text gives it (the grids look columns up by that name), else the server's.
+        Private Sub Spell(t As DataTable)
+            For Each c As DataColumn In t.Columns
+                Dim m = Regex.Match(SelectCommand.CommandText, "(?<![\w$])" & Regex.Escape(c.ColumnName) & "(?![\w$])", RegexOptions.IgnoreCase)
+                If m.Success Then c.ColumnName = m.Value
+            Next
+        End Sub
     End Class
 
 End Namespace

@@ -1,4 +1,4 @@
-/* Stand-in for EasyInner.dll, the turnstile terminals' SDK: state per terminal, templates in files, card reads from a text file, commands to a log. */
+/* Stand-in for EasyInner.dll, the turnstile terminals' SDK: state per terminal, templates in files, card reads and stored tickets from text files, commands to a log. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -9,7 +9,7 @@
 #define UC unsigned char
 #define TAM 844 /* template size; its first 10 bytes hold the card as ASCII digits */
 
-static struct { int u215, cmdcurto, relsegundos, espera; char cartao[11]; long lidos; } T[10000];
+static struct { int u215, cmdcurto, relsegundos, espera, giro; char cartao[11]; long lidos, bilhetes; } T[10000];
 static int tipo, padrao, porta, aberta;
 static char cfg[8192];
 
@@ -59,8 +59,11 @@ void UtilizarRelogioSegundos(int inner, int u) { T[inner].relsegundos = u; }
 CMD(AcionarRele1) CMD(AcionarRele2) CMD(ManterRele1Acionado) CMD(ManterRele2Acionado)
 CMD(DesabilitarRele1) CMD(DesabilitarRele2) CMD(AcionarBipCurto) CMD(AcionarBipLongo)
 CMD(LigarBackLite) CMD(DesligarBackLite) CMD(EnviarComandoAcessoNegado) CMD(ResetarModoOnLine)
-CMD(LiberarCatracaEntrada) CMD(LiberarCatracaSaida) CMD(LiberarCatracaEntradaInvertida)
-CMD(LiberarCatracaSaidaInvertida) CMD(LiberarCatracaDoisSentidos)
+
+/* A release makes the next ReceberDadosOnLine report the turn: origin 10 entry, 11 exit */
+#define LIBERA(f, g) UC f(int inner) { T[inner].giro = g; return cmd(inner, #f); }
+LIBERA(LiberarCatracaEntrada, 10) LIBERA(LiberarCatracaSaida, 11) LIBERA(LiberarCatracaEntradaInvertida, 10)
+LIBERA(LiberarCatracaSaidaInvertida, 11) LIBERA(LiberarCatracaDoisSentidos, 10)
 
 UC EnviarRelogio(int inner, UC d, UC m, UC a, UC h, UC mi, UC s)
 { return cmd(inner, "EnviarRelogio %02d/%02d/%02d %02d:%02d:%02d", d, m, a, h, mi, s); }
@@ -86,30 +89,41 @@ MSG(DefinirMensagemEntradaOffLine) MSG(DefinirMensagemSaidaOffLine) MSG(DefinirM
 MSG(DefinirMensagemPadraoMudancaOffLine) MSG(DefinirMensagemPadraoMudancaOnLine)
 ENVIA(EnviarConfiguracoes) ENVIA(EnviarMensagensOffLine) ENVIA(EnviarConfiguracoesMudancaAutomaticaOnLineOffLine)
 
-/* Card reads: lines "terminal card" of the cards file, each read once per terminal */
-UC ReceberDadosOnLine(int inner, UC *origem, UC *compl, char *cartao, UC *d, UC *m, UC *a, UC *h, UC *mi, UC *s)
+/* Next line "terminal ..." of a file for this terminal; each line is read once per terminal */
+static int proxima(int inner, const char *var, const char *arq, long *pos, char *linha)
 {
-	char p[512], linha[256], c[64]; FILE *f; int t; time_t agora = time(0); struct tm *tm = localtime(&agora);
-	if (!aberta) return 2;
-	caminho(p, "EASYINNER_CARDS", "cartoes.txt");
-	if (!(f = fopen(p, "r"))) return 128;
-	fseek(f, T[inner].lidos, SEEK_SET);
-	while (fgets(linha, sizeof linha, f)) {
-		T[inner].lidos = ftell(f);
-		if (sscanf(linha, "%d %63s", &t, c) == 2 && t == inner) {
-			fclose(f);
-			strcpy(cartao, c); *origem = 1; *compl = 0;
-			*d = tm->tm_mday; *m = tm->tm_mon + 1; *a = tm->tm_year % 100;
-			*h = tm->tm_hour; *mi = tm->tm_min; *s = tm->tm_sec;
-			return 0;
-		}
-	}
+	char p[512]; FILE *f; int t, achou = 0;
+	caminho(p, var, arq);
+	if (!(f = fopen(p, "r"))) return 0;
+	fseek(f, *pos, SEEK_SET);
+	while (!achou && fgets(linha, 256, f)) { *pos = ftell(f); achou = sscanf(linha, "%d", &t) == 1 && t == inner; }
 	fclose(f);
-	return 128;
+	return achou;
 }
 
-/* No tickets are stored offline by this terminal */
-UC ColetarBilhete(int inner, UC *tp, UC *d, UC *m, UC *a, UC *h, UC *mi, char *cartao) { return aberta ? 1 : 2; }
+/* Card reads: lines "terminal card [reader]" of the cards file; after a release, the turn */
+UC ReceberDadosOnLine(int inner, UC *origem, UC *compl, char *cartao, UC *d, UC *m, UC *a, UC *h, UC *mi, UC *s)
+{
+	char linha[256], c[64] = ""; int t, o = 1; time_t agora = time(0); struct tm *tm = localtime(&agora);
+	if (!aberta) return 2;
+	if (T[inner].giro) { o = T[inner].giro; T[inner].giro = 0; }
+	else if (!proxima(inner, "EASYINNER_CARDS", "cartoes.txt", &T[inner].lidos, linha) || sscanf(linha, "%d %63s %d", &t, c, &o) < 2) return 128;
+	strcpy(cartao, c); *origem = o; *compl = 0;
+	*d = tm->tm_mday; *m = tm->tm_mon + 1; *a = tm->tm_year % 100;
+	*h = tm->tm_hour; *mi = tm->tm_min; *s = tm->tm_sec;
+	return 0;
+}
+
+/* Tickets stored offline: lines "terminal type card dd/mm/yy hh:mm" of the tickets file */
+UC ColetarBilhete(int inner, UC *tp, UC *d, UC *m, UC *a, UC *h, UC *mi, char *cartao)
+{
+	char linha[256]; int t, v[6];
+	if (!aberta) return 2;
+	if (!proxima(inner, "EASYINNER_TICKETS", "bilhetes.txt", &T[inner].bilhetes, linha)
+	    || sscanf(linha, "%d %d %63s %d/%d/%d %d:%d", &t, v, cartao, v + 1, v + 2, v + 3, v + 4, v + 5) < 8) return 1;
+	*tp = v[0]; *d = v[1]; *m = v[2]; *a = v[3] % 100; *h = v[4]; *mi = v[5];
+	return 0;
+}
 
 /* Templates: file <dir>/inner<N>.bio, one 844-byte template after another */
 static FILE *abre(int inner, const char *modo)

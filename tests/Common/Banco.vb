@@ -8,11 +8,17 @@ Public Module Banco
 
     ' Makes the fresh databases and points WelbeRa.ini (in the program's StartupPath) at them.
     Public Sub Novo()
+        If Respostas IsNot Nothing Then Respostas.Stop()
         Pasta = Path.Combine(Path.GetTempPath(), "welbera-teste")
         Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Raiz, "scripts", "db.sh") & """ fresh """ & Pasta & """") With {.UseShellExecute = False})
         p.WaitForExit()
         If p.ExitCode <> 0 Then Throw New Exception("scripts/db.sh fresh failed")
         File.Copy(Path.Combine(Pasta, "WelbeRa.ini"), Path.Combine(Application.StartupPath, "WelbeRa.ini"), True)
+        Environment.SetEnvironmentVariable("WELBERA_DATA", Pasta)
+        ' What the install folder holds beside the programs: the report template, and C:\Torrazo\... under the current folder
+        Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Relatorios"))
+        File.Copy(Path.Combine(Raiz, "build", "generated", "DORSANEX_000.rpt"), Path.Combine(Application.StartupPath, "Relatorios", "DORSANEX_000.rpt"), True)
+        Process.Start("bash", "-c ""mkdir -p C/Torrazo/WELBERA/BD; [ -e C: ] || ln -s C C:""").WaitForExit()
     End Sub
 
     ' Runs SQL on the fresh main database, values bound to @p0, @p1 ...
@@ -32,15 +38,18 @@ Public Module Banco
         End Using
     End Function
 
-    ' Answers every message box that opens while the test's code runs, as a person would.
+    Private Respostas As Timer
+
+    ' Answers every message box that opens while the test's code runs, as a person would, until the next Novo or Responder.
     Public Sub Responder(ByVal resposta As DialogResult)
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = resposta : f.Close()
-                               Next
-                           End Sub
-        t.Start()
+        If Respostas IsNot Nothing Then Respostas.Stop()
+        Respostas = New Timer With {.Interval = 50}
+        AddHandler Respostas.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = resposta : f.Close()
+                                       Next
+                                   End Sub
+        Respostas.Start()
     End Sub
 
     Public Sub Espera(ByVal ms As Integer)

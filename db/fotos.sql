@@ -1,0 +1,4 @@
+-- Fotos.fdb: photos of employees/visitors (FUNCVISIT) and of visits (VISITAS), keyed by the 8-digit code.
+CREATE TABLE FUNCVISIT (CODIGO VARCHAR(20), FOTO BLOB SUB_TYPE BINARY);
+CREATE TABLE VISITAS (CODIGO VARCHAR(20), FOTO BLOB SUB_TYPE BINARY);
+COMMIT;
