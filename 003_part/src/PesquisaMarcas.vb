@@ -54,8 +54,6 @@ Public Class PesquisaMarcas
         End If
         dgvMarcas.DataSource = BD.retTabela(sql)
 
-        dgvMarcas.Columns(0).Width = 0
-        dgvMarcas.Columns(1).Width = 0
         dgvMarcas.Columns(2).Width = 400
 
         dgvMarcas.Columns(0).HeaderText = ""

@@ -83,8 +83,6 @@ Public Class PesquisaModelos
         ' The whole statement is uppercased, search text included.
         dgvModelos.DataSource = BD.retTabela(sql.ToUpper)
 
-        dgvModelos.Columns(0).Width = 0
-        dgvModelos.Columns(1).Width = 0
         dgvModelos.Columns(2).Width = 400
 
 

@@ -14,7 +14,6 @@ Public Class frm_BaixaCartao
         LimpaCampos()
     End Sub
     Private Sub frm_inicial_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dispose()
     End Sub
     Private Sub frm_inicial_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Re-enables the controls on frm_inicial before this form goes away.

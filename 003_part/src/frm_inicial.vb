@@ -12,6 +12,23 @@ Public Class frm_inicial
         btn_pesquisaaServico.PerformClick()
     End Sub
 
+    ' Mono leaves the forms disabled when a dialog disposes itself (the pickers do); .NET enables them again.
+    Private Sub frm_inicial_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Not Enabled Then BeginInvoke(New MethodInvoker(AddressOf SegueDialogo))
+    End Sub
+
+    Private Sub SegueDialogo()
+        For Each f As Form In Application.OpenForms
+            If f.Modal Then AddHandler f.Disposed, AddressOf ReativaJanelas
+        Next
+    End Sub
+
+    Private Sub ReativaJanelas(ByVal sender As Object, ByVal e As System.EventArgs)
+        For Each f As Form In Application.OpenForms
+            If f IsNot sender Then f.Enabled = True
+        Next
+    End Sub
+
     Private Sub btn_pesquisaaServico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_pesquisaaServico.Click
         cad_visitas.MdiParent = Me
         cad_visitas.Show()

@@ -136,7 +136,7 @@ Module Funcoes
     End Sub
 
     Public Function MostrarFotoFuncVis(ByVal Codigo As String) As Image
-        If Codigo = "000000" Then
+        If Codigo = "00000000" Then
             Return My.Resources._000000
         End If
         If Not ValidaBancoFotos() Then

@@ -481,7 +481,7 @@ Public Class frm_principal
     Private Sub CarregaGridInvertido()
         Dim strselect As String
 
-        strselect = "select EQUIPAMENTO,CRACHA,CODFUNCIONARIO,NOME,DATA,HORA,ENTRADASAIDA,DESCRICAO from AUX_MONITORAMENTO order by autonume desc;"
+        strselect = "select EQUIPAMENTO,CRACHA,CODFUNCIONARIO,NOME,DATA,HORA,ENTRADASAIDA,DESCRICAO from AUX_MONITORAMENTO order by autonume desc"
         GridInverso.DataSource = BD.retTabela(strselect)
 
         ' Definir o tamanho em pixel das colunas
@@ -537,16 +537,16 @@ Public Class frm_principal
 
             Call CarregaFuncionario(GridInverso.Rows(contador).Cells.Item(1).Value, _
                                     GridInverso.Rows(contador).Cells.Item(0).Value, _
-                                    GridInverso.Rows(contador).Cells.Item(3).Value)
+                                    GridInverso.Rows(contador).Cells.Item(3).Value & "")
 
 
             'CARREGA FOTOS 
-            Call CarregaFoto(GridInverso.Rows(contador).Cells.Item("CODFUNCIONARIO").Value, _
+            Call CarregaFoto(GridInverso.Rows(contador).Cells.Item("CODFUNCIONARIO").Value & "", _
                              GridInverso.Rows(contador).Cells.Item(0).Value)
 
 
             'CARREGA MOTIVO 
-            Motivo = GridInverso.Rows(contador).Cells.Item(7).Value
+            Motivo = GridInverso.Rows(contador).Cells.Item(7).Value & ""
 
             ' Motivo was set just above from the same row, which Pinta relies on.
             Call Pinta(Equipamento:=GridInverso.Rows(contador).Cells.Item(0).Value)

@@ -55,11 +55,11 @@ Module Funcoes
             DBReceita.Close()
         End If
         Try
-            DBReceita.ConnectionString = "Provider=SQLOLEDB;Server=" & CaminhoBanco(0) & ";Database=Receita;Uid=sa;Pwd=YOUR_PASSWORD;"
+            DBReceita.ConnectionString = "Provider=SQLOLEDB;Server=" & caminho & ";Database=Receita;Uid=sa;Pwd=YOUR_PASSWORD;"
             DBReceita.Open()
         Catch ex As Exception
 
-            DBReceita.ConnectionString = "Provider=SQLOLEDB;Server=" & CaminhoBanco(0) & ";Uid=sa;Pwd=YOUR_PASSWORD;"
+            DBReceita.ConnectionString = "Provider=SQLOLEDB;Server=" & caminho & ";Uid=sa;Pwd=YOUR_PASSWORD;"
             DBReceita.Open()
             cmd = New OleDbCommand("CREATE DATABASE Receita", DBReceita)
             cmd.ExecuteNonQuery()

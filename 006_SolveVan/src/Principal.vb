@@ -91,7 +91,7 @@ Public Class Principal
 
         Try
             ' Both pickers are cut to the date, so the time of day does not affect this check.
-            If CDate(Format(dtpIni.Value, "dd/MM/yyyy")) > CDate(Format(dtpFim.Value, "dd/MM/yyyy")) Then
+            If dtpIni.Value.Date > dtpFim.Value.Date Then
                 MsgBox("A Data Inicial não pode ser maior que a Data Final.", MsgBoxStyle.Information, "Atenção")
                 dtpIni.Focus()
                 Exit Sub
@@ -110,7 +110,7 @@ Public Class Principal
 
             dgvLista.DataSource = dt
 
-            dgvLista.Columns.Item("nome").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            dgvLista.Columns.Item("Nome").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             dgvLista.Columns.Item(0).HeaderText = "Código (ID)"
             dgvLista.Columns.Item(1).HeaderText = "Crachá Nº"
             dgvLista.Columns.Item(2).HeaderText = "Nome"
@@ -161,20 +161,20 @@ Public Class Principal
         SetorVisitado = String.Empty
 
         dt = BD.RetornaTabela("Select Codigo, RG, TipoDoc, CPF from Cad_Visitantes where Cracha = '" & EscapaSQL(Cracha) & "'")
-        ' Rows(0) assumes a visitor holds this badge. With no row this throws, and the exit is not
-        ' recorded.
+        If dt.Rows.Count = 0 Then dt.Rows.Add(dt.NewRow())
+        ' With no visitor on this badge the blank row leaves the visitor's fields empty.
         Codigo = dt.Rows(0).Item("Codigo").ToString
 
         ' Codes 0 to 4 are mapped. Any other value leaves Doc empty.
-        If dt.Rows(0).Item("TipoDoc").ToString = 0 Then
+        If dt.Rows(0).Item("TipoDoc").ToString = "0" Then
             Doc = "RG"
-        ElseIf dt.Rows(0).Item("TipoDoc").ToString = 1 Then
+        ElseIf dt.Rows(0).Item("TipoDoc").ToString = "1" Then
             Doc = "PIS"
-        ElseIf dt.Rows(0).Item("TipoDoc").ToString = 2 Then
+        ElseIf dt.Rows(0).Item("TipoDoc").ToString = "2" Then
             Doc = "CNH"
-        ElseIf dt.Rows(0).Item("TipoDoc").ToString = 3 Then
+        ElseIf dt.Rows(0).Item("TipoDoc").ToString = "3" Then
             Doc = "CTPS"
-        ElseIf dt.Rows(0).Item("TipoDoc").ToString = 4 Then
+        ElseIf dt.Rows(0).Item("TipoDoc").ToString = "4" Then
             Doc = "OUTRO"
         End If
         Rg = dt.Rows(0).Item("Rg").ToString
@@ -183,6 +183,7 @@ Public Class Principal
         ' This takes the visitor's latest visit (the highest CODIGO_VIS), with Codigo padded to 8
         ' digits.
         dt = BD.RetornaTabela("Select * from CAD_VISITAS where CODIGO_VIS = (select max(CODIGO_VIS) from CAD_VISITAS where CODIGO = '" & Format(Val(Codigo), "00000000") & "')")
+        If dt.Rows.Count = 0 Then dt.Rows.Add(dt.NewRow())
         ' The first seven characters are dropped. Visitado keeps only the first eight.
         Aservico = Mid(dt.Rows(0).Item("AServico").ToString, 8, dt.Rows(0).Item("AServico").ToString.Length)
         Visitado = Mid(dt.Rows(0).Item("Visitado").ToString, 1, 8)
@@ -190,10 +191,12 @@ Public Class Principal
 
         ' The employee code is turned into a name and sector, and Visitado is reused for the name.
         dt = BD.RetornaTabela("Select Setor, Nome from Cad_Funcionarios where Codigo = '" & EscapaSQL(Visitado) & "'")
+        If dt.Rows.Count = 0 Then dt.Rows.Add(dt.NewRow())
         SetorVisitado = dt.Rows(0).Item("Setor").ToString
         Visitado = dt.Rows(0).Item("Nome").ToString
 
         dt = BD.RetornaTabela("Select Descricao from Cad_Setor1 where Codigo = '" & EscapaSQL(SetorVisitado) & "'")
+        If dt.Rows.Count = 0 Then dt.Rows.Add(dt.NewRow())
         SetorVisitado = dt.Rows(0).Item("Descricao").ToString
 
         MsgBox("RG - " & Rg & Chr(13) & _

@@ -152,6 +152,12 @@ Namespace ComponentFactory.Krypton.Toolkit
             If minimo IsNot Nothing Then minimo.SetValue(e.Column, 0)
             MyBase.OnColumnAdded(e)
         End Sub
+
+        ' Mono raises SelectionChanged while it rebinds, with rows but no current row yet; the handlers read CurrentRow.
+        Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
+            If CurrentRow Is Nothing AndAlso RowCount > 0 Then Exit Sub
+            MyBase.OnSelectionChanged(e)
+        End Sub
     End Class
 
     Public Class KryptonPanel

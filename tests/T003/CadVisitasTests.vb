@@ -4,17 +4,17 @@ Public Class CadVisitasTests
 
     ' A fresh database with the visited company 0001, a service company, a host, a free badge, a car make and model, the visitor Ana and the simulated turnstile.
     Friend Shared Function Abre() As frm_inicial
-        AddHandler AppDomain.CurrentDomain.FirstChanceException, Sub(o, ev) IO.File.AppendAllText("/tmp/w3/fce.txt", ev.Exception.ToString() & vbLf & "-----" & vbLf)
         Banco.Novo()
         Sql("insert into CAD_EMPRESAS (CODEMPRESA, RAZAO) values ('0001', 'Condominio')")
         Sql("insert into CAD_EMPRESAS_VISITANTES (CODEMPRESA, RAZAO) values ('0003', 'Servicos')")
         Sql("insert into CAD_SETOR1 (CODIGO, DESCRICAO) values ('000001', 'Portaria')")
-        Sql("insert into CAD_FUNCIONARIOS (CODIGO, NOME, SETOR, RECEBEVISITAS) values ('00000001', 'Bia', '000001', 'S')")
+        Sql("insert into CAD_FUNCIONARIOS (CODIGO, NOME, SETOR, RECEBEVISITAS) values ('00000002', 'Bia', '000001', 'S')")
         Sql("insert into CAD_CRACHAS (CODIGOCRACHA, USADO) values ('0000000000000007', 'N')")
         Sql("insert into MARCAS (MARCA, TIPO) values ('Fiat', 1)")
         Sql("insert into MODELOS (MODELO, ID_MARCA) values ('Uno', '1')")
-        Sql("insert into CAD_VISITANTES (CODIGO, NOME, RG, CODEMPRESA, TELEFONE, TELEFONE2) values ('00000001', 'Ana', '123', '0001', '', '')")
+        Sql("insert into CAD_VISITANTES (CODIGO, NOME, RG, TIPODOC, CODEMPRESA, TELEFONE, TELEFONE2) values ('00000001', 'Ana', '123', '0', '0001', '', '')")
         Sql("update CAD_CONFIG_CATRACA set NAOUSACATRACA = 'S'")
+        Sql("update PARAMETROS set FUNCIONARIO = '2'")
         Dim p = Janela(Of frm_inicial)()
         p.Show()
         Return p
@@ -61,13 +61,12 @@ Public Class CadVisitasTests
         v.txtAssunto.Text = "Entrega"
         Ao("frm_captura", Sub(f) CType(f, frm_captura).btnSalvar.PerformClick())
         v.btn_AtulizarFoto.PerformClick()
-        IO.File.WriteAllText("/tmp/w3/dbg.txt", String.Join("|", {v.txtnome.Text, v.txtcracha.Text, v.txtempresa.Text, v.txtempresaservico.Text, v.txtvisitado.Text, v.cmbMarca.Text, v.cmbModelo.Text, v.btn_gravar.Enabled, v.Visible, CStr(v.PictureVisita.Image IsNot Nothing)}))
         v.btn_gravar.PerformClick()
         Dim r = Sql("select * from CAD_VISITAS").Rows(0)
-        Assert.Equal({"00000001", "00000001", "0001 - Condominio", "0003 - Servicos", "0000000000000007", "00000001 - Bia", "Carro", "Fiat", "Uno", "ABC-1234"},
+        Assert.Equal({"00000001", "00000001", "0001 - Condominio", "0003 - Servicos", "0000000000000007", "00000002 - Bia", "Carro", "Fiat", "Uno", "ABC-1234"},
                      {r("CODIGO_VIS"), r("CODIGO"), r("EMPRESA"), r("ASERVICO"), r("CRACHA"), r("VISITADO"), r("TIPOVEICULO"), r("MARCAVEICULO"), r("MODELOVEICULO"), r("PLACAVEICULO")})
         Assert.Equal("S", Sql("select USADO from CAD_CRACHAS").Rows(0)(0))
-        Assert.Equal({"0000000000000007", "00000001 - Bia"}, Sql("select CRACHA, VISITADO from CAD_VISITANTES").Rows(0).ItemArray)
+        Assert.Equal({"0000000000000007", "00000002 - Bia"}, Sql("select CRACHA, VISITADO from CAD_VISITANTES").Rows(0).ItemArray)
         Assert.Equal("Entrada", Sql("select ENTRADASAIDA from EQUIPAMENTO").Rows(0)(0))
         Assert.Equal(1, Sql("select * from LOG where TELA = 'Cad. Visitas'").Rows.Count)
         Assert.Equal(640, funcoes.MostrarFotoVisitas("00000001").Width)
