@@ -622,7 +622,7 @@ Partial Public Class Cad_Funcionarios
         txthora.EndUpdate()
     End Sub
 
-    Private Sub Cad_empresas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cad_empresas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles empresas.Click
         My.Forms.Cad_empresas.ShowDialog()
 
 
@@ -651,7 +651,7 @@ Partial Public Class Cad_Funcionarios
         Cad_Horairos.ShowDialog()
 
     End Sub
-    Private Sub txtempresa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtempresa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtempresa.Click
         CarregaEmpresa()
     End Sub
     Private Sub txtsetor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -596,7 +596,10 @@ Partial Public Class Cad_Funcionarios
 
     Private Sub crachas_Click(sender As Object, e As EventArgs) Handles btnPesquisaCrachas.Click
 
+        ' The lookup leaves the picked card in funcoes.retDado.
+        funcoes.retDado = Nothing
         PesquisaCracha.ShowDialog()
+        If funcoes.retDado IsNot Nothing Then cmbCartao.Text = funcoes.retDado("CODIGOCRACHA").ToString
     End Sub
 
     Private Sub btncad_cartao_Click_1(sender As Object, e As EventArgs) Handles btnCadCartao.Click
@@ -837,9 +840,9 @@ Partial Public Class Cad_Funcionarios
 
     Private Sub btnSalvar_Click(sender As Object, e As EventArgs) Handles btnSalvar.Click
         If Funcao = "Novo" Then
-            ' A blank code takes the next free one after Parametros.Funcionario.
-            If txtCodigo.Text = "" Then
-                AumentaCodigo()
+            ' A blank or proposed code (the photo buttons propose one) takes the next free one after Parametros.Funcionario.
+            AumentaCodigo()
+            If Val(txtCodigo.Text) = Val(AumentaCodigoParametros) Then
                 AlmentaCodigoCadastrado()
                 Do While confirma = 1
                     AumentaCodigoParametros = AumentaCodigoParametros + 1

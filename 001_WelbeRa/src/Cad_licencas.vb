@@ -535,7 +535,7 @@ Public Class Cad_licencas
         V_ObsHist4 = V_ObsHist4 & " UPDATE PARAMETROS"
         V_ObsHist4 = V_ObsHist4 & " SET DATAINICIALDEMONSTRACAO = '" & Format(DateAdd("d", 29, CDate(Today.ToShortDateString)), "dd/MM/yyyy") & "'"
         ExecutarComando(V_ObsHist4)
-        Me.Dispose()
+        Me.Close()
 
         msgdemonstracao.ShowDialog()
         msgdemonstracao.Focus()

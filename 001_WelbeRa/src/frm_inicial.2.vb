@@ -802,7 +802,7 @@ Partial Public Class frm_inicial
             ' Both sides are strings, so the first four characters are compared as text, not as
             ' numbers. "1.10" sorts before "1.9.", and a version with a two-digit major part is
             ' cut to "10.1". Verifica is read after Versao() has run.
-            If Strings.Left(Verifica, 4) <= Strings.Left(My.Application.Info.Version.ToString, 4) Then
+            If Verifica = "" OrElse New Version(Verifica) <= My.Application.Info.Version Then
                 vsql = ""
                 ' The stored VERSAO is written only on Firebird and only when this build is not
                 ' older than the database value.

@@ -150,6 +150,8 @@ Module Funcoes
         Encrypt = StrResult
     End Function
 
+    Private SemServidor As Boolean
+
     Public Function CriaArqEsperar()
         Try
             If Dir(Application.StartupPath + "\Esperar.txt", FileAttribute.Normal) = "" Then
@@ -157,10 +159,14 @@ Module Funcoes
             End If
             FileClose(25)
 
-            ' This blocks until another process deletes Esperar.txt, then waits 2.5 s more.
+            ' Waits, window alive, until 004 deletes Esperar.txt; with 004 not on-line nobody does within 5 s.
+            Dim Fim As Date = Now.AddSeconds(5)
             Do
-            Loop While Dir(Application.StartupPath + "\Esperar.txt", FileAttribute.Normal) <> ""
-            System.Threading.Thread.Sleep(2500)
+                Application.DoEvents()
+                System.Threading.Thread.Sleep(50)
+            Loop While Dir(Application.StartupPath + "\Esperar.txt", FileAttribute.Normal) <> "" And Now < Fim
+            SemServidor = Dir(Application.StartupPath + "\Esperar.txt", FileAttribute.Normal) <> ""
+            If SemServidor Then Kill(Application.StartupPath + "\Esperar.txt") Else System.Threading.Thread.Sleep(2500)
             Return True
         Catch ex As Exception
             Return False
@@ -168,6 +174,7 @@ Module Funcoes
     End Function
 
     Public Sub FecharArqTerminou()
+        If SemServidor Then Exit Sub
         Try
             ' Creating Terminou.txt tells the other process that the work is done. Any error is
             ' ignored.

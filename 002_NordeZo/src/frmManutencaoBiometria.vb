@@ -16,10 +16,11 @@ Public Class frmManutencaoBiometria
 
         Dim parametro As String
         parametro = Command()
-        If parametro <> "dpatec_liberado" Then
+        If parametro <> "torrazo_liberado" Then
             If SenhasCadastradas() Then
                 Me.Visible = False
                 frm_login.ShowDialog()
+                Me.Enabled = True 'Mono leaves a form disabled after a dialog shown in its Load
                 VerificaPermissao()
             End If
         End If
@@ -108,7 +109,7 @@ Public Class frmManutencaoBiometria
                             qtdefunc = qtdefunc + 1
                             If Global_Cod_Referencia_Bio = "Cracha" Then
                                 If row.Cells(3).Value.ToString <> Nothing Then
-                                    Cartao = row.Cells(3).Value.ToString().Substring(6, 10)
+                                    Cartao = Mid(row.Cells(3).Value.ToString(), 7, 10)
                                 Else
                                     pgbProgresso.Increment(1)
                                     Continue For
@@ -123,6 +124,7 @@ Public Class frmManutencaoBiometria
                             End If
                             Ret = Biblioteca_Brimeno.SolicitarUsuarioCadastradoBio(Mid(cmbEquipamentos.Text, 1, 4), Cartao)
                             If Ret = 0 Then
+                                Dim Fim As Date = Now.AddSeconds(5)
                                 Do
                                     Ret = Biblioteca_Brimeno.ReceberUsuarioCadastradoBio(Mid(cmbEquipamentos.Text, 1, 4), 0, DIGITAL)
                                     If Ret = 0 Then
@@ -134,7 +136,7 @@ Public Class frmManutencaoBiometria
                                             Call EscreveLog(Mid(cmbEquipamentos.Text, 1, 4), Cartao, False, "Erro ao receber biometria.")
                                         End If
                                     End If
-                                Loop While (Ret = 128)
+                                Loop While (Ret = 128 And Now < Fim)
                             Else
                                 Call EscreveLog(Mid(cmbEquipamentos.Text, 1, 4), Cartao, False, "Não tem biometria")
                             End If
@@ -222,7 +224,7 @@ Public Class frmManutencaoBiometria
                             qtdefunc = qtdefunc + 1
                             If Global_Cod_Referencia_Bio = "Cracha" Then
                                 If row.Cells(3).Value.ToString <> Nothing Then
-                                    Cartao = row.Cells(3).Value.ToString().Substring(6, 10)
+                                    Cartao = Mid(row.Cells(3).Value.ToString(), 7, 10)
                                 Else
                                     pgbProgresso.Increment(1)
                                     Continue For
@@ -245,6 +247,7 @@ Public Class frmManutencaoBiometria
                             Ret = Biblioteca_Brimeno.EnviarUsuarioBio(Mid(cmbEquipamentos.Text, 1, 4), DIGITAL)
                             System.Threading.Thread.Sleep(20)
                             If Ret = 0 Then
+                                Dim Fim As Date = Now.AddSeconds(5)
                                 Do
                                     Ret = Biblioteca_Brimeno.UsuarioFoiEnviado(Mid(cmbEquipamentos.Text, 1, 4), 0)
                                     If Ret = 0 Then
@@ -257,7 +260,7 @@ Public Class frmManutencaoBiometria
                                             Exit Do
                                         End If
                                     End If
-                                Loop While (Ret = 128)
+                                Loop While (Ret = 128 And Now < Fim)
                             End If
                             Application.DoEvents()
                         End If
@@ -320,7 +323,7 @@ Public Class frmManutencaoBiometria
                             qtdefunc = qtdefunc + 1
                             If Global_Cod_Referencia_Bio = "Cracha" Then
                                 If row.Cells(3).Value.ToString <> Nothing Then
-                                    Cartao = row.Cells(3).Value.ToString().Substring(6, 10)
+                                    Cartao = Mid(row.Cells(3).Value.ToString(), 7, 10)
                                 Else
                                     pgbProgresso.Increment(1)
                                     Continue For
@@ -335,17 +338,17 @@ Public Class frmManutencaoBiometria
                             End If
                             Ret = Biblioteca_Brimeno.SolicitarExclusaoUsuario(Mid(cmbEquipamentos.Text, 1, 4), Cartao)
                             If Ret = 0 Then
+                                Dim Fim As Date = Now.AddSeconds(5)
                                 Do
                                     Ret = Biblioteca_Brimeno.UsuarioFoiExcluido(Mid(cmbEquipamentos.Text, 1, 4), 0)
                                     If Ret = 0 Then
                                         qtdebio = qtdebio + 1
                                         Exit Do
                                     End If
-                                Loop While (Ret = 128)
+                                Loop While (Ret = 128 And Now < Fim)
                                 If Ret <> 0 Then
                                     If (Ret = 132) Then
-                                        FinalizaConexao()
-                                        Exit Sub
+                                        Call EscreveLog(Mid(cmbEquipamentos.Text, 1, 4), Cartao, False, "Não tem biometria")
                                     End If
                                 End If
                             End If
@@ -406,7 +409,7 @@ Public Class frmManutencaoBiometria
                     qtdefunc = qtdefunc + 1
                     If Global_Cod_Referencia_Bio = "Cracha" Then
                         If row.Cells(3).Value.ToString <> Nothing Then
-                            Cartao = row.Cells(3).Value.ToString().Substring(6, 10)
+                            Cartao = Mid(row.Cells(3).Value.ToString(), 7, 10)
                         Else
                             pgbProgresso.Increment(1)
                             Continue For
@@ -781,7 +784,7 @@ Public Class frmManutencaoBiometria
                             qtdefunc = qtdefunc + 1
                             If Global_Cod_Referencia_Bio = "Cracha" Then
                                 If row(1).ToString <> Nothing Then
-                                    Cartao = row(1).ToString().Substring(6, 10)
+                                    Cartao = Mid(row(1).ToString(), 7, 10)
                                 Else
                                     pgbProgresso.Increment(1)
                                     Continue For
@@ -796,6 +799,7 @@ Public Class frmManutencaoBiometria
                             End If
                             Ret = Biblioteca_Brimeno.SolicitarUsuarioCadastradoBio(Mid(cmbEquipamentos.Text, 1, 4), Cartao)
                             If Ret = 0 Then
+                                Dim Fim As Date = Now.AddSeconds(5)
                                 Do
                                     Ret = Biblioteca_Brimeno.ReceberUsuarioCadastradoBio(Mid(cmbEquipamentos.Text, 1, 4), 0, DIGITAL)
                                     If Ret = 0 Then
@@ -807,7 +811,7 @@ Public Class frmManutencaoBiometria
                                             Call EscreveLog(Mid(cmbEquipamentos.Text, 1, 4), Cartao, False, "Erro ao receber biometria.")
                                         End If
                                     End If
-                                Loop While (Ret = 128)
+                                Loop While (Ret = 128 And Now < Fim)
                             Else
                                 Call EscreveLog(Mid(cmbEquipamentos.Text, 1, 4), Cartao, False, "Não tem biometria")
                             End If

@@ -61,6 +61,8 @@ Public Class PesquisaCracha
                 formAberto = "visitas"
             ElseIf f Is My.Forms.m_frm_BaixaCartao Then
                 formAberto = "baixa"
+            ElseIf f.Name = "Cad_Funcionarios" OrElse f.Name = "Cad_Visitantes" Then
+                formAberto = "visitas"
             End If
         Next
 

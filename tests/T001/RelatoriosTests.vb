@@ -53,6 +53,8 @@ Public Class RelatoriosTests
             For Each c In {Module1.oDB, Module1.Conexao, Module1.Conexao2, Module1.Conexao3, Module1.Conexao4, Module1.Conexao5, Module1.Conexao6, Module1.dbConn}
                 If c IsNot Nothing Then c.Close()
             Next
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
             FbConnection.ClearAllPools()
         End Try
         ' After the report the program's connection is back on the main database.

@@ -58,7 +58,7 @@ Public Class PrincipalTests
         Dim f = Abre()
         Dim foto As New Bitmap(40, 30)
         Graphics.FromImage(foto).Clear(Color.Blue)
-        SalvarFotoFuncVis("00000001", foto)
+        SalvarFotoFuncVis("00000001", foto) ' as 001/003 save it
         Giro("0001", "00000001", "ANA", "Girou a catraca!", Today.AddDays(-1))
         Giro("0002", "00000001", "ANA", "Registro - OK!")
         Giro("0001", "00000002", "BRUNO", "Girou a catraca!")
@@ -77,6 +77,9 @@ Public Class PrincipalTests
         Assert.True(px.B > 200 And px.R < 60, px.ToString())
         Assert.Equal({"", Color.Red.ToArgb()}, {f.txtnome2.Text, f.Panel2.BackColor.ToArgb()})
         Assert.Equal("", f.txtMarcacoes.Text)
+        Giro("0002", "00000001", "ANA", "Registro - OK!")
+        Atualiza(f)
+        Assert.Equal({"ANA", Color.Green.ToArgb(), 5}, {f.txtnome2.Text, f.Panel2.BackColor.ToArgb(), f.GridMonitora.RowCount})
     End Sub
 
     <Fact>
