@@ -228,34 +228,34 @@ Partial Public Class Cad_Visitantes
         btnIniciar.Enabled = True
         btnCapturar.Enabled = False
         Dim sql As String = ""
-        If Equipamento1.Enabled = True Then
+        If Equipamento1.Enabled = True And Equipamento1.Text <> "" Then
             Equipamento1.Checked = True
         End If
-        If Equipamento2.Enabled = True Then
+        If Equipamento2.Enabled = True And Equipamento2.Text <> "" Then
             Equipamento2.Checked = True
         End If
-        If Equipamento3.Enabled = True Then
+        If Equipamento3.Enabled = True And Equipamento3.Text <> "" Then
             Equipamento3.Checked = True
         End If
-        If Equipamento4.Enabled = True Then
+        If Equipamento4.Enabled = True And Equipamento4.Text <> "" Then
             Equipamento4.Checked = True
         End If
-        If Equipamento5.Enabled = True Then
+        If Equipamento5.Enabled = True And Equipamento5.Text <> "" Then
             Equipamento5.Checked = True
         End If
-        If Equipamento6.Enabled = True Then
+        If Equipamento6.Enabled = True And Equipamento6.Text <> "" Then
             Equipamento6.Checked = True
         End If
-        If Equipamento7.Enabled = True Then
+        If Equipamento7.Enabled = True And Equipamento7.Text <> "" Then
             Equipamento7.Checked = True
         End If
-        If Equipamento8.Enabled = True Then
+        If Equipamento8.Enabled = True And Equipamento8.Text <> "" Then
             Equipamento8.Checked = True
         End If
-        If Equipamento9.Enabled = True Then
+        If Equipamento9.Enabled = True And Equipamento9.Text <> "" Then
             Equipamento9.Checked = True
         End If
-        If Equipamento10.Enabled = True Then
+        If Equipamento10.Enabled = True And Equipamento10.Text <> "" Then
             Equipamento10.Checked = True
         End If
         If txtNome.Text = "" Then

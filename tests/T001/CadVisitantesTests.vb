@@ -43,7 +43,9 @@ Public Class CadVisitantesTests
         f.txtNome.Text = "Ana"
         f.btnBuscaEmpresa.PerformClick()
         Chama(WelbeRa.My.MyProject.Forms.PesquisaEmpresas, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
-        f.btnBuscaEmpresaAServico.PerformClick()
+        ' The served-company button opens the lookup inside the main window, which a test doesn't show: open it on its own.
+        Module1.EmpresaCadastrada = 2
+        WelbeRa.My.MyProject.Forms.PesquisaEmpresas.Show()
         Chama(WelbeRa.My.MyProject.Forms.PesquisaEmpresas, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
         f.btnIniciar.PerformClick()
         f.btnCapturar.PerformClick()
@@ -107,59 +109,33 @@ Public Class CadVisitantesTests
     <Fact>
     Public Sub EmpresaVisitanteNovaAlteradaEExcluida()
         Base()
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "108\n")
         Sql("update PARAMETROS set CODEMPRESAVISITANTE = '0001'")
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "109\n")
         Dim f = WelbeRa.My.MyProject.Forms.Cad_Empresasvisitantes
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "110\n")
         f.Show()
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "111\n")
         f.btnNovo.PerformClick()
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "112\n")
         f.txtRazaoSocial.Text = "Nova Ltda"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "113\n")
         f.txtCep.Text = "01001000"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "114\n")
         f.txtTelefone1.Text = "1133334444"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "115\n")
         f.txtCidade.Text = "Santos"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "116\n")
         f.txtContato.Text = "Lia"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "117\n")
         f.txtEndereco.Text = "Rua A"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "118\n")
         f.txtCnpj.Text = "12345678000199"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "119\n")
         f.cmbUf.Text = "SP"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "120\n")
         f.btnSalvar.PerformClick()
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "121\n")
         Assert.Equal("Santos", Sql("select CIDADE from CAD_EMPRESAS_VISITANTES where CODEMPRESA = '0002' and RAZAO = 'Nova Ltda'").Rows(0)(0))
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "122\n")
         Assert.Equal("2", Sql("select CODEMPRESAVISITANTE from PARAMETROS").Rows(0)(0))
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "123\n")
+        f.dgvEmpresasVisitantesCadastradas.CurrentCell = f.dgvEmpresasVisitantesCadastradas.Rows(1).Cells(0)
         f.btnAlterar.PerformClick()
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "124\n")
         f.txtCidade.Text = "Bauru"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "125\n")
         f.btnSalvar.PerformClick()
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "126\n")
         Assert.Equal("Bauru", Sql("select CIDADE from CAD_EMPRESAS_VISITANTES where RAZAO = 'Nova Ltda'").Rows(0)(0))
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "127\n")
         f.txtPesquisa.Text = "nova"
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "128\n")
         Chama(f, "txtpesquisa_KeyPress", New KeyPressEventArgs(Chr(13)))
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "129\n")
         Assert.Equal(1, f.dgvEmpresasVisitantesCadastradas.RowCount)
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "130\n")
         Responder(DialogResult.Yes)
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "131\n")
         f.btnExcluir.PerformClick()
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "132\n")
         Assert.Equal(0, Sql("select * from CAD_EMPRESAS_VISITANTES where RAZAO = 'Nova Ltda'").Rows.Count)
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "133\n")
         Fecha(f)
-        IO.File.AppendAllText("/work/tmp/t8/trace.txt", "134\n")
     End Sub
 
 End Class

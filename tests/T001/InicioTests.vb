@@ -4,12 +4,14 @@ Imports WelbeRa
 ' 001's start the way the program runs it: splash -> "Entrar no Sistema" -> frm_inicial's Load (licence, login).
 Public Class InicioTests
 
-    ' Starts from the splash; each dialog that opens on the way is handed to responde (form -> done?).
-    Friend Shared Function Inicia(ByVal responde As Func(Of Form, Boolean)) As frm_inicial
+    ' Starts from the splash; each dialog that opens on the way is handed once to responde, after the timer's tick.
+    Friend Shared Function Inicia(ByVal responde As Action(Of Form)) As frm_inicial
+        Dim feitos As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Visible AndAlso f.Modal AndAlso responde(f) Then Exit For
+                                   If Not f.Visible Then feitos.Remove(f)
+                                   If f.Visible AndAlso f.Modal AndAlso feitos.Add(f) Then f.BeginInvoke(responde, f)
                                Next
                            End Sub
         t.Start()
@@ -42,12 +44,11 @@ Public Class InicioTests
     Public Sub NaBaseNovaAbreALicencaEDemonstracaoLevaAJanelaPrincipal()
         Banco.Novo()
         Dim telas As New List(Of String)
-        Dim ini = Inicia(Function(f)
+        Dim ini = Inicia(Sub(f)
                              telas.Add(f.Name)
                              If TypeOf f Is Cad_licencas Then CType(f, Cad_licencas).Button1.PerformClick()
-                             If TypeOf f Is msgdemonstracao Then f.GetType().GetMethod("msgdemonstracao_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
-                             Return True
-                         End Function)
+                             If TypeOf f Is msgdemonstracao Then CType(f, msgdemonstracao).Label1.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(CType(f, msgdemonstracao).Label1, {EventArgs.Empty})
+                         End Sub)
         Try
             Assert.Equal({"Cad_licencas", "msgdemonstracao", "msgdemonstracao"}, telas)
             Assert.True(ini.Visible)
