@@ -125,18 +125,31 @@ Namespace Global.System.Data.OleDb
 
         Public Function ExecuteNonQuery() As Integer
             Using c = ToFirebird()
-                Return c.ExecuteNonQuery()
+                Return Invariante(Function() c.ExecuteNonQuery())
             End Using
         End Function
 
         Public Function ExecuteScalar() As Object
             Using c = ToFirebird()
-                Return c.ExecuteScalar()
+                Return Invariante(Function() c.ExecuteScalar())
             End Using
         End Function
 
+        ' A command that returns no rows runs (and commits) at once, as OLE DB does, and gives an empty reader.
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(ToFirebird().ExecuteReader())
+            If Not Regex.IsMatch(CommandText, "^\s*(select|with)\b", RegexOptions.IgnoreCase) Then ExecuteNonQuery() : Return New OleDbDataReader(Nothing)
+            Return New OleDbDataReader(Invariante(Function() ToFirebird().ExecuteReader()))
+        End Function
+
+        ' Firebird turns text bound to a DATE marker into a date by the current culture; OLE DB left it to the server (MM/dd/yyyy).
+        Friend Shared Function Invariante(Of T)(f As Func(Of T)) As T
+            Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+            Try
+                Return f()
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = cultura
+            End Try
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -182,15 +195,15 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Function Read() As Boolean
-            Return r.Read()
+            Return r IsNot Nothing AndAlso r.Read()
         End Function
 
         Public Sub Close()
-            r.Close()
+            If r IsNot Nothing Then r.Close()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
-            r.Close()
+            Close()
         End Sub
     End Class
 
@@ -206,12 +219,12 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function Fill(dataSet As DataSet, startRecord As Integer, maxRecords As Integer, srcTable As String, command As IDbCommand, behavior As CommandBehavior) As Integer
-            Fill = MyBase.Fill(dataSet, startRecord, maxRecords, srcTable, SelectCommand.ToFirebird(), behavior)
+            Fill = OleDbCommand.Invariante(Function() MyBase.Fill(dataSet, startRecord, maxRecords, srcTable, SelectCommand.ToFirebird(), behavior))
             Spell(dataSet.Tables(If(TableMappings.Contains(srcTable), TableMappings(srcTable).DataSetTable, srcTable)))
         End Function
 
         Protected Overrides Function Fill(dataTables As DataTable(), startRecord As Integer, maxRecords As Integer, command As IDbCommand, behavior As CommandBehavior) As Integer
-            Fill = MyBase.Fill(dataTables, startRecord, maxRecords, SelectCommand.ToFirebird(), behavior)
+            Fill = OleDbCommand.Invariante(Function() MyBase.Fill(dataTables, startRecord, maxRecords, SelectCommand.ToFirebird(), behavior))
             Spell(dataTables(0))
         End Function
 
