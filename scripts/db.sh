@@ -21,8 +21,10 @@ if ! up; then
   start-stop-daemon --start --quiet --pidfile $run/firebird.pid --exec /usr/sbin/fbguard -- -daemon -forever -pidfile $run/firebird.pid
   for _ in $(seq 100); do up && break; sleep 0.1; done
 fi
-# mkdb SQL FDB: creates FDB through the server from the DDL and seed in SQL
+# mkdb SQL FDB: creates FDB through the server from the DDL and seed in SQL (ending the attachments of an old one first)
 mkdb() {
+  [ -e "$2" ] && echo 'delete from mon$attachments where mon$attachment_id <> current_connection; commit;' |
+    isql-fb -q -user SYSDBA -password $pw "localhost:$2" >/dev/null 2>&1
   rm -f "$2"
   { echo "CREATE DATABASE 'localhost:$2' USER 'SYSDBA' PASSWORD '$pw' DEFAULT CHARACTER SET UTF8;"; cat "$1"; printf '\nCOMMIT;\n'; } |
     isql-fb -q -b -sqldialect 3 -ch UTF8 -user SYSDBA -password $pw

@@ -202,7 +202,7 @@ Partial Public Class Cad_Visitantes
         ' Rotate180FlipX is the same as a vertical flip. It turns the bottom-up rows of the
         ' captured frame upright.
         b.RotateFlip(RotateFlipType.Rotate180FlipX)
-        imgFotoFuncionario.Image = b
+        imgFotoFuncionario.Image = New Bitmap(b)
         imgFotoFuncionario.Visible = True
 
         imgFotoFuncionario.Refresh()

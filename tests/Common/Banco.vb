@@ -5,15 +5,12 @@ Imports FirebirdSql.Data.FirebirdClient
 Public Module Banco
     Public ReadOnly Raiz As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
     Public Pasta As String
-    Private Vez As Integer
 
     ' Makes the fresh databases and points WelbeRa.ini (in the program's StartupPath) at them.
     Public Sub Novo()
         If Respostas IsNot Nothing Then Respostas.Stop()
         FbConnection.ClearAllPools()
-        ' A new folder each time: the program under test may still hold the previous databases open.
-        Vez += 1
-        Pasta = Path.Combine(Path.GetTempPath(), "welbera-teste", Process.GetCurrentProcess().Id & "-" & Vez)
+        Pasta = Path.Combine(Path.GetTempPath(), "welbera-teste")
         Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Raiz, "scripts", "db.sh") & """ fresh """ & Pasta & """") With {.UseShellExecute = False})
         p.WaitForExit()
         If p.ExitCode <> 0 Then Throw New Exception("scripts/db.sh fresh failed")

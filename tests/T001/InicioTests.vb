@@ -4,14 +4,17 @@ Imports WelbeRa
 ' 001's start the way the program runs it: splash -> "Entrar no Sistema" -> frm_inicial's Load (licence, login).
 Public Class InicioTests
 
-    ' Starts from the splash; each dialog that opens on the way is handed once to responde, after the timer's tick.
+    ' Starts from the splash; each dialog that opens on the way is handed to responde (outside the timer's tick).
     Friend Shared Function Inicia(ByVal responde As Action(Of Form)) As frm_inicial
         Dim feitos As New HashSet(Of Form)
+        Dim uma As Action(Of Form) = Sub(f)
+                                         responde(f)
+                                         feitos.Remove(f)
+                                     End Sub
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If Not f.Visible Then feitos.Remove(f)
-                                   If f.Visible AndAlso f.Modal AndAlso feitos.Add(f) Then f.BeginInvoke(responde, f)
+                                   If f.Visible AndAlso f.Modal AndAlso feitos.Add(f) Then f.BeginInvoke(uma, f)
                                Next
                            End Sub
         t.Start()
@@ -47,7 +50,7 @@ Public Class InicioTests
         Dim ini = Inicia(Sub(f)
                              telas.Add(f.Name)
                              If TypeOf f Is Cad_licencas Then CType(f, Cad_licencas).Button1.PerformClick()
-                             If TypeOf f Is msgdemonstracao Then CType(f, msgdemonstracao).Label1.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(CType(f, msgdemonstracao).Label1, {EventArgs.Empty})
+                             If TypeOf f Is msgdemonstracao Then f.GetType().GetMethod("msgdemonstracao_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
                          End Sub)
         Try
             Assert.Equal({"Cad_licencas", "msgdemonstracao", "msgdemonstracao"}, telas)
