@@ -151,6 +151,7 @@ Partial Public Class frm_Inicial
         If SolicitaLogin = 0 Or SolicitaLogin = 2 Then
             frm_login.ShowDialog()
             If AcessoLiberado = "0" Then End
+            Me.Enabled = True 'Mono leaves a form disabled after a dialog shown in its Load
         End If
         ' Automatic connection waits for TimerInicial rather than starting here.
         If ConectaAuto = "1" Then TimerInicial.Start()

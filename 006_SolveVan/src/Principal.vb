@@ -19,6 +19,7 @@ Public Class Principal
             Me.Visible = False
 
             frm_login.ShowDialog()
+            Me.Enabled = True 'Mono leaves a form disabled after a dialog shown in its Load
         End If
 
         CarregarGrid()

@@ -70,6 +70,7 @@ Public Class PrincipalTests
         Abre()
         Assert.Equal({False, False, True}, entrou.ToArray())
         Assert.False(SolveVan.My.MyProject.Forms.frm_login.Visible)
+        Assert.True(SolveVan.My.MyProject.Forms.Principal.Enabled)
     End Sub
 
     <Fact>
