@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WelbeRa
 
 Public Class CadVisitantesTests
@@ -29,10 +28,6 @@ Public Class CadVisitantesTests
         Module1.oDB.Close()
         funcoes.DBFotoFdb.Close()
         FirebirdSql.Data.FirebirdClient.FbConnection.ClearAllPools()
-    End Sub
-
-    Private Shared Sub Chama(ByVal f As Object, ByVal metodo As String, ByVal e As EventArgs)
-        f.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
     End Sub
 
     <Fact>
