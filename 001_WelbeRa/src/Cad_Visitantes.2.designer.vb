@@ -55,6 +55,9 @@ Partial Class Cad_Visitantes
         Me.TabControl1 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox
         Me.btnBuscaEmpresaAServico = New ComponentFactory.Krypton.Toolkit.KryptonButton
         Me.btnBuscaEmpresa = New ComponentFactory.Krypton.Toolkit.KryptonButton
+        Me.lblCracha = New ComponentFactory.Krypton.Toolkit.KryptonLabel
+        Me.txtCracha2 = New System.Windows.Forms.TextBox
+        Me.btnBuscaCracha = New ComponentFactory.Krypton.Toolkit.KryptonButton
         Me.KryptonGroupBox2 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox
         Me.txtData = New ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
         Me.GroupBox3 = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox
@@ -507,6 +510,9 @@ Partial Class Cad_Visitantes
         '
         Me.TabControl1.Panel.Controls.Add(Me.btnBuscaEmpresaAServico)
         Me.TabControl1.Panel.Controls.Add(Me.btnBuscaEmpresa)
+        Me.TabControl1.Panel.Controls.Add(Me.lblCracha)
+        Me.TabControl1.Panel.Controls.Add(Me.txtCracha2)
+        Me.TabControl1.Panel.Controls.Add(Me.btnBuscaCracha)
         Me.TabControl1.Panel.Controls.Add(Me.KryptonGroupBox2)
         Me.TabControl1.Panel.Controls.Add(Me.KryptonGroupBox1)
         Me.TabControl1.Panel.Controls.Add(Me.GroupBox1)
@@ -535,6 +541,32 @@ Partial Class Cad_Visitantes
         Me.btnBuscaEmpresa.TabIndex = 2
         Me.btnBuscaEmpresa.Values.Image = Global.WelbeRa.My.Resources.Resources.Procurar_14x14
         Me.btnBuscaEmpresa.Values.Text = ""
+        '
+        'lblCracha
+        '
+        Me.lblCracha.Location = New System.Drawing.Point(11, 8)
+        Me.lblCracha.Name = "lblCracha"
+        Me.lblCracha.Size = New System.Drawing.Size(48, 20)
+        Me.lblCracha.TabIndex = 96
+        Me.lblCracha.Values.Text = "Crachá"
+        '
+        'txtCracha2
+        '
+        Me.txtCracha2.BackColor = System.Drawing.Color.White
+        Me.txtCracha2.Location = New System.Drawing.Point(70, 6)
+        Me.txtCracha2.Name = "txtCracha2"
+        Me.txtCracha2.ReadOnly = True
+        Me.txtCracha2.Size = New System.Drawing.Size(214, 21)
+        Me.txtCracha2.TabIndex = 5
+        '
+        'btnBuscaCracha
+        '
+        Me.btnBuscaCracha.Location = New System.Drawing.Point(285, 2)
+        Me.btnBuscaCracha.Name = "btnBuscaCracha"
+        Me.btnBuscaCracha.Size = New System.Drawing.Size(28, 25)
+        Me.btnBuscaCracha.TabIndex = 6
+        Me.btnBuscaCracha.Values.Image = Global.WelbeRa.My.Resources.Resources.Procurar_14x14
+        Me.btnBuscaCracha.Values.Text = ""
         '
         'KryptonGroupBox2
         '

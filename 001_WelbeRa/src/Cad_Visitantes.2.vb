@@ -59,6 +59,7 @@ Partial Public Class Cad_Visitantes
             For Each dar As DataRow In dtFun.Rows
                 'carrega os dados
                 txtcracha.Text = dar.Item("Cracha").ToString
+                txtCracha2.Text = txtcracha.Text
                 txtRg.Text = dar.Item("RG").ToString
                 txtOrgao.Text = dar.Item("ORGAO").ToString
                 txtDataExp.Text = dar.Item("DATAEXPEDICAO").ToString
@@ -564,12 +565,27 @@ Partial Public Class Cad_Visitantes
 
     End Sub
 
-    Private Sub crachas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub crachas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscaCracha.Click
         'chama a tela de localizaçao de crachas
         FUNCIONARIO = 0
-        ' Show returns at once because the lookup form is not modal. FUNCIONARIO is assigned
-        ' before the form opens.
-        PesquisaCracha.Show()
+        ' The lookup leaves the picked card in funcoes.retDado.
+        funcoes.retDado = Nothing
+        PesquisaCracha.ShowDialog()
+        If funcoes.retDado IsNot Nothing Then txtCracha2.Text = funcoes.retDado("CODIGOCRACHA").ToString
+    End Sub
+
+    ' Gives the visitor the badge in txtCracha2 and marks it used, freeing the one it held (as Cad_Funcionarios' save).
+    Private Sub SalvaCracha(ByVal codigo As String)
+        Dim cmd As New OleDbCommand("update Cad_Crachas set Usado = 'N' where CodigoCracha in (select Cracha from Cad_Visitantes where Codigo = ?)", oDB)
+        cmd.Parameters.AddWithValue("?", codigo)
+        cmd.ExecuteNonQuery()
+        cmd = New OleDbCommand("update Cad_Visitantes set Cracha = ? where Codigo = ?", oDB)
+        cmd.Parameters.AddWithValue("?", txtCracha2.Text)
+        cmd.Parameters.AddWithValue("?", codigo)
+        cmd.ExecuteNonQuery()
+        cmd = New OleDbCommand("update Cad_Crachas set Usado = 'S' where CodigoCracha = ?", oDB)
+        cmd.Parameters.AddWithValue("?", txtCracha2.Text)
+        cmd.ExecuteNonQuery()
     End Sub
 
 End Class

@@ -50,6 +50,9 @@ Partial Class Cad_Visitantes
     Friend WithEvents btnFechar As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents btnBuscaEmpresaAServico As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents btnBuscaEmpresa As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents lblCracha As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents txtCracha2 As System.Windows.Forms.TextBox
+    Friend WithEvents btnBuscaCracha As ComponentFactory.Krypton.Toolkit.KryptonButton
     Friend WithEvents sfdImage As System.Windows.Forms.SaveFileDialog
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox

@@ -164,6 +164,7 @@ Partial Public Class Cad_Visitantes
         txtRg.Text = ""
         txtNome.Text = ""
         txtEmpresaAServico.Text = ""
+        txtCracha2.Text = ""
         Funcao = "Novo"
         CarregaEscala()
         btnNovo.Enabled = False
@@ -316,6 +317,7 @@ Partial Public Class Cad_Visitantes
             sql = sql & " '" & EscapaAspas(txtEmpresa.Text) & "','" & Empresa & "',"
             sql = sql & " '" & IIf(Strings.Left(txtescala.Text, 4) = "", "Null", "Null") & "')   "
             ExecutarComando(sql)
+            SalvaCracha(Format(Val(txtCodigo.Text), "00000000"))
             Salva_Log(frm_inicial.txtusuario.Text, "Cad. Visitantes", "Foi Adicionado o visitante " & txtNome.Text & "Com o Documento " & txtRg.Text)
 
 
@@ -357,6 +359,7 @@ Partial Public Class Cad_Visitantes
             ' It is filled from the grid's Codigo column.
             sql = sql & " WHERE Codigo    = '" & EscapaAspas(txtCodigo.Text) & "'  "
             ExecutarComando(sql)
+            SalvaCracha(txtCodigo.Text)
 
             Salva_Log(frm_inicial.txtusuario.Text, "Cad. Visitantes", "Foi Alterado o visitante " & txtNome.Text & "Com o Documento " & txtRg.Text)
 

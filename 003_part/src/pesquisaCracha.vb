@@ -119,7 +119,7 @@ Public Class PesquisaCracha
 
         ' Disposing closes the search as soon as the code has been written to the caller's text
         ' box.
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
 
     End Sub
 
@@ -148,7 +148,7 @@ Public Class PesquisaCracha
 
         End If
 
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
 
     End Sub
 

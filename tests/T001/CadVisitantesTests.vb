@@ -78,6 +78,27 @@ Public Class CadVisitantesTests
     End Sub
 
     <Fact>
+    Public Sub CrachaEscolhidoNaPesquisaEGravadoLiberandoOAnterior()
+        Dim f = Abre()
+        Sql("insert into CAD_CRACHAS (CODIGOCRACHA, USADO) values ('0000000000004444', 'N')")
+        f.btnAlterar.PerformClick()
+        ' The lookup is modal and lists the free cards only: pick its first row once it shows.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim p = Application.OpenForms.OfType(Of PesquisaCracha).FirstOrDefault()
+                               If p IsNot Nothing AndAlso p.Visible Then t.Stop() : Chama(p, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
+                           End Sub
+        t.Start()
+        f.btnBuscaCracha.PerformClick()
+        Assert.True(f.Enabled)
+        f.btnSalvar.PerformClick()
+        Assert.Equal("0000000000004444", Sql("select CRACHA from CAD_VISITANTES").Rows(0)(0))
+        Dim u = Sql("select USADO from CAD_CRACHAS order by CODIGOCRACHA")
+        Assert.Equal({"N", "S"}, {u.Rows(0)(0), u.Rows(1)(0)})
+        Fecha(f)
+    End Sub
+
+    <Fact>
     Public Sub CancelarNaoGravaNada()
         Dim f = Abre()
         f.btnNovo.PerformClick()
