@@ -1198,7 +1198,7 @@ Public Class Cad_Cartoes
                 sqlcad += " '" & Empresa & "',"
                 ' This is the same number AumentaCodigo just placed in txtcodigo.
                 sqlcad += " '" & Format(Val(AumentaCodigoParametros), "0000") & "',"
-                ' Len on an Integer gives its size in bytes, 4, never 16, so this always takes the
+                ' Len on a Long gives its size in bytes, 8, never 16, so this always takes the
                 ' padded branch: d = 1234 is stored as 0000000000001234 in both Referencia_Cracha
                 ' and CodigoCracha.
                 sqlcad += " '" & IIf(Len(d) = 16, d, Format(d, "0000000000000000")) & "',"

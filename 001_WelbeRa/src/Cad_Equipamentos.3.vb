@@ -487,8 +487,8 @@ Partial Public Class Cad_Equipamentos
             End If
         Next
 
-        ' The lines after the loop read the last row left in dr, so this method expects txtcodigo
-        ' to match at least one row.
+        ' The lines after the loop read the last row left in dr; with no row matching txtcodigo
+        ' they are skipped.
         If dr Is Nothing Then Exit Sub
         txttipoLeitor.SelectedIndex = dr("TIPOLEITOR").ToString
         ' Antipassback is made visible only when it is set. Otherwise its visibility is left as it

@@ -39,8 +39,8 @@ Public Class Cad_Feriados
     Private Sub btn_salvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalvar.Click
 
 
-        ' This sets MostraFeriadoCadastrado to 1 and shows a message when the date is already
-        ' used; the save stops on that flag.
+        ' For a new holiday this sets MostraFeriadoCadastrado to 1 and shows a message when the date
+        ' is already used; the save stops on that flag.
         If Funcao = "Novo" Then VerificaCadastroFeriado() Else MostraFeriadoCadastrado = 0
 
         If MostraFeriadoCadastrado = 1 Then
@@ -523,8 +523,8 @@ Public Class Cad_Feriados
     End Sub
 
     ''' <summary>
-    ''' Always opens RetornaStrConexao and tests column Dia, whichever base is active. Like with no
-    ''' wildcard matches the exact date text. A message appears once for each matching row.
+    ''' Always opens RetornaStrConexao and tests column Dia, whichever base is active, for the
+    ''' exact date. A message appears once for each matching row.
     ''' </summary>
     Private Sub VerificaCadastroFeriado()
 
@@ -883,8 +883,8 @@ Public Class Cad_Feriados
 
             End If
 
-            ' The description branch here leaves confirma as it is, so the grid is refilled only
-            ' if it already holds 1.
+            ' The description branch sets confirma to 1; a text that is not a date leaves it as it
+            ' was, so the grid is refilled only if it already holds 1.
             If confirma = 1 Then
 
 

@@ -52,7 +52,7 @@ Partial Public Class Cad_Funcionarios
                 ' and in this order.
                 Codigoatulizasetor = dr11("Setor").ToString
                 AtualizaSetor()
-                ' Only an exact "S" ticks the box. Any other value leaves it as it was.
+                ' Only an exact "S" ticks the box. Any other value clears it.
                 If dr11("RECEBEVISITAS").ToString = "S" Then
                     checkRecebeVisita.Checked = True
                 Else

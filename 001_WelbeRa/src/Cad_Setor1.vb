@@ -327,7 +327,7 @@ Public Class Cad_Setor1
     End Sub
 
     ''' <summary>
-    ''' Refills the edit fields from the current row of DataGridView1. If that grid is empty, the
+    ''' Refills the edit fields from the current row of dgvSetoresCadastrados. If that grid is empty, the
     ''' fields keep their text.
     ''' </summary>
     Private Sub Carrega()

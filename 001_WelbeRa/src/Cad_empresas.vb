@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class Cad_empresas
 
     'Cadastro das empresas (CAD_EMPRESAS). O DV é dado da licença: esta tela não o grava.

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Public Class PesquisaCrachaMestre
 
     'Lista os crachás livres (Usado = 'N'); o escolhido vai para o cartão do Crachá Mestre

@@ -164,7 +164,7 @@ Public Class frmCad_Refeitorio
         Dim cnnConexao As OleDb.OleDbConnection
         'Abre a Conexão
         Dim strConexao As String = funcoes.RetornaStrConexao
-        ' This connection serves only the read below. The delete and insert go through oDB.
+        ' This connection serves the read below and the delete and insert after it.
         cnnConexao = New OleDb.OleDbConnection(strConexao)
         cnnConexao.Open()
         'Inicializa Objetos
@@ -200,8 +200,7 @@ Public Class frmCad_Refeitorio
             st = "N"
         End If
         sSQL = "Delete from Cad_Refeitorio"
-        ' Runs on the shared connection oDB, which must already be open. ExecuteNonQuery throws on
-        ' a closed connection, and the catch below turns that into the error message.
+        ' Runs on cnnConexao, still open from the read above; a failure becomes the error message below.
         objCommand = New OleDb.OleDbCommand(sSQL, cnnConexao)
         Try
             With objCommand
@@ -248,7 +247,7 @@ Public Class frmCad_Refeitorio
             End If
         End Try
 
-        ' Closes only the read connection; oDB stays open.
+        ' Closes cnnConexao; oDB stays open.
         cnnConexao.Close()
 
         gpbDesjejum.Panel.Controls.Item("txtMKDesjejum1I").Focus()

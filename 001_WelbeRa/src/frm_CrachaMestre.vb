@@ -52,7 +52,7 @@ Public Class frm_CrachaMestre
         While DR.Read()
             Me.cmbEquipamento.Items.Add(Format(Val(DR("NUMEROEQUIPAMENTO")), "0000") & " - " & DR("DESCRICAO"))
         End While
-        ' Needs at least one equipment row; with none, index 0 throws.
+        ' With no equipment row the list stays unselected.
         If Me.cmbEquipamento.Items.Count > 0 Then Me.cmbEquipamento.SelectedIndex = 0
 
         cmbCartao.Items.Clear()

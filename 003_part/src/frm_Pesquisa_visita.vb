@@ -14,7 +14,7 @@ Public Class frm_Pesquisa_visita
             ' Doubling single quotes keeps a name such as O'Brien inside the SQL string literal.
             sql = "select Codigo,Nome,Rg,Empresa,ASERVICO,Telefone,Telefone2 from Cad_Visitantes where Nome CONTAINING '" & txtbusca.Text.Replace("'", "''") & "'"
             DataGridVisitante.DataSource = retTabela(sql)
-            ' Column indexes follow the SELECT order (Codigo, Nome, Rg, Empresa, ASERVICO), so
+            ' Column indexes follow the SELECT order (Codigo, Nome, Rg, Empresa, ASERVICO, ...), so
             ' reordering that list breaks these lines.
             DataGridVisitante.Columns.Item(0).Width = 0
             DataGridVisitante.Columns.Item(1).Width = 120

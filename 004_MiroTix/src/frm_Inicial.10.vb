@@ -406,7 +406,7 @@ Partial Public Class frm_Inicial
             End If
         End If
         ' The holiday check applies only to employees with FOLGA_FERIADOS set to "S". The Firebird
-        ' table is compared on a text Dia column, the other on a Data date literal.
+        ' table is compared on a text Dia column, the other on its Data column.
         If DadosFunc(8) = "S" Then
             If EquipConfig(CInt(Relogio), 22) = "S" Then
                 ExecutaPesquisaFireBird("Select * from CAD_FERIADOS where Dia  = '" & Format(CDate(Today.ToShortDateString), "MM/dd/yyyy") & "'")

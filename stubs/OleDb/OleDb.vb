@@ -1,8 +1,4 @@
 ' Stands in for System.Data.OleDb (absent under Mono): the OLE DB members the programs call, handed on to the Firebird server (FirebirdSql.Data.FirebirdClient).
-Imports System.Data.Common
-Imports System.IO
-Imports System.Text.RegularExpressions
-Imports FirebirdSql.Data.FirebirdClient
 
 Namespace Global.System.Data.OleDb
 

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports FirebirdSql.Data.FirebirdClient
-
 ' The tests' own database: a fresh set made from the shipped schema by scripts/db.sh, with WelbeRa.ini beside the program.
 Public Module Banco
     Public ReadOnly Raiz As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))

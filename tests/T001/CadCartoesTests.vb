@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class CadCartoesTests
 
     ' 16-digit range with one code already registered: that code is not inserted again.

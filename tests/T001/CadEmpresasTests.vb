@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class CadEmpresasTests
 
     <Fact>

@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class CadEscalaAcessoTests
 
     ' Two windows added, the last one removed, the schedule saved; the test screen lists Monday's window.

@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class CadFeriadosTests
 
     ' Saved, listed in its year, refused twice on one day, edited, found by date and deleted: one date convention.

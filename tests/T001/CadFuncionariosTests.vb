@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports WelbeRa
-
 Public Class CadFuncionariosTests
 
     ' A fresh database with a company, a sector, two free cards, a terminal, an access schedule and the employee 00000001.

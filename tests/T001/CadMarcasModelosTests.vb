@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class CadMarcasModelosTests
 
     ' Module1.oDB left on another database (as a report leaves it): makes and models still land in the main one.

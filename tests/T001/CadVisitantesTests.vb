@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class CadVisitantesTests
 
     ' A fresh database with a visitor company, a terminal open to visitors (0001), one closed to them (0002) and a badge.

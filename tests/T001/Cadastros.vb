@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports WelbeRa
-
 ' Shared steps of the register screens' tests (issue 6): the state 001's main window leaves after login, and the clean-up.
 Friend Module Cadastros
 

@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class FrmAcessoOcasionalColetivoTests
 
     ' The row carries the terminal number the turnstile server looks up (NUMEROEQUIPAMENTO), not CODIGO.

@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class FrmCadRefeitorioTests
 
     <Fact>

@@ -1,5 +1,3 @@
-Imports WelbeRa
-
 Public Class FrmCrachaMestreTests
 
     ' The card comes from PesquisaCrachaMestre (free cards only); delete frees it and drops the equipment rows.

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports NordeZo
-
 Public Class ManutencaoBiometriaTests
     Implements IDisposable
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class CadVisitasTests
 
     ' A fresh database with the visited company 0001, a service company, a host, a free badge, a car make and model, the visitor Ana and the simulated turnstile.

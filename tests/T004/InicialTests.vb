@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports MiroTix
-
 Public Class InicialTests
     Implements IDisposable
     ' The terminal stand-in's files (cards, stored tickets, log) under the current folder; its read positions live as long as

@@ -1,7 +1,3 @@
-Imports System.Drawing
-Imports System.Reflection
-Imports FenriVik
-
 Public Class PrincipalTests
     Implements IDisposable
 

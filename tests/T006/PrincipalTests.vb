@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports FirebirdSql.Data.FirebirdClient
-Imports SolveVan
-
 Public Class PrincipalTests
     Implements IDisposable
 
