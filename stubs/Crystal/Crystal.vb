@@ -137,11 +137,27 @@ Namespace CrystalDecisions.Windows.Forms
             MyBase.Refresh()
         End Sub
 
+        ' A report file here holds no layout, only its data: lines "Database=<database file>" and "Table=<table>".
+        Private Shared Function Arquivo(ByVal caminho As String) As DataTable
+            caminho = caminho.Replace("\"c, "/"c)
+            If Not IO.File.Exists(caminho) Then Return Nothing
+            Dim v As New Dictionary(Of String, String)
+            For Each l In IO.File.ReadAllLines(caminho)
+                If l.Contains("=") Then v(l.Substring(0, l.IndexOf("="c))) = l.Substring(l.IndexOf("="c) + 1)
+            Next
+            Dim banco = IO.Path.GetFullPath(System.Text.RegularExpressions.Regex.Replace(v("Database").Replace("\"c, "/"c), "^([A-Za-z]):", "$1"))
+            Dim t As New DataTable
+            Using da As New FirebirdSql.Data.FirebirdClient.FbDataAdapter("select * from " & v("Table"), "DataSource=localhost;Database=" & banco & ";User=SYSDBA;Password=masterkey;Charset=UTF8;Pooling=false")
+                da.Fill(t)
+            End Using
+            Return t
+        End Function
+
         Private Sub ShowReport()
             Dim doc = TryCast(source, CrystalDecisions.CrystalReports.Engine.ReportDocument)
             If doc Is Nothing Then
                 header.Text = If(source Is Nothing, "", source.ToString())
-                grid.DataSource = Nothing
+                grid.DataSource = If(source Is Nothing, Nothing, Arquivo(source.ToString()))
                 Return
             End If
             Dim lines As New List(Of String)

@@ -15,7 +15,9 @@ Public Module Banco
         Environment.SetEnvironmentVariable("WELBERA_DATA", Pasta)
         ' What the install folder holds beside the programs: the report template, and C:\Torrazo\... under the current folder
         Directory.CreateDirectory(Path.Combine(Application.StartupPath, "Relatorios"))
-        File.Copy(Path.Combine(Raiz, "build", "generated", "DORSANEX_000.rpt"), Path.Combine(Application.StartupPath, "Relatorios", "DORSANEX_000.rpt"), True)
+        For Each f In Directory.GetFiles(Path.Combine(Raiz, "bin", "Relatorios"))
+            File.Copy(f, Path.Combine(Application.StartupPath, "Relatorios", Path.GetFileName(f)), True)
+        Next
         Process.Start("bash", "-c ""mkdir -p C/Torrazo/WELBERA/BD; [ -e C: ] || ln -s C C:""").WaitForExit()
     End Sub
 

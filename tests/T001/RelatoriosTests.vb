@@ -1,7 +1,3 @@
-Imports WelbeRa
-Imports CrystalDecisions.CrystalReports.Engine
-Imports FirebirdSql.Data.FirebirdClient
-
 ' Each menu item of Relatórios, run the way frm_inicial opens it, on employees, badges, a canteen terminal and today's passages.
 Public Class RelatoriosTests
 
@@ -25,19 +21,19 @@ Public Class RelatoriosTests
             Dim v = p.Split("|"c)
             Sql("insert into EQUIPAMENTO (NOME, CODIGOFUNC, CRACHA, EQUIPAMENTOUSADO, HORA, FUNCIONARIO, VISITANTES, ENTRADASAIDA, GIROUCATRACA, FORMATODATA) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, 'Entrada', 'Girou a catraca!', @p7)", v(0), v(1), v(2), v(3), v(4), v(5), v(6), Today)
         Next
-        Module1.Empresa = "0001"
+        WelbeRa.Module1.Empresa = "0001"
     End Sub
 
     ' Clicks Gerar on the report screen and, once the modal report window is open, keeps what its viewer was given
-    ' (and the rows of a report-database table, read before the screen clears it), then closes the window.
-    Private Shared Function Mostrado(ByVal tela As Form, Optional ByVal tabela As String = Nothing) As Object
+    ' (or the rows its grid shows, for a report given as a file), then closes the window.
+    Private Shared Function Mostrado(ByVal tela As Form, Optional ByVal grade As Boolean = False) As Object
         Dim fonte As Object = Nothing
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    Dim v = f.Controls.OfType(Of CrystalDecisions.Windows.Forms.CrystalReportViewer).FirstOrDefault()
                                    If v Is Nothing OrElse Not f.Modal Then Continue For
-                                   fonte = If(tabela Is Nothing, v.ReportSource, Rel("select * from " & tabela))
+                                   fonte = If(grade, v.Controls.OfType(Of DataGridView)().First().DataSource, v.ReportSource)
                                    f.Close()
                                Next
                            End Sub
@@ -47,38 +43,27 @@ Public Class RelatoriosTests
             tela.Show()
             Dim gerar = tela.Controls.Find("btnGerar", True)(0)
             GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gerar, {New LinkLabelLinkClickedEventArgs(Nothing)})
-            banco = Module1.oDB.ConnectionString
+            banco = WelbeRa.Module1.oDB.ConnectionString
         Finally
             t.Stop()
-            For Each c In {Module1.oDB, Module1.Conexao, Module1.Conexao2, Module1.Conexao3, Module1.Conexao4, Module1.Conexao5, Module1.Conexao6, Module1.dbConn}
+            For Each c In {WelbeRa.Module1.oDB, WelbeRa.Module1.Conexao, WelbeRa.Module1.Conexao2, WelbeRa.Module1.Conexao3, WelbeRa.Module1.Conexao4, WelbeRa.Module1.Conexao5, WelbeRa.Module1.Conexao6, WelbeRa.Module1.dbConn}
                 If c IsNot Nothing Then c.Close()
             Next
-            GC.Collect()
-            GC.WaitForPendingFinalizers()
-            FbConnection.ClearAllPools()
+            FirebirdSql.Data.FirebirdClient.FbConnection.ClearAllPools()
         End Try
         ' After the report the program's connection is back on the main database.
         Assert.Contains("Welbera.fdb", banco)
         Return fonte
     End Function
 
-    Private Shared Function Rel(ByVal sql As String) As DataTable
-        Using cn As New FbConnection("DataSource=localhost;Database=" & IO.Path.GetFullPath("C/Torrazo/WELBERA/BD/Relatorios.fdb") & ";User=SYSDBA;Password=masterkey;Charset=UTF8"), cmd As New FbCommand(sql, cn)
-            cn.Open()
-            Dim dt As New DataTable
-            dt.Load(cmd.ExecuteReader())
-            Return dt
-        End Using
-    End Function
-
     ' The rows shown (a report's data table, or a table read from the report database) as "col|col" lines.
     Private Shared Function Linhas(ByVal fonte As Object, ParamArray colunas() As String) As String()
-        Dim dt As DataTable = If(TypeOf fonte Is DataTable, fonte, DirectCast(fonte, ReportDocument).DataSource)
+        Dim dt As DataTable = If(TypeOf fonte Is DataTable, fonte, DirectCast(fonte, CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource)
         Return dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", colunas.Select(Function(c) r(c).ToString.Trim))).ToArray()
     End Function
 
     Private Shared Function Parametro(ByVal fonte As Object, ByVal i As Integer) As String
-        Return DirectCast(fonte, ReportDocument).ParameterFields(i).CurrentValues(0).ToString
+        Return DirectCast(fonte, CrystalDecisions.CrystalReports.Engine.ReportDocument).ParameterFields(i).CurrentValues(0).ToString
     End Function
 
     <Fact>
@@ -108,12 +93,12 @@ Public Class RelatoriosTests
     Public Sub FuncionariosDaEmpresaEmOrdemAlfabetica()
         Dim f = WelbeRa.My.MyProject.Forms.ChamaRelatoriodeFuncionarios
         f.checkAlfabetica.Checked = True
-        Assert.Equal({"00000002|Ana|Cozinha|Empresa", "00000001|Bia|Portaria|Empresa"}, Linhas(Mostrado(f, "RELATORIO_FUNCIONARIOS"), "CODIGO", "NOME", "SETOR", "EMPRESA"))
+        Assert.Equal({"00000002|Ana|Cozinha|Empresa", "00000001|Bia|Portaria|Empresa"}, Linhas(Mostrado(f, True), "CODIGO", "NOME", "SETOR", "EMPRESA"))
     End Sub
 
     <Fact>
     Public Sub EquipamentosCadastrados()
-        Dim l = Linhas(Mostrado(WelbeRa.My.MyProject.Forms.ChamaRelatorioEquipamentos, "RELATORIO_EQUIPAMENTOS"), "NUMEROEQUIPAMENTO", "DESCRICAO", "LOGICASENSORES", "TIPOLEITOR", "CATRACA")
+        Dim l = Linhas(Mostrado(WelbeRa.My.MyProject.Forms.ChamaRelatorioEquipamentos, True), "NUMEROEQUIPAMENTO", "DESCRICAO", "LOGICASENSORES", "TIPOLEITOR", "CATRACA")
         Assert.Equal({"0002|Refeitorio|Normal|Leitor Magnético|Catraca"}, l)
     End Sub
 
@@ -149,7 +134,7 @@ Public Class RelatoriosTests
     Public Sub TotalPorFuncionario()
         Dim f = WelbeRa.My.MyProject.Forms.ChamaRelatorioTotalRefeitorioFunc
         f.dtpDataIni.Value = Today
-        Dim ds As DataSet = DirectCast(Mostrado(f), ReportDocument).DataSource
+        Dim ds As DataSet = DirectCast(Mostrado(f), CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource
         Assert.Equal({"00000001|Bia|0|1|0|0|1", "00000002|Ana|1|0|0|0|1"}, Linhas(ds.Tables("RELATORIO_TOTALREFEITORIOFUNC"), "CODIGOFUNC", "NOME", "DESJEJUM", "REFEICAO", "CAFE", "JANTA", "TOTAL").OrderBy(Function(l) l))
     End Sub
 End Class
