@@ -167,6 +167,7 @@ Public Class Cad_licencas
             linha1 = LineInput(1)
 
             V_Situacao1 = IIf(Strings.Left(linha1, 1) = "I" Or Strings.Left(linha1, 1) = "A", Strings.Left(linha1, 1), "")
+            If Len(linha1) <= 50 Then V_Situacao1 = "" : Exit Do
             V_CodEmpresa1 = Encrypt2(Mid(linha1, 2, 4), True)
 
             V_Len = Len(linha1) - 50
@@ -412,7 +413,7 @@ Public Class Cad_licencas
             MsgBox("Licença não encontrada", 16, "Anteção")
             Exit Sub
         End If
-        If Dir(txtcaminho.Text) = "" Then
+        If Dir(txtcaminho.Text) = "" Or V_Situacao1 = "" Then
 
             MsgBox("Licença não encontrada", 16, "Anteção")
             Exit Sub

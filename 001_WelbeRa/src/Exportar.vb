@@ -90,8 +90,9 @@ Public Class Exportar
                         Dim strsql As String = ""
                         ' Both ends of the range are inclusive and use the pickers' short-date
                         ' text.
-                        strsql = "Select * from Coleta where Dia >= '" & txtbuscadatainicial.Text.Replace("'", "''") & "' and Dia <= '" & txtbuscadatafinal.Text.Replace("'", "''") & "'"
+                        strsql = "Select * from Coleta where FORMATODATA >= ? and FORMATODATA <= ?"
                         Dim cmm As New OleDbCommand(strsql, Cn)
+                        cmm.Parameters.AddWithValue("?", txtbuscadatainicial.Value.Date) : cmm.Parameters.AddWithValue("?", txtbuscadatafinal.Value.Date)
                         cmm.CommandType = CommandType.Text
                         .SelectCommand = cmm
                         .Fill(ds)

@@ -1024,7 +1024,7 @@ Module Module1
     Public CadastroEquipamento10 As Integer
     Public NumerodoEquipamento As Integer
     Public Config As Integer
-    Public CodigoCracha As Integer
+    Public CodigoCracha As String
     Public NomeFuncionario As String
     Public verificadora As String
     Public Modelo As String

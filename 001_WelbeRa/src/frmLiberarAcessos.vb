@@ -604,10 +604,14 @@ Public Class frmLiberarAcessos
     End Sub
 
     Private Sub checkTodasOpcoes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkTodasOpcoes.CheckedChanged
-        ' Ticking or unticking "Todas as Opções" does not grant everything. It reloads the saved
+        ' Ticking "Todas as Opções" ticks every box; unticking reloads the saved
         ' row and resets every box to it, and only "S" counts as ticked here, unlike Load, where
         ' empty also ticks. The row must exist, because Rows(0) is read directly. Codigo is
         ' compared as a text literal, with single quotes doubled.
+        If checkTodasOpcoes.Checked Then
+            For Each g In {gpbCadastro, gpbCadEquip, gpbRelatorios, gpbUtil, gpbExpoteConfig} : chkTodos(g.Panel, True) : Next
+            Exit Sub
+        End If
         Dim dt As DataTable = BD.retTabela("Select * from Cad_Senhas where Codigo = '" + Replace(Cad_Senhas.txtcodigo.Text, "'", "''") + "'")
         checkCadastro.Checked = IIf(dt.Rows(0).Item("TodosCadastros").ToString = "S", True, False)
         checkTodosEquipamentos.Checked = IIf(dt.Rows(0).Item("TodosEquipamentos").ToString = "S", True, False)

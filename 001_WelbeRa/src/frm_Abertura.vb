@@ -25,6 +25,7 @@ Public Class frm_Abertura
         ' Close file number 1 first, because FileOpen raises an error if that number is still
         ' open.
         FileClose(1)
+        If Dir(Application.StartupPath & "\WelbeRa.ini") = "" Then configBd.ShowDialog()
         Dim ContLinha As Integer
         FileOpen(1, Application.StartupPath & "\WelbeRa.ini", OpenMode.Input)
         ContLinha = 1

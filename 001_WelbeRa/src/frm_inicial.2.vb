@@ -867,6 +867,7 @@ Partial Public Class frm_inicial
                 Me.Visible = False
 
                 frm_login.ShowDialog()
+                Me.Enabled = True 'Mono leaves a form disabled when it was shown during a dialog
 
                 ' An empty V_ExFuncVis after login is treated as "S".
                 If V_ExFuncVis = String.Empty Then

@@ -421,11 +421,11 @@ Partial Public Class frm_inicial
     End Sub
 
     Private Sub ManutencaoDeBiometriasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManutencaoDeBiometriasToolStripMenuItem.Click
-        Shell("WelbeRa - Manutenção de Biometria.exe torrazo_liberado", 2)
+        Shell("""" & IO.Path.Combine(Application.StartupPath, "WelbeRa - Manutenção de Biometria.exe") & """ torrazo_liberado", 2)
     End Sub
 
     Private Sub BaixaDaBalançaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BaixaDaBalançaToolStripMenuItem.Click
-        Shell("WelbeRa - Baixa Balança.exe torrazo_liberado", 2)
+        Shell("""" & IO.Path.Combine(Application.StartupPath, "WelbeRa - Baixa Balança.exe") & """ torrazo_liberado", 2)
     End Sub
 
     Private Sub ConfigurarCaminhoDoBDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfigurarCaminhoDoBDToolStripMenuItem.Click

@@ -62,7 +62,7 @@ Partial Public Class frm_inicial
             .TableMappings.Add("Table", "CAD_CRACHAS")
 
             'Seleciona a tabela
-            sql = "Select * from CAD_CRACHAS where CODIGOCRACHA  = '" & Format(Val(CodigoCracha), "0000000000000000") & "'"
+            sql = "Select * from CAD_CRACHAS where CODIGOCRACHA  = '" & IIf(Len(CodigoCracha) = 16, Replace(CodigoCracha, "'", "''"), Format(Val(CodigoCracha), "0000000000000000")) & "'"
 
             ' The code is passed through Val and padded to 16 digits, so "123" is searched as
             ' "0000000000000123". Val stops at the first non-digit.

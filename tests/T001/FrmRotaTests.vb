@@ -1,0 +1,46 @@
+Imports WelbeRa
+
+' Cadastro > Equipamentos > ROTA.
+Public Class FrmRotaTests
+
+    <Fact>
+    Public Sub RotaComParadasEEquipamentos()
+        Dim ini = InicioTests.Demonstracao()
+        Sql("insert into CAD_EQUIPAMENTO (CODIGO, NUMEROEQUIPAMENTO, DESCRICAO) values ('1', '0003', 'Catraca')")
+        ini.ROTAToolStripMenuItem.PerformClick()
+        Dim f = WelbeRa.My.MyProject.Forms.frm_rota
+        Dim tabela = Function(t As String) Sql("select * from " & t).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
+        Try
+            f.btnNovo.PerformClick()
+            f.txtDescricao.Text = "Rota A"
+            f.btnSalvar.PerformClick()
+            Assert.Equal({"0001|0001|Rota A|"}, tabela("CAD_ROTA"))
+            f.dgvRotasCadastradas.CurrentCell = f.dgvRotasCadastradas.Rows(0).Cells(0)
+            Cadastros.Chama(f, "GridPesquisa_CellClick", New DataGridViewCellEventArgs(0, 0))
+            f.btnAlterar.PerformClick()
+            For Each parada In {"Portaria", "Patio"}
+                f.txtDescricaoOrdem.Text = parada
+                f.btnAddOrdem.PerformClick()
+            Next
+            Assert.Equal({"0001|0001|0001|Portaria", "0001|0001|0002|Patio"}, tabela("CAD_ROTA_ORDEM"))
+            f.txtOrdem.SelectedIndex = 0
+            Cadastros.Chama(f, "txtordem_MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            f.btnAddEquipamento.PerformClick()
+            Assert.Equal({"0001|0001|0001|0003 - Catraca"}, tabela("CAD_ROTA_EQUIP"))
+            f.txtEquipamentos.SelectedIndex = 0
+            f.btnRemEquipamento.PerformClick()
+            Assert.Empty(tabela("CAD_ROTA_EQUIP"))
+            f.txtOrdem.SelectedIndex = 1
+            f.btnRemOrdem.PerformClick()
+            Assert.Equal({"0001|0001|0001|Portaria"}, tabela("CAD_ROTA_ORDEM"))
+            f.txtDescricao.Text = "Rota B"
+            f.btnSalvar.PerformClick()
+            Assert.Equal({"0001|0001|Rota B|"}, tabela("CAD_ROTA"))
+            f.btnExcluir.PerformClick()
+            Assert.Empty(tabela("CAD_ROTA"))
+        Finally
+            InicioTests.Encerra()
+        End Try
+    End Sub
+
+End Class
