@@ -192,6 +192,14 @@ Namespace ComponentFactory.Krypton.Toolkit
             Controls.Add(Panel)
         End Sub
 
+        ' As in the toolkit, the content leaves room for the caption only when there is one.
+        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
+            Get
+                Dim topo = If(Text = "", 1, Font.Height + 2)
+                Return New Rectangle(1, topo, Math.Max(0, Width - 2), Math.Max(0, Height - topo - 1))
+            End Get
+        End Property
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports WelbeRa
 
 ' 001's start the way the program runs it: splash -> "Entrar no Sistema" -> frm_inicial's Load (licence, login).
 Public Class InicioTests
