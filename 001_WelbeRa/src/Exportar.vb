@@ -88,8 +88,7 @@ Public Class Exportar
                     With da
                         .TableMappings.Add("Table", "Coleta")
                         Dim strsql As String = ""
-                        ' Both ends of the range are inclusive and use the pickers' short-date
-                        ' text.
+                        ' Both ends of the range are inclusive: the pickers' dates against the record's date.
                         strsql = "Select * from Coleta where FORMATODATA >= ? and FORMATODATA <= ?"
                         Dim cmm As New OleDbCommand(strsql, Cn)
                         cmm.Parameters.AddWithValue("?", txtbuscadatainicial.Value.Date) : cmm.Parameters.AddWithValue("?", txtbuscadatafinal.Value.Date)

@@ -799,9 +799,8 @@ Partial Public Class frm_inicial
         Versao()
 
         If BaseFirebird = 1 Then
-            ' Both sides are strings, so the first four characters are compared as text, not as
-            ' numbers. "1.10" sorts before "1.9.", and a version with a two-digit major part is
-            ' cut to "10.1". Verifica is read after Versao() has run.
+            ' The stored version (empty on a new database) is compared as a version number with this
+            ' build's. Verifica is read after Versao() has run.
             If Verifica = "" OrElse New Version(Verifica) <= My.Application.Info.Version Then
                 vsql = ""
                 ' The stored VERSAO is written only on Firebird and only when this build is not
