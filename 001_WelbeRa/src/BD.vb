@@ -163,4 +163,23 @@ Public Class BD
         Next
     End Sub
 
+    'Executa o comando com os valores nos marcadores "?"; um SELECT devolve as linhas
+    Public Shared Function Consulta(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
+        Dim dt As New DataTable
+        Using cn As New OleDbConnection(funcoes.RetornaStrConexao), cmd As New OleDbCommand(sql, cn)
+            For Each v In valores
+                cmd.Parameters.AddWithValue("?", v)
+            Next
+            cn.Open()
+            If sql.StartsWith("select", StringComparison.OrdinalIgnoreCase) Then
+                Dim da As New OleDbDataAdapter
+                da.SelectCommand = cmd
+                da.Fill(dt)
+            Else
+                cmd.ExecuteNonQuery()
+            End If
+        End Using
+        Return dt
+    End Function
+
 End Class

@@ -811,23 +811,6 @@ Partial Public Class Cad_Funcionarios
         Next
     End Sub
 
-    ' Runs SQL whose values go as "?" parameters on the open connection; a select returns its rows.
-    Private Function Consulta(ByVal sqlFunc As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim ds As New DataSet
-        Dim cmd As New OleDbCommand(sqlFunc, oDB)
-        For Each valor As Object In valores
-            cmd.Parameters.AddWithValue("?", valor)
-        Next
-        If Not sqlFunc.StartsWith("select") Then
-            cmd.ExecuteNonQuery()
-            Return Nothing
-        End If
-        Dim adapt As New OleDbDataAdapter
-        adapt.SelectCommand = cmd
-        adapt.Fill(ds)
-        Return ds.Tables(0)
-    End Function
-
     ' Lists the company's employees matching the search box, without the dismissed ones while the filter is ticked.
     Private Sub CarregaLista()
         Dim busca As String = IIf(txtPesquisa.Text = " Busca Avançada", "", txtPesquisa.Text)

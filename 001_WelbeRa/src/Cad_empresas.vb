@@ -10,25 +10,6 @@ Public Class Cad_empresas
         dgvEmpresas.DataSource = Consulta("select CODEMPRESA, RAZAO from CAD_EMPRESAS where RAZAO CONTAINING ? order by CODEMPRESA", filtro)
     End Sub
 
-    'Executa o comando com os valores nos marcadores "?"; um SELECT devolve as linhas
-    Private Function Consulta(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim dt As New DataTable
-        Using cn As New OleDbConnection(funcoes.RetornaStrConexao), cmd As New OleDbCommand(sql, cn)
-            For Each v In valores
-                cmd.Parameters.AddWithValue("?", v)
-            Next
-            cn.Open()
-            If sql.StartsWith("select") Then
-                Dim da As New OleDbDataAdapter
-                da.SelectCommand = cmd
-                da.Fill(dt)
-            Else
-                cmd.ExecuteNonQuery()
-            End If
-        End Using
-        Return dt
-    End Function
-
     Private Sub Habilita(ByVal editando As Boolean)
         GroupBox1.Enabled = editando
         btnSalvar.Enabled = editando

@@ -2,15 +2,7 @@ Public Class PesquisaCrachaMestre
 
     'Lista os crachás livres (Usado = 'N'); o escolhido vai para o cartão do Crachá Mestre
     Private Sub Carrega()
-        Dim dt As New DataTable
-        Using cn As New OleDbConnection(funcoes.RetornaStrConexao), cmd As New OleDbCommand("Select CodigoCracha, Referencia_Cracha from Cad_Crachas where Usado = 'N' and CodigoCracha CONTAINING ? order by CodigoCracha", cn)
-            cmd.Parameters.AddWithValue("?", txtpesquisa.Text)
-            cn.Open()
-            Dim da As New OleDbDataAdapter
-            da.SelectCommand = cmd
-            da.Fill(dt)
-        End Using
-        DataGridView1.DataSource = dt
+        DataGridView1.DataSource = Consulta("Select CodigoCracha, Referencia_Cracha from Cad_Crachas where Usado = 'N' and CodigoCracha CONTAINING ? order by CodigoCracha", txtpesquisa.Text)
         DataGridView1.Columns(0).HeaderText = "Código (ID)"
         DataGridView1.Columns(1).HeaderText = "Crachá Nº"
     End Sub
