@@ -38,7 +38,7 @@ Partial Class Cad_Horairos
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New ComponentFactory.Krypton.Toolkit.KryptonDataGridView() ' the code sets hidden columns to Width 0, which Mono refuses on a plain grid
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.txtentrada = New System.Windows.Forms.ToolStrip()

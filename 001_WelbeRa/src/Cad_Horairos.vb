@@ -490,6 +490,6 @@ Public Class Cad_Horairos
 
     End Sub
     Private Sub btn_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_sair.Click
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 End Class

@@ -62,7 +62,7 @@ Partial Class Cad_HorarioOcasional
         Me.Label8 = New System.Windows.Forms.Label()
         Me.txtdataHorario = New System.Windows.Forms.DateTimePicker()
         Me.txthoraOcasional = New System.Windows.Forms.ComboBox()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New ComponentFactory.Krypton.Toolkit.KryptonDataGridView() ' the code sets hidden columns to Width 0, which Mono refuses on a plain grid
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.txtentrada.SuspendLayout()
         Me.TabControl1.SuspendLayout()

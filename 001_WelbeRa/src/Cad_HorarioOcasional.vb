@@ -310,6 +310,6 @@ Public Class Cad_HorarioOcasional
     End Sub
 
     Private Sub btn_sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_sair.Click
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 End Class

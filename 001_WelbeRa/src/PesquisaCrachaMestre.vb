@@ -18,7 +18,7 @@ Public Class PesquisaCrachaMestre
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         frm_CrachaMestre.cmbCartao.Text = DataGridView1.CurrentRow.Cells(0).Value.ToString
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
 End Class

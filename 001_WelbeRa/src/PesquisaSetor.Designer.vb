@@ -24,7 +24,7 @@ Partial Class PesquisaSetor
     Private Sub InitializeComponent()
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.DataGridView1 = New ComponentFactory.Krypton.Toolkit.KryptonDataGridView() ' the code sets hidden columns to Width 0, which Mono refuses on a plain grid
         Me.txtpesquisa = New System.Windows.Forms.TextBox
         Me.Label13 = New System.Windows.Forms.Label
         Me.txtfiltro = New System.Windows.Forms.ComboBox

@@ -48,7 +48,7 @@ Public Class PesquisaSetor
             ' Example: Codigo 3 and Descricao Portaria give "3 - Portaria" in cmbSetor.
             Cad_Funcionarios.cmbSetor.Text = retDado.Item("Codigo").ToString & " - " & retDado.Item("Descricao").ToString
             ' The window is disposed only after the sector has been written.
-            Me.Dispose()
+            Me.Close() : Me.Dispose()
         End If
 
     End Sub

@@ -133,7 +133,7 @@ Public Class PesquisaEmpresas
         End If
 
         ' The form is disposed after a pick, so it must be created again for the next search.
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 
     Private Sub Carrega()

@@ -176,6 +176,6 @@ Public Class PesquisaEmpresasVisitantes
         ' Cleared so a later search that doesn't set it fills no form.
         formOrigemEmpVis = String.Empty
 
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
     End Sub
 End Class

@@ -24,7 +24,7 @@ Public Class PesquisaMarcas
         ' Id_Marca 7 with brand "ABC" gives "007 - ABC".
         V_Marca = Format(Val(retDado("Id_Marca").ToString), "000") & " - " & retDado("Marca").ToString
         txtpesquisa.Text = ""
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
 
 
     End Sub

@@ -22,7 +22,7 @@ Public Class PesquisaModelos
         ' Id_Modelo 12 with model "XYZ" gives "0012 - XYZ".
         V_Modelo = Format(Val(retDado("Id_Modelo").ToString), "0000") & " - " & retDado("Modelo").ToString
         txtpesquisa.Text = ""
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
 
 
     End Sub

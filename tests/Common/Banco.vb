@@ -39,17 +39,34 @@ Public Module Banco
     End Function
 
     Private Respostas As Timer
+    ' The texts of the message boxes answered since the last Responder.
+    Public ReadOnly Mensagens As New List(Of String)
 
     ' Answers every message box that opens while the test's code runs, as a person would, until the next Novo or Responder.
     Public Sub Responder(ByVal resposta As DialogResult)
         If Respostas IsNot Nothing Then Respostas.Stop()
+        Mensagens.Clear()
         Respostas = New Timer With {.Interval = 50}
         AddHandler Respostas.Tick, Sub()
                                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = resposta : f.Close()
+                                           If f.GetType().Name = "MessageBoxForm" AndAlso Not f.IsDisposed Then
+                                               Mensagens.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                               f.DialogResult = resposta : f.Close()
+                                           End If
                                        Next
                                    End Sub
         Respostas.Start()
+    End Sub
+
+    ' Runs acao on the dialog of that type once its modal loop runs (Mono runs timers while it still maps the window).
+    Public Sub Ao(ByVal tipo As String, ByVal acao As Action(Of Object))
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Application.MessageLoop AndAlso f.GetType().Name = tipo AndAlso f.Visible Then t.Stop() : acao(f) : Exit For
+                               Next
+                           End Sub
+        t.Start()
     End Sub
 
     Public Sub Espera(ByVal ms As Integer)

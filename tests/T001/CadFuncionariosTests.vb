@@ -40,7 +40,9 @@ Public Class CadFuncionariosTests
         Dim f = Abre()
         f.btnNovo.PerformClick()
         f.txtNome.Text = "Ana"
-        f.cmbSetor.SelectedIndex = 0
+        Ao("PesquisaSetor", Sub(p) Chama(p, "DataGridView1_CellDoubleClick", New DataGridViewCellEventArgs(0, 0)))
+        f.setores.PerformClick()
+        Assert.True(f.Enabled)
         f.cmbCartao.Text = "0000000000002222"
         f.checkEquipamento1.Checked = True
         f.cmbAcesso1.Text = "Controlada"

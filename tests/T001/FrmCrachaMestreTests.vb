@@ -11,10 +11,14 @@ Public Class FrmCrachaMestreTests
         f.Show()
         f.btnNovo.PerformClick()
         f.txtDescricao.Text = "Mestre"
-        Dim p = WelbeRa.My.MyProject.Forms.PesquisaCrachaMestre
-        p.Show()
-        Assert.Equal(1, p.DataGridView1.RowCount)
-        Chama(p, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
+        Dim livres = 0
+        Ao("PesquisaCrachaMestre", Sub(p)
+                                       livres = CType(p, PesquisaCrachaMestre).DataGridView1.RowCount
+                                       Chama(p, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
+                                   End Sub)
+        f.btnPesquisaCrachas.PerformClick()
+        Assert.True(f.Enabled)
+        Assert.Equal(1, livres)
         Assert.Equal("0000000000000005", f.cmbCartao.Text)
         f.cmbEquipamento.SelectedIndex = 0
         f.btnAddOrdem.PerformClick()

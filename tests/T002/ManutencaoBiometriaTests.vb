@@ -199,6 +199,7 @@ Public Class ManutencaoBiometriaTests
                            End Sub
         t.Start()
         f.btnFuncBioCatraca.PerformClick()
+        Assert.True(f.Enabled)
         Assert.Equal({"00000001 - 0000001234567890 - ANA", "00000004 - 0000005555555555 - DIEGO"}, lista)
         Assert.Equal({"0001 - 00000001 - 0000001234567890 - ANA", "0001 - 00000004 - 0000005555555555 - DIEGO"}, File.ReadAllLines(Path.Combine(Application.StartupPath, "Func_Com_Bio_Catraca.txt")))
     End Sub

@@ -28,17 +28,6 @@ Public Class CadVisitasTests
         f.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
     End Sub
 
-    ' Runs acao on the dialog of that type as soon as the code opens it.
-    Friend Shared Sub Ao(ByVal tipo As String, ByVal acao As Action(Of Object))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name = tipo AndAlso f.Visible Then t.Stop() : acao(f) : Exit For
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
     <Fact>
     Public Sub NovaVisitaComCrachaEmpresasVisitadoVeiculoEFotoEGravadaELida()
         Dim p = Abre()
@@ -52,6 +41,7 @@ Public Class CadVisitasTests
         v.KryptonButton3.PerformClick()
         Ao("PesquisaVisitado", Sub(f) Chama(f, "DataGridView1_CellDoubleClick", New DataGridViewCellEventArgs(0, 0)))
         v.KryptonButton5.PerformClick()
+        Assert.True(v.Enabled And p.Enabled)
         v.txttipoveiculo.SelectedIndex = 3
         v.cmbMarca.SelectedIndex = 0
         v.cmbModelo.SelectedIndex = 0
