@@ -101,7 +101,7 @@ Partial Public Class frm_Inicial
                             BilheteSentido = IIf(Bilhete.Tipo = 2, "Saida", "Entrada")
                             HoraGiro = Format(Bilhete.Hora, "00") & ":" & Format(Bilhete.Minuto, "00")
                             Call ApagaOffline(Numero, DateSerial(2000 + Bilhete.Ano, Bilhete.Mes, Bilhete.Dia).ToShortDateString, Bilhete.Cartao, BilheteSentido)
-                            Call RegistraGiro(Numero, Bilhete.Cartao, "OFF-LINE", DateSerial(2000 + Bilhete.Ano, Bilhete.Mes, Bilhete.Dia))
+                            Call RegistraGiro(Numero, Bilhete.Cartao, If(DadosFunc(2) = "", Trim(Motivo(Numero)), "OFF-LINE"), DateSerial(2000 + Bilhete.Ano, Bilhete.Mes, Bilhete.Dia))
                         Else
                             Passa(Numero, enumEstadosInner.ESTADO_ENVIAR_CFG_ONLINE)
                         End If
@@ -235,11 +235,11 @@ Partial Public Class frm_Inicial
 
     'Passagem ou recusa para o monitoramento e para os relatórios
     Private Sub RegistraGiro(ByVal Numero As Integer, ByVal Cartao As String, ByVal Texto As String, ByVal Data As Date)
-        Dim Valores() As Object = {Format(Numero, "0000"), Format(Val(Cartao), "0000000000000000"), DadosGiro(Numero, 2), Trim(DadosGiro(Numero, 1)), Data, HoraGiro, DadosGiro(Numero, 3), Texto, DadosGiro(Numero, 7), DadosGiro(Numero, 8)}
+        Dim Valores() As Object = {Format(Numero, "0000"), Format(Val(Cartao), "0000000000000000"), DadosGiro(Numero, 2), Trim(DadosGiro(Numero, 1)), Data, HoraGiro, DadosGiro(Numero, 3), Texto, DadosGiro(Numero, 7), DadosGiro(Numero, 8), If(DadosGiro(Numero, 8) = "1", DadosFunc(5), "")}
         Dim Sql As String, oCmd As OleDb.OleDbCommand, k As Integer
         If oDB.State = ConnectionState.Closed Then AbrirBancoFDB()
         For Each Sql In New String() {"Insert Into AUX_MONITORAMENTO (EQUIPAMENTO, CRACHA, CODFUNCIONARIO, NOME, DATA, HORA, ENTRADASAIDA, DESCRICAO) Values (?, ?, ?, ?, ?, ?, ?, ?)", _
-                                      "Insert Into EQUIPAMENTO (EQUIPAMENTOUSADO, CRACHA, CODIGOFUNC, NOME, FORMATODATA, HORA, ENTRADASAIDA, GIROUCATRACA, FUNCIONARIO, VISITANTES) Values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"}
+                                      "Insert Into EQUIPAMENTO (EQUIPAMENTOUSADO, CRACHA, CODIGOFUNC, NOME, FORMATODATA, HORA, ENTRADASAIDA, GIROUCATRACA, FUNCIONARIO, VISITANTES, VISITADO) Values (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"}
             oCmd = New OleDb.OleDbCommand(Sql, oDB)
             For k = 0 To Len(Sql) - Len(Replace(Sql, "?", "")) - 1
                 oCmd.Parameters.AddWithValue("@p" & k, If(Valores(k), ""))

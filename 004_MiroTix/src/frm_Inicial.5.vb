@@ -100,6 +100,8 @@ Partial Public Class frm_Inicial
         DadosGiro(Relogio, 3) = BilheteSentido
         DadosGiro(Relogio, 4) = Relogio
         DadosGiro(Relogio, 5) = Format(Val(CrachaFunc), "0000000000000000")
+        ' A card that is not registered touches no one's Controle row.
+        If DadosFunc(2) = "" Then Exit Sub
 
         Relogio = Format(Val(Relogio), "0000")
 

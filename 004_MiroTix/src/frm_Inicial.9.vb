@@ -22,6 +22,8 @@ Partial Public Class frm_Inicial
 
 #Region "Declaraçao de Variaveis"
     Private Sub PesquisaFuncionario(ByVal Relogio As String, ByVal Cartao As String, ByVal Sentido As String)
+        ' Cleared so that a card that is not found takes nothing from the previous card.
+        Array.Clear(DadosFunc, 0, DadosFunc.Length) : DadosGiro(Relogio, 7) = "" : DadosGiro(Relogio, 8) = ""
         If EquipConfigPadrao(3) = "N" Then
             ' The badge is padded to 16 digits after Val, so "123" becomes "0000000000000123". Val
             ' stops at the first non-digit, so any suffix after the digits is dropped.

@@ -78,9 +78,9 @@ Public Class InicialTests
     <Fact>
     Public Sub OnlineColetaBilhetesLiberaOCadastradoRecusaDesconhecidoEDemitidoERegistraAsPassagens()
         Dim f = Abre()
-        File.AppendAllText(Path.Combine(Inner, "bilhetes.txt"), "1 2 1001 " & Today.AddDays(-1).ToString("dd/MM/yy") & " 08:00" & vbLf)
-        File.AppendAllText(Path.Combine(Inner, "cartoes.txt"), "1 1001" & vbLf & "1 9999" & vbLf & "1 1002" & vbLf)
-        Online(f, Function() Sql("select count(*) from AUX_MONITORAMENTO").Rows(0)(0) >= 4)
+        File.AppendAllText(Path.Combine(Inner, "bilhetes.txt"), "1 2 1001 " & Today.AddDays(-1).ToString("dd/MM/yy") & " 08:00" & vbLf & "1 1 8888 " & Today.AddDays(-1).ToString("dd/MM/yy") & " 08:20" & vbLf)
+        File.AppendAllText(Path.Combine(Inner, "cartoes.txt"), "1 1001" & vbLf & "1 9999" & vbLf & "1 1002" & vbLf & "1 5001 2" & vbLf)
+        Online(f, Function() Sql("select count(*) from AUX_MONITORAMENTO").Rows(0)(0) >= 6)
         Dim log = LogInner()
         Assert.Contains("1 EnviarRelogio ", log)
         Assert.Contains("1 LiberarCatracaEntrada" & vbLf & "1 EnviarMensagemTemporariaOnLine 0 3 ANA", log)
@@ -88,11 +88,16 @@ Public Class InicialTests
         Assert.Contains("1 EnviarMensagemTemporariaOnLine 0 3 BLOQUEADO" & vbLf & "1 AcionarBipCurto", log)
         Dim m = Sql("select NOME, ENTRADASAIDA, DESCRICAO, EQUIPAMENTO from AUX_MONITORAMENTO order by AUTONUME").Rows
         Assert.Equal({"ANA", "Saida", "OFF-LINE", "0001"}, m(0).ItemArray)
-        Assert.Equal({"ANA", "Entrada", "Girou a catraca!", "0001"}, m(1).ItemArray)
-        Assert.Equal({"", "Entrada", "NAO CADASTRADO", "0001"}, m(2).ItemArray)
-        Assert.Equal({"BRUNO", "Entrada", "BLOQUEADO", "0001"}, m(3).ItemArray)
+        ' An unknown card's ticket takes no one's name.
+        Assert.Equal({"", "Entrada", "NAO CADASTRADO", "0001"}, m(1).ItemArray)
+        Assert.Equal({"ANA", "Entrada", "Girou a catraca!", "0001"}, m(2).ItemArray)
+        Assert.Equal({"", "Entrada", "NAO CADASTRADO", "0001"}, m(3).ItemArray)
+        Assert.Equal({"BRUNO", "Entrada", "BLOQUEADO", "0001"}, m(4).ItemArray)
+        Assert.Equal({"VERA", "Entrada", "Girou a catraca!", "0001"}, m(5).ItemArray)
         Assert.Equal(Today, Sql("select FORMATODATA from EQUIPAMENTO where CRACHA = '0000000000001001' and GIROUCATRACA = 'Girou a catraca!'").Rows(0)(0))
-        Assert.Equal({"2", "Entrada"}, Sql("select QTD_ACESSO, SENTIDO from CONTROLE where CODFUNCIONARIO = '00000001'").Rows(0).ItemArray)
+        ' A visitor's passage keeps the person visited, for 001's visitor monitoring report.
+        Assert.Equal({"VERA", "ANA"}, Sql("select NOME, VISITADO from EQUIPAMENTO where VISITANTES = '1'").Rows(0).ItemArray)
+        Assert.Equal({"00000001|2|Entrada", "00000009|1|Entrada"}, Sql("select CODFUNCIONARIO, QTD_ACESSO, SENTIDO from CONTROLE order by 1").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
     End Sub
 
     <Fact>
