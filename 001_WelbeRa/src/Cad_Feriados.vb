@@ -677,6 +677,7 @@ Public Class Cad_Feriados
                     sql &= " '" & Format(CDate(Data), "MM/dd/yyyy") & "')   "
 
                     Call ExecutarComando(sql)
+                    Consulta("update Parametros set Feriado = ?", AumentaCodigoParametros)
 
                 End If
 

@@ -196,7 +196,7 @@ Public Class Cad_Modelos
             Me.txtModelo.Text = Me.dgvModelos.Rows.Item(e.RowIndex).Cells("Modelo").Value.ToString
             Dim Marcas As DataTable = retTabela("Select Marca from Marcas where Id_Marca = " & CInt(dgvModelos.Rows.Item(e.RowIndex).Cells("Id_Marca").Value.ToString))
             If Marcas.Rows.Count > 0 Then
-                Me.cmbMarca.Text = Format(Val(Me.dgvModelos.Rows.Item(e.RowIndex).Cells("Id_Marca").Value.ToString), "000") + " - " + Marcas.Rows(0)("Marca").ToString
+                Me.cmbMarca.SelectedIndex = Me.cmbMarca.FindString(Format(Val(Me.dgvModelos.Rows.Item(e.RowIndex).Cells("Id_Marca").Value.ToString), "000") + " - " + Marcas.Rows(0)("Marca").ToString + " - ")
             End If
         End If
     End Sub

@@ -14,7 +14,7 @@ Public Class frm_rota
             ' The new stop number is the first four characters of the last listed stop plus one.
             ' "0003 - Gate" gives "0004"; an empty list gives Val("") = 0, so the first stop is
             ' "0001".
-            ExecutarComando("Insert into CAD_ROTA_ORDEM (CODEMPRESA,CODROTA,ORDEM,DESCRICAO) VALUES ('" & Empresa & "','" & Format(Val(txtCodigo.Text), "0000") & "','" & Format(Val(Strings.Left(txtOrdem.Text, 4)) + 1, "0000") & "','" & Replace(txtDescricaoOrdem.Text, "'", "''") & "')")
+            ExecutarComando("Insert into CAD_ROTA_ORDEM (CODEMPRESA,CODROTA,ORDEM,DESCRICAO) VALUES ('" & Empresa & "','" & Format(Val(txtCodigo.Text), "0000") & "','" & Format(Val(Strings.Left(If(txtOrdem.Items.Count = 0, "", txtOrdem.Items(txtOrdem.Items.Count - 1)), 4)) + 1, "0000") & "','" & Replace(txtDescricaoOrdem.Text, "'", "''") & "')")
             ExecultaPesquisa("Select Ordem,Descricao from CAD_ROTA_ORDEM where Codrota = '" & Format(Val(txtCodigo.Text), "0000") & "' and CODEMPRESA = '" & TextoSql(Strings.Left(frm_inicial.txtempresa.Text, 4)) & "' ")
             txtOrdem.Items.Clear()
             While DR.Read

@@ -43,6 +43,7 @@ Public Class CadFeriadosTests
         Assert.Equal(8, Sql("select * from CAD_FERIADOS where extract(year from DIA) = @p0", Today.Year).Rows.Count)
         Assert.Equal(New Date(Today.Year, 4, 21), Sql("select DIA from CAD_FERIADOS where DESCRICAO = 'Tiradentes'").Rows(0)(0))
         Assert.Equal(8, f.dgvFeriadosCadastrados.RowCount)
+        Assert.Equal(8, Sql("select distinct CODIGO from CAD_FERIADOS").Rows.Count)
         Fecha(f)
     End Sub
 

@@ -20,6 +20,12 @@ Public Class CadMarcasModelosTests
         d.txtModelo.Text = "Uno"
         d.btnSalvar.PerformClick()
         Assert.Equal(id, Sql("select ID_MARCA from MODELOS where MODELO = 'Uno'").Rows(0)(0))
+        ' The clicked row's make is selected, so the model is saved without picking it again.
+        Chama(d, "dgvModelos_CellClick", New DataGridViewCellEventArgs(0, 0))
+        d.btnAlterar.PerformClick()
+        d.txtModelo.Text = "Uno Way"
+        d.btnSalvar.PerformClick()
+        Assert.Equal({"Uno Way", id}, Sql("select MODELO, ID_MARCA from MODELOS").Rows(0).ItemArray)
         Chama(m, "dgvMarcas_CellClick", New DataGridViewCellEventArgs(0, 0))
         m.btnExcluir.PerformClick()
         Assert.Equal(1, Sql("select * from MARCAS").Rows.Count)

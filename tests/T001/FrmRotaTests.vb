@@ -36,8 +36,20 @@ Public Class FrmRotaTests
             f.txtDescricao.Text = "Rota B"
             f.btnSalvar.PerformClick()
             Assert.Equal({"0001|0001|Rota B|"}, tabela("CAD_ROTA"))
+            ' A new route numbers its own stops from 0001.
+            f.btnNovo.PerformClick()
+            f.txtDescricao.Text = "Rota C"
+            f.btnSalvar.PerformClick()
+            f.btnAlterar.PerformClick()
+            For Each parada In {"Portao", "Doca"}
+                f.txtDescricaoOrdem.Text = parada
+                f.btnAddOrdem.PerformClick()
+            Next
+            Assert.Equal({"0001|0001|0001|Portaria", "0001|0002|0001|Portao", "0001|0002|0002|Doca"}, tabela("CAD_ROTA_ORDEM"))
+            f.dgvRotasCadastradas.CurrentCell = f.dgvRotasCadastradas.Rows(0).Cells(0)
+            Cadastros.Chama(f, "GridPesquisa_CellClick", New DataGridViewCellEventArgs(0, 0))
             f.btnExcluir.PerformClick()
-            Assert.Empty(tabela("CAD_ROTA"))
+            Assert.Equal({"0001|0002|Rota C|"}, tabela("CAD_ROTA"))
         Finally
             InicioTests.Encerra()
         End Try
