@@ -35,6 +35,7 @@ Public Class configBd
             ' StreamWriter overwrites the whole file on each save, and validation runs first so a
             ' rejected form leaves the existing file untouched.
             Using W As New StreamWriter(Application.StartupPath & "\" & "WelbeRa.ini")
+                W.NewLine = vbCrLf ' the programs split the file on CRLF (clsBD.vb)
 
                 ' Index 0 is SqlServer and 1 is Firebird, matching the designer's Items order.
                 ' Only SQL Server gets the "|SQL" suffix.
@@ -97,7 +98,7 @@ Public Class configBd
             Else
 
                 oDB.ConnectionString = "Provider=ZStyle IBOLE Provider;" & _
-                                "Data Source=" & Me.txtCaminho.Text & ";" & _
+                                "Data Source=" & Me.txtCaminho.Text & "\Welbera.fdb;" & _
                                 "UID=" & IIf(Me.txtUsuario.Text = "", "SYSDBA", Me.txtUsuario.Text) & ";" & _
                                 "password=" & IIf(Me.txtSenha.Text = "", "masterkey", Me.txtSenha.Text)
 
