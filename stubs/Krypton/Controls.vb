@@ -200,6 +200,12 @@ Namespace ComponentFactory.Krypton.Toolkit
             End Get
         End Property
 
+        ' Mono lays the panel out only on a later resize: lay it out as soon as the box is shown.
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            PerformLayout()
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
