@@ -206,6 +206,23 @@ Namespace ComponentFactory.Krypton.Toolkit
             PerformLayout()
         End Sub
 
+        ' The designer places the content for the box's size while the panel still has its default one: the first layout
+        ' gives the panel its size, then measures the content's anchors from it, so nothing moves.
+        Private Medido As Boolean
+
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            If Not Medido AndAlso Panel.Controls.Count > 0 Then
+                Medido = True
+                Panel.SuspendLayout()
+                Panel.Bounds = DisplayRectangle
+                For Each c As Control In Panel.Controls
+                    Panel.LayoutEngine.InitLayout(c, BoundsSpecified.All)
+                Next
+                Panel.ResumeLayout()
+            End If
+            MyBase.OnLayout(e)
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
