@@ -856,7 +856,7 @@ Partial Class Cad_Funcionarios
         'Btncad_setor
         Me.Btncad_setor.AutoSize = True
         Me.Btncad_setor.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.LowProfile
-        Me.Btncad_setor.Location = New System.Drawing.Point(295, 143)
+        Me.Btncad_setor.Location = New System.Drawing.Point(295, 23)
         Me.Btncad_setor.Name = "Btncad_setor"
         Me.Btncad_setor.Size = New System.Drawing.Size(23, 23)
         Me.Btncad_setor.TabIndex = 81
@@ -865,7 +865,7 @@ Partial Class Cad_Funcionarios
         'setores
         Me.setores.AutoSize = True
         Me.setores.ButtonStyle = ComponentFactory.Krypton.Toolkit.ButtonStyle.LowProfile
-        Me.setores.Location = New System.Drawing.Point(271, 143)
+        Me.setores.Location = New System.Drawing.Point(271, 23)
         Me.setores.Name = "setores"
         Me.setores.Size = New System.Drawing.Size(23, 23)
         Me.setores.TabIndex = 80

@@ -70,6 +70,7 @@ Partial Class Cad_empresas
         Me.Controls.Add(Me.hdkEmpresas)
         Me.Name = "Cad_empresas"
         Me.Text = "Cadastro de Empresas"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub

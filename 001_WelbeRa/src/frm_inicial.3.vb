@@ -29,8 +29,8 @@ Partial Public Class frm_inicial
     End Sub
 
     Private Sub FuncionariosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FuncionariosToolStripMenuItem.Click
-        Cad_Funcionarios.Show()
         Cad_Funcionarios.MdiParent = Me
+        Cad_Funcionarios.Show()
     End Sub
 
     Private Sub AcessoOcasionalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcessoOcasionalToolStripMenuItem.Click
@@ -39,8 +39,8 @@ Partial Public Class frm_inicial
     End Sub
 
     Private Sub VisitantesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VisitantesToolStripMenuItem.Click
-        Cad_Visitantes.Show()
         Cad_Visitantes.MdiParent = Me
+        Cad_Visitantes.Show()
     End Sub
 
     Private Sub BilhetesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BilhetesToolStripMenuItem.Click
@@ -430,19 +430,19 @@ Partial Public Class frm_inicial
     End Sub
 
     Private Sub ToolStripButton6_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFuncionarios.Click
-        Cad_Funcionarios.Show()
         Cad_Funcionarios.MdiParent = Me
+        Cad_Funcionarios.Show()
 
     End Sub
 
     Private Sub ToolStripButton13_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
-        Cad_configuracoes.Show()
         Cad_configuracoes.MdiParent = Me
+        Cad_configuracoes.Show()
     End Sub
 
     Private Sub ToolStripButton5_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVisitantes.Click
-        Cad_Visitantes.Show()
         Cad_Visitantes.MdiParent = Me
+        Cad_Visitantes.Show()
     End Sub
 
     Private Sub DorsanexRemoteAcessoRemotoParaSuporteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DorsanexRemoteAcessoRemotoParaSuporteToolStripMenuItem.Click
@@ -460,8 +460,8 @@ Partial Public Class frm_inicial
     Private Sub AlterarLicençasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlterarLicençasToolStripMenuItem.Click
         ' confirma is set to 1 before Show, so it already holds 1 when Cad_licencas loads.
         confirma = 1
-        Cad_licencas.Show()
         Cad_licencas.MdiParent = Me
+        Cad_licencas.Show()
 
     End Sub
 

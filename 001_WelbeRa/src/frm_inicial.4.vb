@@ -184,8 +184,8 @@ Partial Public Class frm_inicial
     End Sub
 
     Private Sub LogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogToolStripMenuItem.Click
-        frm_log.Show()
         frm_log.MdiParent = Me
+        frm_log.Show()
     End Sub
 
 

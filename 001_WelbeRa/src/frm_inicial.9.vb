@@ -243,19 +243,17 @@ Partial Public Class frm_inicial
     ''' </summary>
     Private Sub MarcasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MarcasToolStripMenuItem.Click
 
-        Cad_Marcas.Show()
         ' Assigning MdiParent requires this form to be an MDI container, or Windows Forms throws.
-        ' Show runs first, so the window is only placed inside this form once this line runs.
         Cad_Marcas.MdiParent = Me
+        Cad_Marcas.Show()
     End Sub
 
     ''' <summary>
-    ''' Opens the models window inside this main window, in the same order as the makes window:
-    ''' shown first, then made a child of this form.
+    ''' Opens the models window inside this main window, in the same order as the makes window.
     ''' </summary>
     Private Sub ModelosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModelosToolStripMenuItem.Click
-        Cad_Modelos.Show()
         Cad_Modelos.MdiParent = Me
+        Cad_Modelos.Show()
     End Sub
 
 

@@ -42,6 +42,7 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Sub New()
             Values = New KryptonValues(Me)
             StateCommon = New PaletteState(Me)
+            AutoSize = True
         End Sub
     End Class
 
@@ -59,6 +60,11 @@ Namespace ComponentFactory.Krypton.Toolkit
             MyBase.OnLinkClicked(e)
             RaiseEvent LinkClicked(Me, e)
         End Sub
+
+        ' Mono measures a link narrower than it draws it: room for the last letter.
+        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+            Return MyBase.GetPreferredSize(proposedSize) + New Size(3, 0)
+        End Function
     End Class
 
     Public Class KryptonCheckBox
@@ -70,6 +76,11 @@ Namespace ComponentFactory.Krypton.Toolkit
             Values = New KryptonValues(Me)
             AutoSize = True
         End Sub
+
+        ' As wide as the toolkit's glyph and the text (Mono's own glyph is wider and covers the next control).
+        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+            Return New Size(17 + TextRenderer.MeasureText(Text, Font).Width, MyBase.GetPreferredSize(proposedSize).Height)
+        End Function
     End Class
 
     Public Class KryptonRadioButton
@@ -83,6 +94,11 @@ Namespace ComponentFactory.Krypton.Toolkit
             AutoSize = True
             StateCommon = New PaletteState(Me)
         End Sub
+
+        ' As wide as the toolkit's glyph and the text (Mono's own glyph is wider and covers the next control).
+        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+            Return New Size(17 + TextRenderer.MeasureText(Text, Font).Width, MyBase.GetPreferredSize(proposedSize).Height)
+        End Function
     End Class
 
     Public Class KryptonTextBox
@@ -254,6 +270,13 @@ Namespace ComponentFactory.Krypton.Toolkit
             DoubleBuffered = True
         End Sub
 
+        ' The toolkit's bar sizes itself to one line of heading.
+        Protected Overrides ReadOnly Property DefaultSize As Size
+            Get
+                Return New Size(200, 31)
+            End Get
+        End Property
+
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
             Invalidate()
@@ -278,6 +301,9 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonForm
         Inherits Form
+
+        ' Kept only: Mono takes room for a hidden icon from a borderless form's client area.
+        Public Shadows Property ShowIcon As Boolean
     End Class
 
     Public Class KryptonManager
