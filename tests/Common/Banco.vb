@@ -8,6 +8,12 @@ Public Module Banco
         If Respostas IsNot Nothing Then Respostas.Stop()
         FbConnection.ClearAllPools()
         Pasta = Path.Combine(Path.GetTempPath(), "welbera-teste")
+        ' What an earlier run left beside the databases that db.sh makes anew (exported files, other databases) goes too.
+        If Directory.Exists(Pasta) Then
+            For Each a In Directory.GetFiles(Pasta).Where(Function(n) Not {"Welbera.fdb", "Fotos.fdb", "Receita.fdb"}.Contains(Path.GetFileName(n)))
+                File.Delete(a)
+            Next
+        End If
         Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Raiz, "scripts", "db.sh") & """ fresh """ & Pasta & """") With {.UseShellExecute = False})
         p.WaitForExit()
         If p.ExitCode <> 0 Then Throw New Exception("scripts/db.sh fresh failed")
