@@ -76,11 +76,6 @@ Namespace ComponentFactory.Krypton.Toolkit
             Values = New KryptonValues(Me)
             AutoSize = True
         End Sub
-
-        ' As wide as the toolkit's glyph and the text (Mono's own glyph is wider and covers the next control).
-        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
-            Return New Size(17 + TextRenderer.MeasureText(Text, Font).Width, MyBase.GetPreferredSize(proposedSize).Height)
-        End Function
     End Class
 
     Public Class KryptonRadioButton
@@ -94,11 +89,6 @@ Namespace ComponentFactory.Krypton.Toolkit
             AutoSize = True
             StateCommon = New PaletteState(Me)
         End Sub
-
-        ' As wide as the toolkit's glyph and the text (Mono's own glyph is wider and covers the next control).
-        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
-            Return New Size(17 + TextRenderer.MeasureText(Text, Font).Width, MyBase.GetPreferredSize(proposedSize).Height)
-        End Function
     End Class
 
     Public Class KryptonTextBox
