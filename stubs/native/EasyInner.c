@@ -89,15 +89,19 @@ MSG(DefinirMensagemEntradaOffLine) MSG(DefinirMensagemSaidaOffLine) MSG(DefinirM
 MSG(DefinirMensagemPadraoMudancaOffLine) MSG(DefinirMensagemPadraoMudancaOnLine)
 ENVIA(EnviarConfiguracoes) ENVIA(EnviarMensagensOffLine) ENVIA(EnviarConfiguracoesMudancaAutomaticaOnLineOffLine)
 
-/* Next line "terminal ..." of a file for this terminal; each line is read once per terminal */
+/* Next line "terminal ..." of a file for this terminal; each line is read once per terminal, across starts too
+   (the position is kept in <file>.<terminal>) */
 static int proxima(int inner, const char *var, const char *arq, long *pos, char *linha)
 {
-	char p[512]; FILE *f; int t, achou = 0;
-	caminho(p, var, arq);
+	char p[512], q[530]; FILE *f; int t, achou = 0;
+	caminho(p, var, arq); snprintf(q, sizeof q, "%s.%d", p, inner);
+	if (!*pos && (f = fopen(q, "r"))) { if (fscanf(f, "%ld", pos) != 1) *pos = 0; fclose(f); }
 	if (!(f = fopen(p, "r"))) return 0;
+	fseek(f, 0, SEEK_END); if (*pos > ftell(f)) *pos = 0;
 	fseek(f, *pos, SEEK_SET);
 	while (!achou && fgets(linha, 256, f)) { *pos = ftell(f); achou = sscanf(linha, "%d", &t) == 1 && t == inner; }
 	fclose(f);
+	if ((f = fopen(q, "w"))) { fprintf(f, "%ld\n", *pos); fclose(f); }
 	return achou;
 }
 
