@@ -4,7 +4,7 @@ Public Class frm_inicial
     Private Sub frm_inicial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Dir(Application.StartupPath & "\WelbeRa.ini") = "" Then configBd.ShowDialog()
         BaseFirebird = 1
-        'A empresa escolhida no início do 001: a primeira cadastrada, ou a de demonstração quando não há nenhuma
+        ' The company 001 takes at its start: the first registered one, or the demo company 0001 when there is none.
         Dim empresas = retTabela("Select CodEmpresa from Cad_Empresas order by CodEmpresa")
         Empresa = If(empresas.Rows.Count > 0, empresas.Rows(0)(0).ToString, "0001")
         V_ExFuncVis = "S"
