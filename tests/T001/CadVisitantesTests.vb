@@ -81,12 +81,7 @@ Public Class CadVisitantesTests
         Sql("insert into CAD_CRACHAS (CODIGOCRACHA, USADO) values ('0000000000004444', 'N')")
         f.btnAlterar.PerformClick()
         ' The lookup is modal and lists the free cards only: pick its first row once it shows.
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim p = Application.OpenForms.OfType(Of PesquisaCracha).FirstOrDefault()
-                               If p IsNot Nothing AndAlso p.Visible Then t.Stop() : Chama(p, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0))
-                           End Sub
-        t.Start()
+        Ao("PesquisaCracha", Sub(p) Chama(p, "DataGridView1_CellClick", New DataGridViewCellEventArgs(0, 0)))
         f.btnBuscaCracha.PerformClick()
         Assert.True(f.Enabled)
         f.btnSalvar.PerformClick()

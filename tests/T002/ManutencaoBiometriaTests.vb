@@ -188,16 +188,12 @@ Public Class ManutencaoBiometriaTests
         f.chkTodas.Checked = True
         Banco.Responder(DialogResult.OK)
         Dim lista As String() = Nothing
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim l = NordeZo.My.MyProject.Forms.frmListaFuncBioCatraca
-                               If Not l.Visible Then Return
-                               t.Stop()
-                               lista = l.lstFunc.Items.Cast(Of String).ToArray()
-                               l.btnExportarTxt.PerformClick()
-                               l.btnFechar.PerformClick()
-                           End Sub
-        t.Start()
+        Ao("frmListaFuncBioCatraca", Sub(d)
+                                         Dim l = CType(d, frmListaFuncBioCatraca)
+                                         lista = l.lstFunc.Items.Cast(Of String).ToArray()
+                                         l.btnExportarTxt.PerformClick()
+                                         l.btnFechar.PerformClick()
+                                     End Sub)
         f.btnFuncBioCatraca.PerformClick()
         Assert.True(f.Enabled)
         Assert.Equal({"00000001 - 0000001234567890 - ANA", "00000004 - 0000005555555555 - DIEGO"}, lista)

@@ -114,14 +114,11 @@ Public Class InicialTests
     Public Sub ComSenhaSoParaFecharOOffLinePedeLoginECancelarMantemOnline()
         Dim f = Abre()
         Sql("update PARAMETROS set SOLICITALOGIN = '1'")
-        Dim versao = "", t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim l = Application.OpenForms.OfType(Of frm_login).FirstOrDefault()
-                               If l Is Nothing OrElse Not l.Visible Then Exit Sub
-                               t.Stop() : versao = l.txtversao.Text
-                               l.Button2.PerformClick()
-                           End Sub
-        t.Start()
+        Dim versao = ""
+        Ao("frm_login", Sub(d)
+                            versao = CType(d, frm_login).txtversao.Text
+                            CType(d, frm_login).Button2.PerformClick()
+                        End Sub)
         f.cmdParar.Enabled = True
         f.cmdParar.PerformClick()
         ' The login was prepared (version shown), not hidden at once.
@@ -132,15 +129,11 @@ Public Class InicialTests
     <Fact>
     Public Sub DesativaOTerminalComSenha()
         Dim f = Abre()
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim s = Application.OpenForms.OfType(Of frm_SenhaAtivo).FirstOrDefault()
-                               If s Is Nothing OrElse Not s.Visible Then Exit Sub
-                               t.Stop()
-                               s.txtlogin.Text = "ADM" : s.txtsenha.Text = "123"
-                               s.Button1.PerformClick()
-                           End Sub
-        t.Start()
+        Ao("frm_SenhaAtivo", Sub(d)
+                                 Dim s = CType(d, frm_SenhaAtivo)
+                                 s.txtlogin.Text = "ADM" : s.txtsenha.Text = "123"
+                                 s.Button1.PerformClick()
+                             End Sub)
         Chama(f, "GridEquipamentos_CellContentClick", f.GridEquipamentos, New DataGridViewCellEventArgs(3, 0))
         Assert.Equal("N", Sql("select ATIVO from CAD_EQUIPAMENTO where NUMEROEQUIPAMENTO = '0001'").Rows(0)(0))
         Assert.Equal(False, f.GridEquipamentos.Rows(0).Cells(3).Value)
