@@ -733,6 +733,7 @@ Public Class Cad_Feriados
         txtDescricao.Text = retDado("Descricao").ToString
         If BaseFirebird = 1 Then
             txtData.Value = retDado("Dia")
+            txtcodigo.Text = Consulta("select Codigo from Cad_Feriados where Dia = ?", retDado("Dia")).Rows(0)(0).ToString
         Else
             txtData.Text = retDado("Data").ToString
 
@@ -765,6 +766,7 @@ Public Class Cad_Feriados
 
         If BaseFirebird = 1 Then
             txtData.Value = retDado("Dia")
+            txtcodigo.Text = Consulta("select Codigo from Cad_Feriados where Dia = ?", retDado("Dia")).Rows(0)(0).ToString
         Else
             txtData.Text = retDado("Data").ToString
 
