@@ -357,10 +357,10 @@ Partial Public Class Cad_Visitantes
             m_ip = IntPtr.Zero
         End If
         m_ip = cam.Click()
-        ' Copied into a bitmap of its own, since the frame buffer is freed below.
-        Dim b As New Bitmap(New Bitmap(cam.Width, cam.Height, cam.Stride, Imaging.PixelFormat.Format24bppRgb, m_ip))
+        Dim b As New Bitmap(cam.Width, cam.Height, cam.Stride, Imaging.PixelFormat.Format24bppRgb, m_ip)
         b.RotateFlip(RotateFlipType.RotateNoneFlipY)
-        FotoFuncionario.Image = b
+        ' Copied into a bitmap of its own, since the frame buffer is freed below.
+        FotoFuncionario.Image = New Bitmap(b)
         FotoFuncionario.Visible = True
         FotoFuncionario.Refresh()
         If txtcodigo.Text = "" Then

@@ -8,11 +8,11 @@ Partial Class cad_visitas
     Private Sub KryptonButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KryptonButton9.Click
         Dinamico = 1
 
+        Cad_Visitantes.MdiParent = frm_inicial
         Cad_Visitantes.Show()
         Me.Visible = False
 
         With Cad_Visitantes
-            .MdiParent = frm_inicial
             .txtdata.Text = Today.ToShortDateString
 
             .txtTipodoc.SelectedIndex = 0

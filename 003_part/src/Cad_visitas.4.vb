@@ -109,9 +109,9 @@ Partial Public Class cad_visitas
     End Sub
     Private Sub KryptonButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles KryptonButton1.Click
         Dinamico = 1
+        Cad_Visitantes.MdiParent = frm_inicial
         Cad_Visitantes.Show()
         Me.Visible = False
-        Cad_Visitantes.MdiParent = frm_inicial
         Cad_Visitantes.txtdata.Text = Today.ToShortDateString
         Cad_Visitantes.txtTipodoc.SelectedIndex = 0
         Cad_Visitantes.TabControl1.Enabled = True

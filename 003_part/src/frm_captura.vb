@@ -218,9 +218,11 @@ Public Class frm_captura
             m_ip = IntPtr.Zero
         End If
         m_ip = cam.Click()
-        Dim b As Bitmap = New Bitmap(New Bitmap(cam.Width, cam.Height, cam.Stride, PixelFormat.Format24bppRgb, m_ip))
+        Dim b As Bitmap = New Bitmap(cam.Width, cam.Height, cam.Stride, PixelFormat.Format24bppRgb, m_ip)
         ' Flips the rows top to bottom; without it the photo shows upside down.
         b.RotateFlip(RotateFlipType.RotateNoneFlipY)
+        ' Copied into a bitmap of its own, since the frame buffer is freed below.
+        b = New Bitmap(b)
 
         picCaptura.Image = b
 

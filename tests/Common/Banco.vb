@@ -75,6 +75,14 @@ Public Module Banco
         t.Start()
     End Sub
 
+    ' A click as a person gives it, on the screen where the control shows (xdotool), so what covers the control takes it.
+    Public Sub Clica(ByVal c As Control)
+        Espera(300)
+        Dim pt = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+        Process.Start("xdotool", "mousemove " & pt.X & " " & pt.Y & " click 1").WaitForExit()
+        Espera(300)
+    End Sub
+
     Public Sub Espera(ByVal ms As Integer)
         Dim fim = Now.AddMilliseconds(ms)
         While Now < fim

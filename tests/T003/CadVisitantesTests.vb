@@ -19,8 +19,15 @@ Public Class CadVisitantesTests
         Assert.Equal({"00000003", "55", "0001"}, {r("CODIGO"), r("RG"), r("CODEMPRESA")})
         Assert.Equal({"123.456.789-09", "(11) 3333-4444"}, {r("CPF"), r("TELEFONE")})
         Assert.Equal("3", Sql("select FUNCIONARIO from PARAMETROS").Rows(0)(0))
-        Assert.Equal(640, funcoes.MostrarFotoFuncVis("00000003").Width)
-        c.btn_close.PerformClick()
+        Dim foto As Drawing.Bitmap = funcoes.MostrarFotoFuncVis("00000003")
+        Assert.Equal(640, foto.Width)
+        ' Upright: the frame's dark corner is at the top.
+        Assert.True(foto.GetPixel(0, 0).R < foto.GetPixel(0, foto.Height - 1).R)
+        Clica(c.btn_close)
+        Assert.True(v.Visible)
+        ' The other opener; the screen closes by a click again.
+        v.KryptonButton9.PerformClick()
+        Clica(CadVisitasTests.Janela(Of Cad_Visitantes)().btn_close)
         Assert.True(v.Visible)
         p.Close()
     End Sub

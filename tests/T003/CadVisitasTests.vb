@@ -57,8 +57,11 @@ Public Class CadVisitasTests
         Assert.Equal({"0000000000000007", "00000002 - Bia"}, Sql("select CRACHA, VISITADO from CAD_VISITANTES").Rows(0).ItemArray)
         Assert.Equal("Entrada", Sql("select ENTRADASAIDA from EQUIPAMENTO").Rows(0)(0))
         Assert.Equal(1, Sql("select * from LOG where TELA = 'Cad. Visitas'").Rows.Count)
-        Assert.Equal(640, funcoes.MostrarFotoVisitas("00000001").Width)
-        Assert.Equal(640, funcoes.MostrarFotoFuncVis("00000001").Width)
+        For Each foto As Drawing.Bitmap In {funcoes.MostrarFotoVisitas("00000001"), funcoes.MostrarFotoFuncVis("00000001")}
+            Assert.Equal(640, foto.Width)
+            ' Upright: the frame's dark corner is at the top.
+            Assert.True(foto.GetPixel(0, 0).R < foto.GetPixel(0, foto.Height - 1).R)
+        Next
         Assert.Equal(1, v.DataGridView1.RowCount)
         Chama(v, "DataGridView1_Click", EventArgs.Empty)
         Assert.Equal({"Ana", "0000000000000007", "Fiat"}, {v.txtnome.Text, v.txtcracha.Text, v.txtMarca.Text})
