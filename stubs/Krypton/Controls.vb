@@ -60,11 +60,6 @@ Namespace ComponentFactory.Krypton.Toolkit
             MyBase.OnLinkClicked(e)
             RaiseEvent LinkClicked(Me, e)
         End Sub
-
-        ' Mono measures a link narrower than it draws it: room for the last letter.
-        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
-            Return MyBase.GetPreferredSize(proposedSize) + New Size(3, 0)
-        End Function
     End Class
 
     Public Class KryptonCheckBox
