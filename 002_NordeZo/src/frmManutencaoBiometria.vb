@@ -145,13 +145,13 @@ Public Class frmManutencaoBiometria
                         pgbProgresso.Increment(1)
                     Next
                     FinalizaConexao()
-                    FecharArqTerminou()
 
                     lstResultados.Items.Add("Finalizando...")
                     lstResultados.SelectedIndex = lstResultados.Items.Count - 1
                 End If
 
             End If
+            FecharArqTerminou()
 
             CarregarGrid()
             chkSelecionarTodos.Checked = False
@@ -267,13 +267,13 @@ Public Class frmManutencaoBiometria
                         pgbProgresso.Increment(1)
                     Next
                     FinalizaConexao()
-                    FecharArqTerminou()
 
                     lstResultados.Items.Add("Finalizando...")
                     lstResultados.SelectedIndex = lstResultados.Items.Count - 1
                 End If
 
             End If
+            FecharArqTerminou()
 
             CarregarGrid()
             chkSelecionarTodos.Checked = False
@@ -357,13 +357,13 @@ Public Class frmManutencaoBiometria
                         pgbProgresso.Increment(1)
                     Next
                     FinalizaConexao()
-                    FecharArqTerminou()
 
                     lstResultados.Items.Add("Finalizando...")
                     lstResultados.SelectedIndex = lstResultados.Items.Count - 1
                 End If
 
             End If
+            FecharArqTerminou()
 
             CarregarGrid()
             chkSelecionarTodos.Checked = False
@@ -833,7 +833,11 @@ Public Class frmManutencaoBiometria
 
                     lstResultados.Items.Add("Processo concluído.")
                     lstResultados.SelectedIndex = lstResultados.Items.Count - 1
+                Else
+                    FecharArqTerminou()
                 End If
+            Else
+                FecharArqTerminou()
             End If
             desabilitarControles(True)
         Catch

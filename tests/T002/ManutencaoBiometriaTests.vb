@@ -141,13 +141,8 @@ Public Class ManutencaoBiometriaTests
         Assert.True(f.btnRecebeBio.Enabled)
     End Sub
 
-    ' 004 on-line: it takes Esperar.txt (closing its port), and takes Terminou.txt back when 002 is done.
-    <Fact>
-    Public Sub EnviaAoTerminalOsModelosDeDigitaisComO004OnLine()
-        Prepara()
-        Sql("insert into DIGITAIS (CRACHA, TEMPLATE) values ('1234567890', @p0)", String.Join(",", Modelo("1234567890", 7)))
-        Dim f = Abre()
-        Marca(f, "ANA", "BRUNO")
+    ' 004 on-line: it takes Esperar.txt (closing its port), and takes Terminou.txt back when 002 is done; the function tells whether it has.
+    Private Shared Function O004OnLine() As Func(Of Boolean)
         Dim terminou = Path.Combine(Application.StartupPath, "Terminou.txt"), devolvida = False
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
@@ -155,10 +150,20 @@ Public Class ManutencaoBiometriaTests
                                If File.Exists(terminou) Then File.Delete(terminou) : devolvida = True : t.Stop()
                            End Sub
         t.Start()
+        Return Function() devolvida
+    End Function
+
+    <Fact>
+    Public Sub EnviaAoTerminalOsModelosDeDigitaisComO004OnLine()
+        Prepara()
+        Sql("insert into DIGITAIS (CRACHA, TEMPLATE) values ('1234567890', @p0)", String.Join(",", Modelo("1234567890", 7)))
+        Dim f = Abre()
+        Marca(f, "ANA", "BRUNO")
+        Dim devolvida = O004OnLine()
         Banco.Responder(DialogResult.OK)
         f.btnEnviaBio.PerformClick()
         Espera(300)
-        Assert.True(devolvida)
+        Assert.True(devolvida())
         Assert.Equal({"1234567890"}, Terminal())
         Assert.Equal(Modelo("1234567890", 7), File.ReadAllBytes(Bio))
     End Sub
@@ -198,6 +203,20 @@ Public Class ManutencaoBiometriaTests
         Assert.True(f.Enabled)
         Assert.Equal({"00000001 - 0000001234567890 - ANA", "00000004 - 0000005555555555 - DIEGO"}, lista)
         Assert.Equal({"0001 - 00000001 - 0000001234567890 - ANA", "0001 - 00000004 - 0000005555555555 - DIEGO"}, File.ReadAllLines(Path.Combine(Application.StartupPath, "Func_Com_Bio_Catraca.txt")))
+    End Sub
+
+    ' A company with no employees: nothing reaches the terminal, and 004 still gets its port back.
+    <Fact>
+    Public Sub ListaDeEmpresaSemFuncionariosDevolveAPortaAo004()
+        Prepara()
+        Sql("insert into CAD_EMPRESAS (CODEMPRESA, RAZAO) values ('0003', 'Tres')")
+        Dim f = Abre()
+        f.cmbEmpresa.SelectedIndex = 2
+        Dim devolvida = O004OnLine()
+        f.btnFuncBioCatraca.PerformClick()
+        Espera(300)
+        Assert.True(devolvida())
+        Assert.True(f.btnFuncBioCatraca.Enabled)
     End Sub
 
     <Fact>
