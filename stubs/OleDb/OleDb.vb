@@ -68,8 +68,13 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        ' A database file the server can't open (isc_io_error) is told in the IBOLE provider's words, which the callers test for.
         Public Sub Open()
-            Fb.Open()
+            Try
+                Fb.Open()
+            Catch ex As FbException When ex.ErrorCode = 335544344
+                Throw New Runtime.InteropServices.ExternalException("I/O error for file """ & Fb.Database & """", ex)
+            End Try
         End Sub
 
         Public Sub Close()

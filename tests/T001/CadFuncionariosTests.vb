@@ -63,6 +63,26 @@ Public Class CadFuncionariosTests
         Fecha(f)
     End Sub
 
+    ' A photo folder that holds no Fotos.fdb: the photo goes to the program's own Fotos.fdb, made from the template.
+    <Fact>
+    Public Sub PastaDeFotosSemBancoGuardaAFotoNoFotosDoPrograma()
+        Dim f = Abre()
+        Dim ini = Path.Combine(Application.StartupPath, "WelbeRa.ini"), proprio = Path.Combine(Application.StartupPath, "Fotos.fdb")
+        Dim linhas = File.ReadAllLines(ini)
+        linhas(1) = "[Caminho do txt e Fotos   ] - " & Path.Combine(Banco.Pasta, "Fotos")
+        File.WriteAllLines(ini, linhas)
+        File.Delete(proprio)
+        f.btnNovo.PerformClick()
+        f.txtNome.Text = "Ana"
+        f.btnIniciar.PerformClick()
+        f.btnCapturar.PerformClick()
+        f.btnSalvar.PerformClick()
+        Assert.True(File.Exists(proprio))
+        Assert.Equal(640, funcoes.MostrarFotoFuncVis("00000002").Width)
+        Fecha(f)
+        File.Delete(proprio)
+    End Sub
+
     <Fact>
     Public Sub AlterarTrocaOCartaoRegravaOsTerminaisEODesligadoSomeDaLista()
         Dim f = Abre()
