@@ -45,12 +45,12 @@ Public Class CadFeriadosTests
         Assert.Equal(8, f.dgvFeriadosCadastrados.RowCount)
         Assert.Equal(8, Sql("select distinct CODIGO from CAD_FERIADOS").Rows.Count)
         ' A holiday edited after the last one was saved keeps its own code.
-        Dim codigo = Sql("select CODIGO from CAD_FERIADOS where DESCRICAO = 'Tiradentes'").Rows(0)(0)
+        Dim codigo = Sql("select CODIGO from CAD_FERIADOS where DESCRICAO = @p0", "Tiradentes").Rows(0)(0)
         f.dgvFeriadosCadastrados.CurrentCell = f.dgvFeriadosCadastrados.Rows(1).Cells(0)
         f.btnAlterar.PerformClick()
         f.txtDescricao.Text = "Dia de Tiradentes"
         f.btnSalvar.PerformClick()
-        Assert.Equal(codigo, Sql("select CODIGO from CAD_FERIADOS where DESCRICAO = 'Dia de Tiradentes'").Rows(0)(0))
+        Assert.Equal(codigo, Sql("select CODIGO from CAD_FERIADOS where DESCRICAO = @p0", "Dia de Tiradentes").Rows(0)(0))
         Fecha(f)
     End Sub
 

@@ -209,7 +209,7 @@ Public Class ManutencaoBiometriaTests
     <Fact>
     Public Sub ListaDeEmpresaSemFuncionariosDevolveAPortaAo004()
         Prepara()
-        Sql("insert into CAD_EMPRESAS (CODEMPRESA, RAZAO) values ('0003', 'Tres')")
+        Sql("insert into CAD_EMPRESAS (CODEMPRESA, RAZAO) values (@p0, @p1)", "0003", "Tres")
         Dim f = Abre()
         f.cmbEmpresa.SelectedIndex = 2
         Dim devolvida = O004OnLine()
