@@ -37,8 +37,8 @@ Public Class BD
         Dim i As Integer
         If funcoes.ArqIni(0) = "SQL" Then
             If InStr(sql, "CONTAINING", vbTextCompare) > 0 Then
-                i = sql.IndexOf("'", sql.IndexOf("'", sql.IndexOf("CONTAINING")) + 1)
-                sql = Left(sql, i).Replace("CONTAINING '", "LIKE '%") & "%'" & Right(sql, Len(sql) - i - 1)
+                i = sql.IndexOf("'", sql.IndexOf("'", sql.IndexOf("CONTAINING", StringComparison.OrdinalIgnoreCase)) + 1)
+                sql = Replace(Left(sql, i), "CONTAINING '", "LIKE '%", , , CompareMethod.Text) & "%'" & Right(sql, Len(sql) - i - 1)
             End If
         End If
 
@@ -68,7 +68,7 @@ Public Class BD
             Else
                 da = New OleDbDataAdapter(sql, cn)
                 da.Fill(dt)
-                dr = dt.Rows(0)
+                If dt.Rows.Count > 0 Then dr = dt.Rows(0) Else dr = Nothing
                 da.Dispose()
                 Return dr
             End If
@@ -104,7 +104,7 @@ Public Class BD
                 Return Nothing : Exit Function
             Else
                 cmd = New OleDbCommand(sql, cn)
-                Return cmd.ExecuteScalar.ToString
+                Return Convert.ToString(cmd.ExecuteScalar)
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
