@@ -115,9 +115,9 @@ Public Class Cad_Empresasvisitantes
             cmbUf.Focus()
 
         Else
-            ' Captured before AumentaCodigo rewrites txtCodigo, so it holds the code shown when
-            ' Save was pressed. The loop below compares it in four-digit form, e.g. "7" becomes
-            ' "0007".
+            ' Holds the code shown when Save was pressed; the Novo path sets it again once
+            ' AumentaCodigo assigns the new code. The loop below compares it in four-digit form,
+            ' e.g. "7" becomes "0007".
             Codigoatulizaempresa = txtCodigo.Text
 
 
@@ -129,6 +129,7 @@ Public Class Cad_Empresasvisitantes
                 ' Must run before the INSERT is built, because the CodEmpresa value below is read
                 ' back from txtCodigo.
                 AumentaCodigo()
+                Codigoatulizaempresa = txtCodigo.Text
 
                 sql += " INSERT INTO CAD_EMPRESAS_VISITANTES(Razao,"
                 sql += " CodEmpresa,"
@@ -599,6 +600,7 @@ Public Class Cad_Empresasvisitantes
         Dim br As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.WhiteSmoke, Color.LightBlue, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
         'Associamos ao Pincel uma seqüência de cores distintas.
         e.Graphics.FillRectangle(br, rect)
+        br.Dispose()
     End Sub
 
     Private Sub TabPage1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles TabPage1.Paint, TabPage2.Paint
@@ -609,6 +611,7 @@ Public Class Cad_Empresasvisitantes
         Dim br As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.WhiteSmoke, Color.LightBlue, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
         'Associamos ao Pincel uma seqüência de cores distintas.
         e.Graphics.FillRectangle(br, rect)
+        br.Dispose()
     End Sub
 
     Private Sub KryptonDataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvEmpresasVisitantesCadastradas.CellClick
