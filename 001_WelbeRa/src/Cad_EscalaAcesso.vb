@@ -761,6 +761,7 @@ Public Class Cad_EscalaAcesso
                                                        Drawing2D.LinearGradientMode.Horizontal)
 
         e.Graphics.FillRectangle(GradientContent, PainterRec)
+        GradientContent.Dispose()
 
     End Sub
 
@@ -873,9 +874,9 @@ Public Class Cad_EscalaAcesso
 
         sqlA = ""
         ' Codigo arrives as "0012" and is turned into the bare number 12 for an unquoted
-        ' comparison. Codigo is set both by clicking a time row and by AumentaCodigoHorarios, so
-        ' the row deleted is whichever of these set it last.
-        sqlA = "Delete From CAD_ESCALADEACESSO_HOR where CODESCALAACESSOHOR = " & Format(Val(Codigo), "0") & ""
+        ' comparison. Codigo is set both by clicking a time row and by AumentaCodigoHorarios, and
+        ' the delete is limited to the schedule shown in txtCodigo.
+        sqlA = "Delete From CAD_ESCALADEACESSO_HOR where CODESCALAACESSOHOR = " & Format(Val(Codigo), "0") & " and CODESCALAACESSO = '" & Format(Val(txtCodigo.Text), "0000") & "'"
         ExecutarComando(sqlA)
         carrega2()
     End Sub
@@ -1020,7 +1021,7 @@ Public Class Cad_EscalaAcesso
 
         End If
         If txtfiltro.SelectedIndex = 0 Then
-            sql = "select Codigo,Descricao,Feriado from CAD_ESCALADEACESSO where  CodEmpresa = '" & Strings.Left(frm_inicial.txtempresa.Text, 4) & "' and Descricao CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%' "
+            sql = "select Codigo,Descricao,Feriado from CAD_ESCALADEACESSO where  CodEmpresa = '" & Strings.Left(frm_inicial.txtempresa.Text, 4) & "' and (Descricao CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%') "
         Else
             sql = "select Codigo,Descricao,Feriado from CAD_ESCALADEACESSO where CodEmpresa = '" & Strings.Left(frm_inicial.txtempresa.Text, 4) & "' and Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%' "
         End If
@@ -1044,7 +1045,7 @@ Public Class Cad_EscalaAcesso
     Private Sub txtpesquisa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPesquisa.KeyPress
         If e.KeyChar = Chr(Keys.Enter) Then
             If txtfiltro.SelectedIndex = 0 Then
-                sql = "select Codigo,Descricao,Feriado from CAD_ESCALADEACESSO where  CodEmpresa = '" & Strings.Left(frm_inicial.txtempresa.Text, 4) & "' and Descricao CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%' "
+                sql = "select Codigo,Descricao,Feriado from CAD_ESCALADEACESSO where  CodEmpresa = '" & Strings.Left(frm_inicial.txtempresa.Text, 4) & "' and (Descricao CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%') "
 
             Else
                 sql = "select Codigo,Descricao,Feriado from CAD_ESCALADEACESSO where CodEmpresa = '" & Strings.Left(frm_inicial.txtempresa.Text, 4) & "' and Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%' "
