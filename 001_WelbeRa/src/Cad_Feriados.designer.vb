@@ -156,7 +156,7 @@ Partial Class Cad_Feriados
     '
     Me.txtAno2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
     Me.txtAno2.FormattingEnabled = True
-    Me.txtAno2.Items.AddRange(New Object() {"2004", "2005", "2006", "2007", "2008", "2009", "2010", "2011", "2012", "2013", "2014", "2015", "2016", "2018"})
+    Me.txtAno2.Items.AddRange(New Object() {"2004", "2005", "2006", "2007", "2008", "2009", "2010", "2011", "2012", "2013", "2014", "2015", "2016", "2017", "2018"})
     Me.txtAno2.Location = New System.Drawing.Point(179, 2)
     Me.txtAno2.Name = "txtAno2"
     Me.txtAno2.Size = New System.Drawing.Size(86, 21)
