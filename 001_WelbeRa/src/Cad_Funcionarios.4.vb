@@ -29,6 +29,7 @@ Partial Public Class Cad_Funcionarios
 
         oConnection = New OleDbConnection(StrConexao)
         oConnection.Open()
+        Try
 
         oDataSet = New DataSet
         oDataAdapter = New OleDbDataAdapter
@@ -54,7 +55,9 @@ Partial Public Class Cad_Funcionarios
         ' Disposing the DataSet does not remove its tables, so Table stays readable after this.
         ' The connection is closed before any UI work.
         oDataSet.Dispose()
-        oConnection.Close()
+        Finally
+            oConnection.Close()
+        End Try
 
         itens = 1
         ' All ten checkboxes are hidden first, so slots without a row stay hidden when the table
@@ -692,6 +695,7 @@ Partial Public Class Cad_Funcionarios
 
         oConnection = New OleDbConnection(StrConexao)
         oConnection.Open()
+        Try
 
 
         oDataSet = New DataSet
@@ -719,7 +723,9 @@ Partial Public Class Cad_Funcionarios
         'Carrega dados em uma Datatable
         Table = oDataSet.Tables(0)
         oDataSet.Dispose()
-        oConnection.Close()
+        Finally
+            oConnection.Close()
+        End Try
 
 
         ' Each list starts with a blank item at index 0, so a slot can hold no schedule. If no
