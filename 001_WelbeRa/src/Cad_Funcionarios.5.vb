@@ -161,6 +161,7 @@ Partial Public Class Cad_Funcionarios
             EquipamentoCadastrado8 = 0
             EquipamentoCadastrado9 = 0
             EquipamentoCadastrado10 = 0
+            ContadorEquipamentos = 0
             For Each oLinha In oTabelaConsulta.Rows
                 If oLinha.Item("CODEQUIPAMENTO").ToString = "0001" Then
                     EquipamentoCadastrado1 = 1
