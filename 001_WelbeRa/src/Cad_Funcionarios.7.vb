@@ -38,6 +38,7 @@ Partial Public Class Cad_Funcionarios
             ' The same table and the columns CODEQUIPAMENTO, QTDACESSOS, HORARIO and
             ' ESCALAACESSOOUPONTO are read in both branches. They must exist under these names in
             ' both databases.
+            Try
             InstrucaoSQL_2 = "Select * from CAD_FUNCIONARIOS_EQUIP where COD_FUNCIONARIO = ?"
 
             Comando_2 = New OleDb.OleDbCommand(InstrucaoSQL_2, ConexaoSQL_2)
@@ -60,7 +61,9 @@ Partial Public Class Cad_Funcionarios
             ' The rows are read after the connection closes. The DataTable holds its own copy of
             ' the fetched rows, so the loop below does not need the connection.
             DataSet_2.Dispose()
-            ConexaoSQL_2.Close()
+            Finally
+                ConexaoSQL_2.Close()
+            End Try
 
             Dim i As Int32
             For Each Trs_2 In TABELA_2.Rows
@@ -305,6 +308,7 @@ Partial Public Class Cad_Funcionarios
             End With
             ' The placeholder is positional here too, so the parameter added below binds to this
             ' single "?".
+            Try
             InstrucaoSQL_2 = "Select * from CAD_FUNCIONARIOS_EQUIP where COD_FUNCIONARIO = ?"
 
             Comando_2 = New OleDb.OleDbCommand(InstrucaoSQL_2, ConexaoSQL_2)
@@ -320,7 +324,9 @@ Partial Public Class Cad_Funcionarios
             ' result leaves every slot as it was.
             TABELA_2 = DataSet_2.Tables(0)
             DataSet_2.Dispose()
-            ConexaoSQL_2.Close()
+            Finally
+                ConexaoSQL_2.Close()
+            End Try
 
             For Each Trs_2 In TABELA_2.Rows
                 ' The rules match the first branch: four-character caption prefix, "Con" for
