@@ -43,7 +43,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", EscalaFuncionario)
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -123,7 +127,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", EscalaFuncionario)
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -206,7 +214,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", EscalaFuncionario)
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -282,7 +294,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", EscalaFuncionario)
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -409,7 +425,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", Format(Val(txtCodigo.Text), "00000000"))
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -459,7 +479,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", Format(Val(txtCodigo.Text), "00000000"))
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -519,7 +543,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", Format(Val(txtCodigo.Text), "0000"))
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -565,7 +593,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", Format(Val(txtCodigo.Text), "0000"))
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -622,7 +654,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", Format(Val(txtCodigo.Text), "00000000"))
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
@@ -667,7 +703,11 @@ Partial Public Class Cad_Funcionarios
                 cmd.Parameters.AddWithValue("?", Format(Val(txtCodigo.Text), "00000000"))
 
                 .SelectCommand = cmd
-                .Fill(dataSet)
+                Try
+                    .Fill(dataSet)
+                Finally
+                    dbconexao.Close()
+                End Try
                 .Dispose()
             End With
             dataSet.AcceptChanges()
