@@ -514,6 +514,7 @@ Public Class Cad_Grupo_Equipamentos
         Dim rectangulo As New Rectangle(0, 0, Me.Width, Me.Height)
         gbrush = New Drawing2D.LinearGradientBrush(rectangulo, Color.WhiteSmoke, Color.LightBlue, Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(gbrush, rectangulo)
+        gbrush.Dispose()
     End Sub
 
     Private Sub TabPage1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
@@ -537,7 +538,7 @@ Public Class Cad_Grupo_Equipamentos
             dt = New DataTable
             currentRow = dgvGruposCadastrados.CurrentRow.Index
             dt = Me.dgvGruposCadastrados.DataSource
-            retDado = dt.Rows(currentRow)
+            retDado = CType(dgvGruposCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
             txtCodigo.Text = retDado("Codigo").ToString()
             txtDescricao.Text = retDado("Descricao").ToString()
             If retDado("ANTIPASSBACK").ToString() = 1 Then
@@ -711,7 +712,9 @@ Public Class Cad_Grupo_Equipamentos
     End Sub
 
     Private Sub arrastaFormulario(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkGrupoEquipamentos.MouseMove, AddressOf arrastaFormulario
     End Sub
 
@@ -721,6 +724,7 @@ Public Class Cad_Grupo_Equipamentos
     ''' </summary>
     Private Sub hdkGrupoEquipamentos_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkGrupoEquipamentos.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkGrupoEquipamentos.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkGrupoEquipamentos.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub
