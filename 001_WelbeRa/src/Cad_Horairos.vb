@@ -55,7 +55,6 @@ Public Class Cad_Horairos
     End Sub
     Private Sub btn_salvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_salvar.Click
         Dim sqll As String = ""
-        If txtcodigo.Text = "" Then
 
             'verifica se esta correta a entrada e a saida
             If Microsoft.VisualBasic.Left(txtentrada1.Text, 2) <= "23" Then
@@ -144,6 +143,7 @@ Public Class Cad_Horairos
             End If
 
 
+        If txtcodigo.Text = "" Then
             'GRAVA O CADASTRO
             Call AumentaCODIGOs()
             sqll = ""
@@ -387,7 +387,7 @@ Public Class Cad_Horairos
         Dim tabeladados As New DataTable
         rowIndex = DataGridView1.CurrentRow.Index
         tabeladados = DataGridView1.DataSource
-        funcoes.retDado = tabeladados.Rows(rowIndex)
+        funcoes.retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         txtcodigo.Text = funcoes.retDado("CODIGO").ToString
 
         Call CarregaHorario()
