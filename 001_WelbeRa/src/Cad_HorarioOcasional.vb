@@ -28,8 +28,8 @@ Public Class Cad_HorarioOcasional
         ' without showing.
         DataGridView1.Columns(2).Width = 0
         DataGridView1.Columns(3).Width = 0
-        DataGridView1.Columns(0).HeaderText = "Nome"
-        DataGridView1.Columns(1).HeaderText = "Data"
+        DataGridView1.Columns(0).HeaderText = "Data"
+        DataGridView1.Columns(1).HeaderText = "Horario"
         DataGridView1.Columns(2).HeaderText = ""
         DataGridView1.Columns(3).HeaderText = ""
     End Sub
@@ -95,13 +95,13 @@ Public Class Cad_HorarioOcasional
             ' An empty code marks a new entry. Novo, Cancelar and Excluir clear it, and a grid
             ' click fills it.
             If txtcodigo.Text = "" Then
-                sqlComando &= " INSERT INTO Cad_Funcionarios_Oca(CodFuncionario,"
+                sqlComando &= " INSERT INTO Cad_Funcionarios_Oca(CodFuncionario,Funcionario,"
                 sqlComando &= " Codigo,"
                 sqlComando &= " Nome,"
                 sqlComando &= " Data,CodEmpresa,"
                 sqlComando &= " Horario)"
                 ' The badge is padded to sixteen digits, so "123" becomes "0000000000000123".
-                sqlComando &= " VALUES ('" & Format(Val(txtcracha2.Text), "0000000000000000") & "',"
+                sqlComando &= " VALUES ('" & Format(Val(txtcracha2.Text), "0000000000000000") & "','" & Format(Val(txtcracha2.Text), "0000000000000000") & "',"
                 sqlComando &= " '" & Codigo & "',"
                 sqlComando &= " '" & Replace(txtnomefuncionario.Text, "'", "''") & "',"
                 ' The date is stored as the picker's short-format text, so its layout follows the
@@ -125,14 +125,14 @@ Public Class Cad_HorarioOcasional
 
             txtdataHorario.Text = ""
             txthoraOcasional.Text = ""
-            sql = "select Data,Horario,Codigo,Funcionario from Cad_Funcionarios_Oca where Funcionario= '" & Replace(txtcracha2.Text, "'", "''") & "'"
+            sql = "select Data,Horario,Codigo,Funcionario from Cad_Funcionarios_Oca where Funcionario= '" & Format(Val(txtcracha2.Text), "0000000000000000") & "'"
             DataGridView1.DataSource = BD.retTabela(sql)
             DataGridView1.Columns(0).Width = 80
             DataGridView1.Columns(1).Width = 80
             DataGridView1.Columns(2).Width = 0
             DataGridView1.Columns(3).Width = 0
-            DataGridView1.Columns(0).HeaderText = "Nome"
-            DataGridView1.Columns(1).HeaderText = "Data"
+            DataGridView1.Columns(0).HeaderText = "Data"
+            DataGridView1.Columns(1).HeaderText = "Horario"
             DataGridView1.Columns(2).HeaderText = ""
             DataGridView1.Columns(3).HeaderText = ""
 
@@ -227,7 +227,7 @@ Public Class Cad_HorarioOcasional
         Dim row As DataRow
         ' With several matching rows, the last one read sets the value.
         For Each row In dt.Rows
-            AumentaCodigoParametros = row("Cod_HorarioOca").ToString
+            AumentaCodigoParametros = row("FuncOca").ToString
         Next
         AumentaCodigoParametros = AumentaCodigoParametros + 1
         Codigo = AumentaCodigoParametros
@@ -278,8 +278,8 @@ Public Class Cad_HorarioOcasional
         DataGridView1.Columns(1).Width = 80
         DataGridView1.Columns(2).Width = 0
         DataGridView1.Columns(3).Width = 0
-        DataGridView1.Columns(0).HeaderText = "Nome"
-        DataGridView1.Columns(1).HeaderText = "Data"
+        DataGridView1.Columns(0).HeaderText = "Data"
+        DataGridView1.Columns(1).HeaderText = "Horario"
         DataGridView1.Columns(2).HeaderText = ""
         DataGridView1.Columns(3).HeaderText = ""
 
@@ -303,7 +303,7 @@ Public Class Cad_HorarioOcasional
             ' Locks the tab after a pick, so changes need Alterar first.
             TabControl1.Enabled = False
             txtcodigo.Text = funcoes.retDado("Codigo").ToString
-            txtcracha2.Text = funcoes.retDado("CodFuncionario").ToString
+            txtcracha2.Text = funcoes.retDado("Funcionario").ToString
             txtdataHorario.Text = funcoes.retDado("Data").ToString
             txthoraOcasional.Text = funcoes.retDado("Horario").ToString
         End If
