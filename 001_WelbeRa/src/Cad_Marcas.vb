@@ -64,7 +64,7 @@ Public Class Cad_Marcas
 
         If Funcao = "Novo" Then 'Inserindo uma nova Marca no Banco de Dados
             Call ExecutarComando("Insert into Marcas (Marca, Tipo) values ('" & txtMarca.Text.Replace("'", "''") & "', " & Tipo & ")")
-            LinhaSelecionada = dgvMarcas.Rows.Count + 1
+            LinhaSelecionada = retTabela("Select Max(Id_Marca) from Marcas").Rows(0)(0).ToString
         Else 'Alterando uma Marca existente no Banco de Dados 
             Call ExecutarComando("Update Marcas set Marca = '" & txtMarca.Text.Replace("'", "''") & "', Tipo = " & Tipo & " where Id_Marca = " & txtIdMarca.Text)
             LinhaSelecionada = txtIdMarca.Text
