@@ -189,13 +189,15 @@ Public Class Cad_provisorios
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim SQL As String = ""
 
-        SQL += " DELETE FROM Cad_Funcionarios_Prov"
-        SQL += " WHERE Codigo    = '" & Replace(txtcodigo.Text, "'", "''") & " ' "
+        If txtprovisorios.SelectedIndex <> -1 Then
+            SQL += " DELETE FROM Cad_Funcionarios_Prov"
+            SQL += " WHERE Codigo    = '" & Replace(Split(txtprovisorios.Items(txtprovisorios.SelectedIndex).ToString, "  ")(0), "'", "''") & "' "
 
-        ExecutarComando(SQL)
+            ExecutarComando(SQL)
+        End If
 
-        ' Only the selected list row is removed. With no selection the list is left as it is,
-        ' whatever the DELETE did.
+        ' Only the selected list row is removed. With no selection nothing is deleted and the
+        ' list is left as it is.
         If txtprovisorios.Items.Count > 0 Then
             If txtprovisorios.SelectedIndex = -1 Then
             Else
