@@ -38,6 +38,12 @@ Partial Public Class Cad_Senhas
             If SenhaCadastrada = txtSenha.Text Then
                 txtConfirmaSenha.Text = txtSenha.Text
             End If
+            ' Verifica se o login pertence a outro cadastro
+            If LoginEmUsoPorOutro() Then
+                MsgBox("Este Login: " & txtLogin.Text & " já está sendo utilizado. Por favor, escolha outro.", MsgBoxStyle.Information, "Atenção")
+                txtLogin.Focus()
+                Exit Sub
+            End If
         ElseIf funcao = "Incluir" Then
 
             ' Verifica se existe o login 
@@ -371,7 +377,7 @@ Partial Public Class Cad_Senhas
 
         dt = dgvSenhasCadastradas.DataSource
 
-        funcoes.retDado = dt.Rows(Linha)
+        funcoes.retDado = CType(dgvSenhasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtcodigo.Text = funcoes.retDado("Codigo").ToString
 
         txtNome.Text = funcoes.retDado("Nome").ToString
@@ -636,8 +642,21 @@ Partial Public Class Cad_Senhas
         DR.Read()
 
         LoginCadastrado = IIf(DR.Item("CadLogin").ToString <> "", DR.Item("CadLogin"), "0")
+        DR.Close()
+        Conexao.Close()
 
     End Sub
+
+    Private Function LoginEmUsoPorOutro() As Boolean
+        Using con As New OleDbConnection(funcoes.RetornaStrConexao)
+            con.Open()
+            Using cmd As New OleDbCommand("Select count(*) from Cad_Senhas where Login = ? and Codigo <> ?", con)
+                cmd.Parameters.AddWithValue("?", UCase(txtLogin.Text))
+                cmd.Parameters.AddWithValue("?", txtcodigo.Text)
+                Return CInt(cmd.ExecuteScalar()) > 0
+            End Using
+        End Using
+    End Function
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         WelbeRa.moverForm(Me)
