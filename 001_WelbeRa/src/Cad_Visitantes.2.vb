@@ -83,17 +83,17 @@ Partial Public Class Cad_Visitantes
                 txtNome.Text = dar.Item("Nome").ToString
 
                 Contador = 1
-                ' Contador runs from 1 to 9, so this reads the row columns Equipamento1 through
-                ' Equipamento9. A value of "S" marks the visitor as allowed on the device with
+                ' Contador runs from 1 to 10, so this reads the row columns Equipamento1 through
+                ' Equipamento10. A value of "S" marks the visitor as allowed on the device with
                 ' that number.
-                Do While Contador < 10
+                Do While Contador <= 10
                     If dar.Item("Equipamento" & Contador).ToString = "S" Then
                         ' Each checkbox caption starts with the device number written by
                         ' ProcuraEquipamentos, so the captions must be loaded before this runs and
                         ' device numbers must be stored as four zero-padded digits. For Contador =
                         ' 3 the prefix is "0003", and a caption like "3 - Gate" would never match.
-                        If Microsoft.VisualBasic.Left(Me.Equipamento1.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        If Microsoft.VisualBasic.Left(Me.Equipamento1.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             ' confirma is read right after ProcuraEquipamentosVisitantes, and only
                             ' "S" enables the box. Any other value leaves it disabled, yet the box
@@ -105,8 +105,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento1.Enabled = False
                             End If
                             Me.Equipamento1.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento2.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento2.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento2.Enabled = True
@@ -114,8 +114,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento2.Enabled = False
                             End If
                             Me.Equipamento2.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento3.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento3.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento3.Enabled = True
@@ -123,8 +123,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento3.Enabled = False
                             End If
                             Me.Equipamento3.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento4.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento4.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento4.Enabled = True
@@ -132,8 +132,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento4.Enabled = False
                             End If
                             Me.Equipamento4.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento5.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento5.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento5.Enabled = True
@@ -141,8 +141,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento5.Enabled = False
                             End If
                             Me.Equipamento5.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento6.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento6.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento6.Enabled = True
@@ -150,8 +150,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento6.Enabled = False
                             End If
                             Me.Equipamento6.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento7.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento7.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento7.Enabled = True
@@ -159,8 +159,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento7.Enabled = False
                             End If
                             Me.Equipamento7.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento8.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento8.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento8.Enabled = True
@@ -168,8 +168,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento8.Enabled = False
                             End If
                             Me.Equipamento8.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento9.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento9.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento9.Enabled = True
@@ -177,8 +177,8 @@ Partial Public Class Cad_Visitantes
                                 Me.Equipamento9.Enabled = False
                             End If
                             Me.Equipamento9.Checked = True
-                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento10.Text, 4) = "000" & Contador Then
-                            EQUIPAMENTOUSADO = "000" & Contador
+                        ElseIf Microsoft.VisualBasic.Left(Me.Equipamento10.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                            EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                             Call ProcuraEquipamentosVisitantes()
                             If confirma = "S" Then
                                 Me.Equipamento10.Enabled = True
@@ -364,10 +364,10 @@ Partial Public Class Cad_Visitantes
         Dim dados As New DataTable
         Dim pos As Integer
         pos = dgvVisitantesCadastrados.CurrentRow.Index
-        ' The grid's DataSource must be a DataTable, or the assignment fails. The current row
-        ' index is used to read the same position in its Rows.
+        ' The grid's DataSource must be a DataTable, or the assignment fails. The current row's
+        ' bound item gives the matching table row, whatever the grid's sort order.
         dados = dgvVisitantesCadastrados.DataSource
-        retDado = dados.Rows(pos)
+        retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado("Codigo").ToString
         Call CarregaVisitante()
 
