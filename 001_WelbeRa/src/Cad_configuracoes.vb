@@ -301,6 +301,7 @@ Public Class Cad_configuracoes
                 SQLSTR = SQLSTR & " SET TIPOLEITOR  = '" & 0 & "', "
                 SQLSTR = SQLSTR & " QTDDIGITOS = '" & 6 & "'  "
                 ExecutarComando(SQLSTR)
+                row("QTDDIGITOS") = 6
                 cmbTipoLeitor.SelectedIndex = 0
             Else
                 cmbTipoLeitor.SelectedIndex = row("TIPOLEITOR").ToString
@@ -409,9 +410,6 @@ Public Class Cad_configuracoes
             UsaCatao = "N"
             TipoCartao = "semProximidade"
         End If
-        ' The log entry is written before the reader-type and digit checks below. A save that
-        ' stops at either check is still logged as a change.
-        Salva_Log(frm_inicial.txtusuario.Text, "Cad. Configurações", " Foi Alterada As Configurações do Sistema")
         If Me.cmbTipoLeitor.Text = "" Then
             MsgBox("O Campo Tipo Leitor não pode Estar em Branco", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Atenção")
             Exit Sub
@@ -423,6 +421,9 @@ Public Class Cad_configuracoes
                 Exit Sub
             End If
         End If
+        ' The log entry is written after the reader-type and digit checks above. A save that
+        ' stops at either check is not logged as a change.
+        Salva_Log(frm_inicial.txtusuario.Text, "Cad. Configurações", " Foi Alterada As Configurações do Sistema")
 
         ' Only reader type 0 keeps the digit count the user picked. Type 2 is forced to 14 digits.
         ' Other types get 9 digits when widegan is checked, otherwise 06.
@@ -658,6 +659,7 @@ Public Class Cad_configuracoes
         backBrush = New LinearGradientBrush(recs, Color.WhiteSmoke, Color.LightBlue, LinearGradientMode.Horizontal)
 
         e.Graphics.FillRectangle(backBrush, recs)
+        backBrush.Dispose()
     End Sub
 
     Private Sub TabPage1_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs)
