@@ -396,6 +396,7 @@ Public Class Cad_licencas
                 System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
   
         e.Graphics.FillRectangle(myLinearGradientBrush, myRect)
+        myLinearGradientBrush.Dispose()
     End Sub
 
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
