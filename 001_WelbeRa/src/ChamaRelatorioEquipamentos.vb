@@ -152,13 +152,14 @@ Public Class ChamaRelatorioEquipamentos
         objTable = objDataSet.Tables(0)
         objDataSet.Dispose()
         objConexao.Close()
+        BuscaEmpresa()
         For Each objRow In objTable.Rows
             CodEquipamento = objRow("NUMEROEQUIPAMENTO").ToString
             NomeEquipamento = objRow("DESCRICAO").ToString
             LogicaSensores = objRow("LOGICASENSORES").ToString
             ' The string is converted to a number for this comparison. Any value other than 1 is
             ' printed as "Invertida".
-            If LogicaSensores = 1 Then
+            If Val(LogicaSensores) = 1 Then
                 LogicaSensores = "Normal"
             Else
                 LogicaSensores = "Invertida"
@@ -182,7 +183,6 @@ Public Class ChamaRelatorioEquipamentos
 
             SalvaBaseTEMP()
         Next
-        BuscaEmpresa()
     End Sub
 
     Private Sub BuscaEmpresa()
@@ -278,7 +278,7 @@ Public Class ChamaRelatorioEquipamentos
     End Sub
 
     Private Sub txtcodigoini_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigoIni.LostFocus
-        ' Pads to two digits so the text comparison in the Gerar handler works, e.g. "5" becomes
+        ' Pads to two digits, e.g. "5" becomes
         ' "05". Non-numeric text becomes "00".
         txtCodigoIni.Text = Format(Val(txtCodigoIni.Text), "00")
     End Sub
@@ -375,10 +375,10 @@ Public Class ChamaRelatorioEquipamentos
 
     Private Sub KryptonLinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGerar.LinkClicked
         If txtCodigoIni.Text <> "" And txtCodigoFinal.Text <> "" Then
-            ' This compares text, not numbers, so it relies on the LostFocus padding. "09" > "10"
-            ' is false, but unpadded "9" > "10" is true. Equal codes pass, giving a one-device
+            ' This compares the numeric values, so "9" and "10" or "50" and "100" are ordered
+            ' correctly. Equal codes pass, giving a one-device
             ' report.
-            If txtCodigoIni.Text > txtCodigoFinal.Text Then
+            If Val(txtCodigoIni.Text) > Val(txtCodigoFinal.Text) Then
                 MsgBox("O Código Inicial não pode ser maior que o Código Final", MsgBoxStyle.Information, "Atenção")
                 Exit Sub
             End If
