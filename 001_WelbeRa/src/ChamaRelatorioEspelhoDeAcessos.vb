@@ -23,8 +23,8 @@ Public Class ChamaRelatorioEspelhoDeAcessos
            IsDate(CDate(Me.dtpDataFim.Text)) = True Then
             If Not Me.txtCodigoIni.Text = "" And Not _
                Me.txtCodigoFim.Text = "" And Not _
-               CDate(Me.dtpDataIni.Text) = CDate("") And _
-               Not CDate(Me.dtpDataFim.Text) = CDate("") Then
+               Me.dtpDataIni.Text = "" And Not _
+               Me.dtpDataFim.Text = "" Then
                 ' Codes are compared as text, which matches numeric order only because the
                 ' LostFocus handlers pad both boxes to 8 digits. For example, "00000009" <=
                 ' "00000010" holds, while "9" <= "10" would be false.
@@ -143,6 +143,7 @@ Public Class ChamaRelatorioEspelhoDeAcessos
             ' Both the registered badge and the used badge come from the same CRACHA column.
             CrachaUsadoRelatorio = DR("CRACHA").ToString
             NomeRelatorio = DR("NOME").ToString
+            SetorRelatorio = DR("SETOR").ToString
 
             ' Set before the employee's markings are read. SalvaFunc resets the counter to 1
             ' whenever a new date starts a row, and SalvaBaseTEMP uses it as the MARC column
@@ -155,6 +156,7 @@ Public Class ChamaRelatorioEspelhoDeAcessos
             ' then hour keeps each day's markings together and in time order.
             ExecultaPesquisaFireBird2("select * from EQUIPAMENTO where CODIGOFUNC = '" & Replace(DR("CODIGO").ToString, "'", "''") & "' and (GIROUCATRACA = 'Girou a catraca!' or Giroucatraca = 'Registro - OK!')" & " and FORMATODATA >= '" & Format(CDate(dtpDataIni.Text), "MM/dd/yyyy") & "' and FORMATODATA <= '" & Format(CDate(dtpDataFim.Text), "MM/dd/yyyy") & "' order by FORMATODATA,HORA")
             Data = ""
+            UltimaData = ""
             Do While DR2.Read
                 EquipamentoRelatorio = DR2("EQUIPAMENTOUSADO").ToString
                 GirouaCatracaRelatorio = DR2("GIROUCATRACA").ToString
@@ -172,6 +174,9 @@ Public Class ChamaRelatorioEspelhoDeAcessos
                 ContadorFunc += 1
             Loop
         Loop
+        DR.Close()
+        Conexao.Close()
+        Conexao2.Close()
         SalvaEmp()
     End Sub
 
@@ -366,8 +371,7 @@ Public Class ChamaRelatorioEspelhoDeAcessos
     End Sub
 
     ''' <summary>
-    ''' Same flow as Button1_Click, except the blank check tests the pickers' text rather than
-    ''' comparing it to CDate("").
+    ''' Same flow as Button1_Click, with the blank check testing the pickers' text.
     ''' </summary>
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
