@@ -150,7 +150,11 @@ Public Class ChamaRelatorioMonVisitantes
 
 
                 ' Must run before SalvaBaseTEMP, which writes NomeEmpresa, CNPJ, ENDERECO and UF.
-                ' When no company matches, those fields keep the values set for the previous row.
+                ' When no company matches, those fields are saved empty.
+                NomeEmpresa = ""
+                CNPJ = ""
+                ENDERECO = ""
+                UF = ""
                 BuscaEmpresa()
                 SalvaBaseTEMP()
 
