@@ -235,8 +235,8 @@ Public Class ChamaRelatorioMonitoramento
 
             ' A flag of "1" becomes the label Visitante or Funcionario. Any other value is stored
             ' as an empty string.
-            sSQL = sSQL + (" '" & IIf(VISITANTES = "1", "Visitante", "") & "',")
             sSQL = sSQL + (" '" & IIf(FUNCIONARIO = "1", "Funcionario", "") & "',")
+            sSQL = sSQL + (" '" & IIf(VISITANTES = "1", "Visitante", "") & "',")
 
             sSQL = sSQL + (" '" & EscapaTexto(ENTRADASAIDA) & "',")
             sSQL = sSQL + (" '" & EscapaTexto(Empresa) & "',")
@@ -251,7 +251,9 @@ Public Class ChamaRelatorioMonitoramento
 
         Next
 
-        ExecutarComando(sSQL)
+        If linhacontador = 1 Then
+            ExecutarComando(sSQL.TrimEnd(","c))
+        End If
     End Sub
 
     ''' <summary>
