@@ -164,9 +164,9 @@ Public Class ChamaRelatorioTotalRefeicoes
         Dim cmd As OleDbCommand
 
 
-        ' A LIKE pattern with wildcards on both sides matches the badge anywhere inside CRACHA.
+        ' The badge must equal CRACHA or CODPROXIMIDADE exactly.
         ' Single quotes are doubled so the value stays a literal.
-        sqlsBusca = "Select * from CAD_FUNCIONARIOS where CRACHA like '%" & Replace(CrachaCadastrado, "'", "''") & "%' or CODPROXIMIDADE like '%" & Replace(CrachaCadastrado, "'", "''") & " %'"
+        sqlsBusca = "Select * from CAD_FUNCIONARIOS where CRACHA = '" & Replace(CrachaCadastrado, "'", "''") & "' or CODPROXIMIDADE = '" & Replace(CrachaCadastrado, "'", "''") & "'"
         cmd = New OleDbCommand(sqlsBusca, aplicavel)
 
         cmd.CommandType = System.Data.CommandType.Text
@@ -187,7 +187,11 @@ Public Class ChamaRelatorioTotalRefeicoes
 
         Dim linha As DataRow
 
-        ' If several employees match the pattern, the values from the last row returned are kept.
+        CodigoFuncionario = ""
+        EmpresaFuncionario = ""
+        Setor = ""
+
+        ' If several employees match the badge, the values from the last row returned are kept.
         For Each linha In dtJorge.Rows
 
             CodigoFuncionario = linha.Item("CODIGO").ToString
@@ -325,7 +329,7 @@ Public Class ChamaRelatorioTotalRefeicoes
         Dim cmd As OleDbCommand
 
 
-        sqlsBusca = "Select * from RELATORIO_REFEITORIO where DATA = '" & Replace(DataMarcacao, "'", "''") & "' and NOME = '" & Replace(NOMEMARCACAOFUNCIONARIO, "'", "''") & " '"
+        sqlsBusca = "Select * from RELATORIO_REFEITORIO where DATA = '" & Format(CDate(DataMarcacao), "dd/MM/yyyy") & "' and NOME = '" & Replace(NOMEMARCACAOFUNCIONARIO, "'", "''") & "'"
         cmd = New OleDbCommand(sqlsBusca, aplicavel)
 
         cmd.CommandType = System.Data.CommandType.Text
