@@ -50,7 +50,7 @@ Module Module1
             ' whole file is written. A failure midway leaves the source file intact.
             FileOpen(1, CaminhoBases & "\AssemblyInfo.txt", OpenMode.Output)
 
-            For Contador2 = 0 To Contador
+            For Contador2 = 0 To Contador - 1
                 ' Matches only lines that start with exactly these 26 characters, so
                 ' AssemblyFileVersion lines are copied unchanged.
                 If Strings.Left(SalvaInfo(Contador2), 26) = "<Assembly: AssemblyVersion" Then
@@ -167,7 +167,7 @@ Module Module1
             With oCmd
                 .CommandText = sSQL
                 .CommandType = CommandType.Text
-                .ExecuteReader()
+                .ExecuteReader().Close()
             End With
 
             confirma = 1
