@@ -22,10 +22,10 @@ Public Class PesquisaEmpresas
             Exit Sub
         End If
         Dim dt As New DataTable
-        ' The grid row index is used as the DataTable row index, so both must keep the same order.
+        ' The row is taken from the item bound to the grid row, so it follows the grid's sort order.
         Dim index As Integer = DataGridView1.CurrentRow.Index  'Retorna a linha selecionada
         dt = CType(DataGridView1.DataSource, DataTable) 'Passa o conteudo do grid para a tabela
-        retDado = dt.Rows(index)
+        retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         ' Any value other than 1 fills the service company field instead.
         If EmpresaCadastrada = 1 Then
             'Empresa principal
@@ -65,5 +65,6 @@ Public Class PesquisaEmpresas
                                 New System.Drawing.Drawing2D.LinearGradientBrush(viewRect, Color.WhiteSmoke, Color.SteelBlue, _
                                    System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(linearBrush, viewRect)
+        linearBrush.Dispose()
     End Sub
 End Class
