@@ -33,6 +33,7 @@ Public Class PesquisaSetor
         DataGridView1.Columns(0).HeaderText = "Código"
         DataGridView1.Columns(1).HeaderText = "Setor"
         DataGridView1.Columns(2).HeaderText = ""
+        DataGridView1.Columns(2).Visible = False
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
@@ -40,11 +41,11 @@ Public Class PesquisaSetor
         If DataGridView1.RowCount = 0 Then
         Else
             Dim dt As New DataTable
-            ' The grid row index is used as the DataTable row index, so both must keep the same
-            ' order.
+            ' The selected row is read through its bound item, so the grid may be sorted
+            ' in any order.
             Dim index As Integer = DataGridView1.CurrentRow.Index  'Retorna a linha selecionada
             dt = CType(DataGridView1.DataSource, DataTable) 'Passa o conteudo do grid para a tabela
-            retDado = dt.Rows(index)
+            retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
             ' Example: Codigo 3 and Descricao Portaria give "3 - Portaria" in cmbSetor.
             Cad_Funcionarios.cmbSetor.Text = retDado.Item("Codigo").ToString & " - " & retDado.Item("Descricao").ToString
             ' The window is disposed only after the sector has been written.
@@ -59,5 +60,6 @@ Public Class PesquisaSetor
                                 New System.Drawing.Drawing2D.LinearGradientBrush(viewRect, Color.WhiteSmoke, Color.SteelBlue, _
                                    System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(linearBrush, viewRect)
+        linearBrush.Dispose()
     End Sub
 End Class
