@@ -32,12 +32,12 @@ Public Class PesquisaVisitado
             Exit Sub
         End If
         Dim dt As New DataTable
-        ' This grid index is used directly on dt.Rows, so the grid must keep the table's row
-        ' order.
+        ' The record is taken from the grid row's bound item, so a sorted grid still returns
+        ' the row that was clicked.
         Dim idselecionado As Integer = Me.DataGridView1.CurrentRow.Index
 
         dt = Me.DataGridView1.DataSource
-        funcoes.retDado = dt.Rows(idselecionado)
+        funcoes.retDado = CType(Me.DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         Me.Close()
 
     End Sub
