@@ -21,12 +21,13 @@ Public Class RelatorioMonitoramento
         Dim cnn As OleDb.OleDbConnection
         cnn = New OleDb.OleDbConnection(strConn)
         Dim oRpt As New DORSANEX_001
-        cnn.Open()
 
         Dim ds As DataSet
         ds = New DataSet
         Dim dataAdapter As OleDb.OleDbDataAdapter
         dataAdapter = New OleDb.OleDbDataAdapter
+        Try
+        cnn.Open()
         Dim command As OleDb.OleDbCommand
         Dim strSQL As String
         strSQL = String.Empty
@@ -105,10 +106,15 @@ Public Class RelatorioMonitoramento
         ' company values.
         CrystalReportViewer1.Refresh()
 
+        Catch
+            oRpt.Dispose()
+            Throw
+        Finally
         dataAdapter.Dispose()
         dataAdapter = Nothing
         ds.Dispose()
         cnn.Close()
+        End Try
 
     End Sub
     Private Sub BuscaEmpresa()
