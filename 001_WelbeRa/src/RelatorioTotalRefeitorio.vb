@@ -58,6 +58,7 @@ Public Class RelatorioTotalRefeitorio
         oConn.Open()
 
         ChamarRelatorio(Relatorio)
+        oConn.Dispose()
 
     End Sub
 
