@@ -197,6 +197,7 @@ Public Class frmAcessoOcasionalColetivo
             Return True
 
         Catch ex As Exception
+            MsgBox("O processo foi interrompido: " & ex.Message & vbCrLf & "Os funcionários processados antes do erro já tiveram os Acessos Ocasionais gravados.", MsgBoxStyle.Critical, "Erro")
             Return False
         End Try
     End Function
@@ -227,6 +228,7 @@ Public Class frmAcessoOcasionalColetivo
 
             Return True
         Catch ex As Exception
+            MsgBox("O processo foi interrompido: " & ex.Message & vbCrLf & "Os funcionários processados antes do erro já tiveram os Acessos Ocasionais excluídos.", MsgBoxStyle.Critical, "Erro")
             Return False
         End Try
 
