@@ -370,8 +370,10 @@ Public Class frmCad_Refeitorio
         Else
             GravarHorario()
             ' GravarHorario reports its own errors. This message is shown once it returns,
-            ' whatever confirma holds.
-            MsgBox("Os horários foram cadastrados com sucesso.", MsgBoxStyle.Information, "Salvar")
+            ' only when confirma reports the save as done.
+            If confirma = 1 Then
+                MsgBox("Os horários foram cadastrados com sucesso.", MsgBoxStyle.Information, "Salvar")
+            End If
             ' The reload shows what the database kept, for example an empty form if the insert
             ' failed after the delete.
             CarregaCamposForm()
