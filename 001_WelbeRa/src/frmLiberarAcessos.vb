@@ -294,7 +294,7 @@ Public Class frmLiberarAcessos
         ' This box is ticked only when the listed columns hold "S" exactly, so empty values that
         ' ticked their own boxes above do not count here. It is set last because its
         ' CheckedChanged handler reloads the row and resets every other box.
-        If CadastroC = "S" And EmpresasC = "S" And FeriadosC = "S" And EscalasC = "S" And SetoresC = "S" And CartoesC = "S" And VisitantesC = "S" And SenhasC = "S" And RefeitorioC = "S" And FuncionariosC = "S" And EmpresasVisC = "S" And EquipamentosC = "S" And GruposEquipC = "S" And IncAltEquipC = "S" And RotaC = "S" And RelatoriosC = "S" And RelMonitorC = "S" And RelCadC = "S" And RelVisitC = "S" And RelCracha = "S" And RelRefC = "S" And UtilC = "S" And OpcoesC = "S" And LogC = "S" And UtilImportC = "S" And ConfigC = "S" And ExportarC = "S" And ManutBioC = "S" And BaixaBalancaC = "S" And ExFuncVisC = "S" Then
+        If CadastroC = "S" And EmpresasC = "S" And FeriadosC = "S" And EscalasC = "S" And SetoresC = "S" And CartoesC = "S" And VisitantesC = "S" And SenhasC = "S" And RefeitorioC = "S" And FuncionariosC = "S" And EmpresasVisC = "S" And EquipamentosC = "S" And GruposEquipC = "S" And IncAltEquipC = "S" And RotaC = "S" And RelatoriosC = "S" And RelMonitorC = "S" And RelCadC = "S" And RelVisitC = "S" And RelCracha = "S" And RelRefC = "S" And UtilC = "S" And OpcoesC = "S" And LogC = "S" And UtilImportC = "S" And ConfigC = "S" And ExportarC = "S" And ManutBioC = "S" And BaixaBalancaC = "S" And ExBioEquipC = "S" And ExBioBDC = "S" And ExFuncVisC = "S" Then
             checkTodasOpcoes.Checked = True
         Else
             checkTodasOpcoes.Checked = False
