@@ -18,6 +18,7 @@ Public Class frmSenhaExeCmd
         Else
             MsgBox("Senha incorreta. Tente novamente.", MsgBoxStyle.Exclamation, "Atenção")
 
+            txtSenha.Focus()
             txtSenha.SelectAll()
 
         End If
