@@ -5,7 +5,7 @@ Partial Public Class frm_inicial
 
     Public Sub VerificaPermissoes()
         Dim strConeccao As String = funcoes.RetornaStrConexao()
-        Dim conn As New OleDbConnection(strConeccao)
+        Using conn As New OleDbConnection(strConeccao)
         conn.Open()
         Dim ds As New DataSet
         Dim da As New OleDbDataAdapter
@@ -259,6 +259,7 @@ Partial Public Class frm_inicial
         If V_ExFuncVis = String.Empty Then
             V_ExFuncVis = "S"
         End If
+        End Using
     End Sub
 
     Private Sub CadastrarCartãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CadastrarCartãoToolStripMenuItem.Click
@@ -276,7 +277,7 @@ Partial Public Class frm_inicial
 
     Private Sub ProcuraCrachaCadastradoparabaixa(ByVal operacao As String)
         Dim strConeccao As String = funcoes.RetornaStrConexao()
-        Dim conn As New OleDbConnection(strConeccao)
+        Using conn As New OleDbConnection(strConeccao)
         conn.Open()
         Dim ds As New DataSet
         Dim da As New OleDbDataAdapter
@@ -303,11 +304,12 @@ Partial Public Class frm_inicial
                 VerificarCartaoUtilizadoVis(rw("CODIGOCRACHA").ToString)
             Next
         End If
+        End Using
     End Sub
 
     Private Sub VerificarCartaoUtilizado(ByVal CodigoCracha As String)
         Dim strConeccao As String = funcoes.RetornaStrConexao()
-        Dim conn As New OleDbConnection(strConeccao)
+        Using conn As New OleDbConnection(strConeccao)
         conn.Open()
         Dim ds As New DataSet
         Dim da As New OleDbDataAdapter
@@ -347,11 +349,12 @@ Partial Public Class frm_inicial
             str_comando &= " WHERE CODIGOCRACHA  = '" & Replace(CodigoCracha, "'", "''") & "'  "
             ExecutarComando(str_comando)
         End If
+        End Using
     End Sub
 
     Public Function VerificaEquipCadastrados()
         Dim strConeccao As String = funcoes.RetornaStrConexao()
-        Dim conn As New OleDbConnection(strConeccao)
+        Using conn As New OleDbConnection(strConeccao)
         conn.Open()
         Dim ds As New DataSet
         Dim da As New OleDbDataAdapter
@@ -374,6 +377,7 @@ Partial Public Class frm_inicial
         Else
             VerificaEquipCadastrados = True
         End If
+        End Using
     End Function
 
     Private Sub DarBaixaVisitantesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DarBaixaVisitantesToolStripMenuItem.Click
@@ -386,7 +390,7 @@ Partial Public Class frm_inicial
 
     Private Sub VerificarCartaoUtilizadoVis(ByVal CodigoCracha As String)
         Dim strConeccao As String = funcoes.RetornaStrConexao()
-        Dim conn As New OleDbConnection(strConeccao)
+        Using conn As New OleDbConnection(strConeccao)
         conn.Open()
         Dim ds As New DataSet
         Dim da As New OleDbDataAdapter
@@ -418,6 +422,7 @@ Partial Public Class frm_inicial
             str_comando &= " WHERE CRACHA  = '" & Replace(CodigoCracha, "'", "''") & "'"
             ExecutarComando(str_comando)
         End If
+        End Using
     End Sub
 
     Private Sub ManutencaoDeBiometriasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManutencaoDeBiometriasToolStripMenuItem.Click
