@@ -49,7 +49,7 @@ Partial Public Class frm_inicial
 
         'abro a conexao
         Dim conex As String = funcoes.RetornaStrConexao()
-        Dim Conexao As OleDbConnection = New OleDbConnection(conex)
+        Using Conexao As OleDbConnection = New OleDbConnection(conex)
         Conexao.Open()
 
         'declarações
@@ -99,6 +99,7 @@ Partial Public Class frm_inicial
         For Each linha In Dtable.Rows
             MostraCrachaCadastrado = 1
         Next
+        End Using
 
 
     End Sub
