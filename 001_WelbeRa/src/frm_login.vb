@@ -34,6 +34,7 @@ Public Class frm_login
         Dim datSet As DataSet = New DataSet()
         Dim datAdapter As OleDbDataAdapter = New OleDbDataAdapter()
 
+        Try
         With datAdapter
             .TableMappings.Add("Table", "CAD_SENHAS") 'nome da tabela da consulta
 
@@ -49,6 +50,9 @@ Public Class frm_login
             .Dispose()
 
         End With
+        Finally
+            cnnCliente.Close()
+        End Try
 
         datSet.AcceptChanges()
         Dim dtbTabelaDados As DataTable = datSet.Tables(0)
