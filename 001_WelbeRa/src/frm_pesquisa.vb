@@ -19,6 +19,7 @@ Public Class frm_pesquisa
         End If
 
         Conexao = New OleDb.OleDbConnection(StringdeConexao)
+        Try
 
         Conexao.Open()
 
@@ -78,7 +79,9 @@ Public Class frm_pesquisa
         dsEscalaAcesso.Dispose()
         ' The rows are already held in dtdepto, so the connection can close before the list is
         ' filled.
+        Finally
         Conexao.Close()
+        End Try
 
         Dim rwdepto As DataRow
 
