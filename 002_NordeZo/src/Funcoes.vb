@@ -101,6 +101,8 @@ Module Funcoes
                 ElseIf i = LinhaIni.Senha + 1 Then
                     ' The stored password is shifted, and Encrypt with True turns it back.
                     StrArray(LinhaIni.Senha) = Encrypt(ar.ReadLine(), True)
+                ElseIf i > LinhaIni.Senha + 1 Then
+                    ar.ReadLine()
                 End If
                 i = i + 1
             End While
