@@ -20,6 +20,6 @@ Module Variaveis
     Public Senha As String = String.Empty
     Public Global_Cod_Referencia_Bio As String = String.Empty
 
-    Public Declare Function GetTickCount Lib "kernel32" () As Long
+    Public Declare Function GetTickCount Lib "kernel32" () As UInteger
 
 End Module
