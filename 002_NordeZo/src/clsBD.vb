@@ -25,7 +25,7 @@ Public Class clsBD
                 Valor = Trim(Atribuicao(Count).Substring(Atribuicao(Count).IndexOf("=") + 2, Atribuicao(Count).Length - Atribuicao(Count).IndexOf("=") - 2))
                 Vet = Valor.Split("'"c)
                 If Vet.Length > 1 And Vet.Length <> 3 Then Valor = "'" & Valor.Replace("'", "") & "'"
-                If Valor = "''" Then Return False
+                If Valor = "''" Then Atribuicao = New String(500) {} : Return False
 
                 strValores = IIf(strValores = "", "", strValores & ",") & Valor
                 strValores = strValores.Replace(",''", ",Null")
@@ -96,8 +96,7 @@ Public Class clsBD
         Dim Sql As String
         Sql = "Delete from " & Tabela & IIf(Condicao = "", "", " Where " & Condicao.Replace("#", "'"))
 
-        Me.ExecutaSQL(Sql)
-        Return 0
+        Return Me.ExecutaSQL(Sql)
     End Function
 
     ' Função Genérica para Return um DataTable
@@ -207,6 +206,7 @@ Public Class clsBD
             If cn.State = ConnectionState.Open AndAlso Global_DesconectarBD Then
                 cn.Close()
             End If
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
