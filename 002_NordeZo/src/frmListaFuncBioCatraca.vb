@@ -13,7 +13,8 @@ Public Class frmListaFuncBioCatraca
                 lstFunc.SelectedIndex.ToString()
             Next
             MsgBox("Processo concluído com sucesso.", MsgBoxStyle.Information, "Êxito")
-        Catch
+        Catch ex As Exception
+            MsgBox("Não foi possível exportar o arquivo: " & ex.Message, MsgBoxStyle.Critical, "Erro")
         End Try
     End Sub
 
