@@ -69,13 +69,14 @@ Public Class frm_login
         System.Diagnostics.Process.Start("www.fornecedor.example")
     End Sub
     Private Sub btnLogin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLogin.Click
-        If UCase(txtLogin.Text) Like UCase("SUPORTE") And txtSenha.Text = "SENHA_SUPORTE" Then
+        Dim loginValido As Boolean = VerificaLogin()
+        If loginValido AndAlso UCase(txtLogin.Text) Like UCase("SUPORTE") Then
             frmManutencaoBiometria.Visible = True
             Usuario = "SUPORTE"
-            Senha = "SENHA_SUPORTE"
+            Senha = txtSenha.Text
             Me.Hide()
         Else
-            If (VerificaLogin()) Then
+            If (loginValido) Then
                 frmManutencaoBiometria.Visible = True
                 Usuario = txtLogin.Text.ToUpper()
                 Senha = txtSenha.Text
