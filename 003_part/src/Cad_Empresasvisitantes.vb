@@ -801,6 +801,7 @@ Public Class Cad_Empresasvisitantes
 
         Dim Brush As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(Rec, Color.WhiteSmoke, Color.LightBlue, Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(Brush, Rec)
+        Brush.Dispose()
 
     End Sub
 
@@ -811,6 +812,7 @@ Public Class Cad_Empresasvisitantes
 
         Dim Brush As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(Rec, Color.WhiteSmoke, Color.LightBlue, Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(Brush, Rec)
+        Brush.Dispose()
 
     End Sub
 
@@ -828,12 +830,12 @@ Public Class Cad_Empresasvisitantes
 
         Contador = DataGridView1.CurrentRow.Index
 
-        ' The grid row index is used directly as the DataTable row index. This relies on the grid
-        ' listing rows in table order.
+        ' The data row is taken from the clicked grid row itself, so the grid's sort order does
+        ' not matter.
         objds = DataGridView1.DataSource
 
         ' seleciona a linha que esta posicionado o grid
-        retDado = objds.Rows(Contador)
+        retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = retDado("CodEmpresa").ToString
 
