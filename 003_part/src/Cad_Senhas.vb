@@ -12,6 +12,7 @@ Public Class Cad_Senhas
         btn_salvar.Enabled = True
         btn_cancelar.Enabled = True
 
+        txtcodigo.Text = ""
         txtcpf.Text = ""
         txtlogin.Text = ""
         txtnome.Text = ""
@@ -65,6 +66,7 @@ Public Class Cad_Senhas
             btnnovo.Enabled = True
             btn_salvar.Enabled = False
             btn_cancelar.Enabled = False
+            txtcodigo.Text = ""
             txtcpf.Text = ""
             txtlogin.Text = ""
             txtnome.Text = ""
@@ -104,6 +106,7 @@ Public Class Cad_Senhas
         txtnome.Text = ""
         txtsenha.Text = ""
         txtsenha2.Text = ""
+        txtcodigo.Text = ""
 
         KryptonGroupBox1.Enabled = False
 
