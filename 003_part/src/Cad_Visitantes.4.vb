@@ -253,7 +253,7 @@ Partial Public Class Cad_Visitantes
                 ' Both lookups use the text box value padded to eight digits, so "42" becomes
                 ' "00000042"; Val yields 0 for non-numeric text, which is then checked as
                 ' "00000000".
-                query = "Select Cad_Funcionarios.codigo, Cad_Visitantes.codigo from Cad_Funcionarios, Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Microsoft.VisualBasic.Val(txtcodigo.Text), "00000000") & "' or Cad_Funcionarios.Codigo = '" & Format(Microsoft.VisualBasic.Val(txtcodigo.Text), "00000000") & "'"
+                query = "Select Cad_Funcionarios.codigo from Cad_Funcionarios where Cad_Funcionarios.Codigo = '" & Format(Microsoft.VisualBasic.Val(txtcodigo.Text), "00000000") & "' union all Select Cad_Visitantes.codigo from Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Microsoft.VisualBasic.Val(txtcodigo.Text), "00000000") & "'"
                 Comando = New OleDbCommand(query, Conexao)
                 Comando.CommandType = CommandType.Text
                 .SelectCommand = Comando
@@ -275,6 +275,7 @@ Partial Public Class Cad_Visitantes
                 txtcodigo.Text = AumentaCodigoParametros
                 ' Rechecks the new code; the recursion ends only when a code returns no rows.
                 Call VerificaCodigoCadastradoaumentado()
+                Exit For
             Next
         Else
             Dim SQL As String
