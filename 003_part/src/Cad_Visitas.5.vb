@@ -179,7 +179,7 @@ Partial Class cad_visitas
         ' Both date bounds are inclusive, and the dates are sent in month/day/year order. A visit
         ' matches if the name contains the text or the document contains it. The newest code is
         ' listed first.
-        sql = "select Codigo_vis,Nome,Empresa,Aservico,Cracha,Visitado,Data,Hora,DOC,Codigo,TIPOVEICULO,MODELOVEICULO,PLACAVEICULO,Observacao,Telefone,Telefone2 from Cad_Visitas " & _
+        sql = "select Codigo_vis,Nome,Empresa,Aservico,Cracha,Visitado,Data,Hora,DOC,Codigo,TIPOVEICULO,MODELOVEICULO, MarcaVeiculo,PLACAVEICULO,Observacao,Telefone,Telefone2,Assunto from Cad_Visitas " & _
               "where Data >= '" & Format(CDate(txtdataini.Text), "MM/dd/yyyy") & "' and Data <= '" & Format(CDate(txtdatafim.Text), "MM/dd/yyyy") & _
               "' and  (Nome CONTAINING '" & Pesquisa & "' or Doc like '%" & Pesquisa & "%') Order by CODIGO_VIS DESC"
         DataGridView1.DataSource = retTabela(sql)
@@ -225,5 +225,8 @@ Partial Class cad_visitas
         DataGridView1.Columns(12).Visible = False
         DataGridView1.Columns(13).Visible = False
         DataGridView1.Columns(14).Visible = False
+        DataGridView1.Columns(15).Visible = False
+        DataGridView1.Columns(16).Visible = False
+        DataGridView1.Columns(17).Visible = False
     End Sub
 End Class
