@@ -221,7 +221,7 @@ Partial Public Class cad_visitas
 
         txtpesquisa.Text = txtpesquisa.Text.Replace("'", "")
 
-        sql = "select Codigo_vis,Nome,Empresa,Aservico,Cracha,Visitado,Data,Hora,DOC,Codigo,TIPOVEICULO,MODELOVEICULO,PLACAVEICULO,Observacao,Telefone,Telefone2" & _
+        sql = "select Codigo_vis,Nome,Empresa,Aservico,Cracha,Visitado,Data,Hora,DOC,Codigo,TIPOVEICULO,MODELOVEICULO, MarcaVeiculo,PLACAVEICULO,Observacao,Telefone,Telefone2,Assunto" & _
               " from Cad_Visitas where Data >= '" & Format(CDate(txtdataini.Text), "MM/dd/yyyy") & "' and Data <= '" & Format(CDate(txtdatafim.Text), "MM/dd/yyyy") & "' " & _
               "and  (Nome CONTAINING '" & txtpesquisa.Text & "' or Doc like '%" & txtpesquisa.Text & "%') Order by CODIGO_VIS DESC"
 
@@ -267,6 +267,9 @@ Partial Public Class cad_visitas
         DataGridView1.Columns(12).Visible = False
         DataGridView1.Columns(13).Visible = False
         DataGridView1.Columns(14).Visible = False
+        DataGridView1.Columns(15).Visible = False
+        DataGridView1.Columns(16).Visible = False
+        DataGridView1.Columns(17).Visible = False
     End Sub
 
     Private Sub aumentacodigo()
