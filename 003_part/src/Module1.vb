@@ -167,7 +167,7 @@ Module Module1
 
             FileOpen(1, strBackupPath & "\AssemblyInfo.txt", OpenMode.Output)
 
-            For outFile = 0 To inFile
+            For outFile = 0 To inFile - 1
 
                 If Left(strLines(outFile), 26) = "<Assembly: AssemblyVersion" Then
                     strVersion = Split(strLines(outFile), ".")
@@ -278,6 +278,7 @@ Module Module1
             dataSet.Dispose()
 
         Catch ex As Exception
+            oDataTable = New System.Data.DataTable
             MessageBox.Show(ex.Message & Chr(13) + Chr(10) & "Se o problema continuar entre em contato com o departamento responsável.", "Atenção", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
