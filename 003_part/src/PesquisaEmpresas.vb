@@ -104,7 +104,7 @@ Public Class PesquisaEmpresas
         ' The grid's data source must be a DataTable for this assignment to work.
         dt = DataGridView1.DataSource
 
-        retDado = dt.Rows(i)
+        retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         ' A value of 1 fills the visitor's company field. Any other value fills the service
         ' company field, even when the visit screen opened this window.
         If EmpresaCadastrada = 1 Then
