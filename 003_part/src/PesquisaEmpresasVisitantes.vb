@@ -12,7 +12,7 @@ Public Class PesquisaEmpresasVisitantes
         ' The six-column formatting below relies on the select returning exactly these columns in
         ' this order; Columns(4) is Obs, kept in the table but hidden.
         If Condominio = "S" And confirma = "8" Then
-            sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from _Visitantes  order by CODEMPRESA"
+            sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from CAD_EMPRESAS_VISITANTES  order by CODEMPRESA"
             DataGridView1.DataSource = BD.retTabela(sql)
             DataGridView1.Columns(0).Width = 40
             DataGridView1.Columns(1).Width = 260
@@ -55,13 +55,13 @@ Public Class PesquisaEmpresasVisitantes
         If Condominio = "S" And confirma = 8 Then
             If txtfiltro.SelectedIndex = 0 Then
                 ' Quotes are doubled so the typed text stays inside the SQL literal.
-                sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from _Visitantes where  RAZAO like '%" & txtpesquisa.Text.Replace("'", "''") & "%'"
+                sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from CAD_EMPRESAS_VISITANTES where  RAZAO like '%" & txtpesquisa.Text.Replace("'", "''") & "%'"
             ElseIf txtfiltro.SelectedIndex = 1 Then
                 ' Only a leading wildcard here, so the value must end with the text: "12" matches
                 ' "112" but not "120".
-                sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from _Visitantes where  CODEMPRESA like '%" & txtpesquisa.Text.Replace("'", "''") & "' "
+                sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from CAD_EMPRESAS_VISITANTES where  CODEMPRESA like '%" & txtpesquisa.Text.Replace("'", "''") & "' "
             ElseIf txtfiltro.SelectedIndex = 2 Then
-                sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from _Visitantes where Sala like '%" & txtpesquisa.Text.Replace("'", "''") & "'"
+                sql = "select CODEMPRESA,RAZAO,Sala,Andar,Obs,ramal from CAD_EMPRESAS_VISITANTES where Sala like '%" & txtpesquisa.Text.Replace("'", "''") & "'"
             End If
             DataGridView1.DataSource = BD.retTabela(sql)
             DataGridView1.Columns(0).Width = 40
@@ -157,12 +157,12 @@ Public Class PesquisaEmpresasVisitantes
         End If
 
         Dim rTemp As New DataTable
-        ' The grid row index is used as the DataTable row index, so this depends on grid order
+        ' The chosen row is read from the grid row's bound item, so it does not depend on grid order
         ' matching table order.
         Dim nlinha As Integer = DataGridView1.CurrentRow.Index
         rTemp = DataGridView1.DataSource
 
-        retDado = rTemp.Rows(nlinha)
+        retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 
         If formOrigemEmpVis = "cadvisitanteEmpresa" Then
             ' Code 15 with razao X gives "15 - X".
