@@ -17,10 +17,10 @@ Public Class PesquisaMarcas
         Dim idy As Integer
 
         idy = dgvMarcas.CurrentRow.Index
-        ' The grid row index is used directly as the table row index.
+        ' The table row is taken from the item bound to the grid row, so sorting does not matter.
         dt = dgvMarcas.DataSource
 
-        retDado = dt.Rows(idy)
+        retDado = CType(dgvMarcas.CurrentRow.DataBoundItem, DataRowView).Row
         ' Id_Marca 7 with brand "ABC" gives "007 - ABC".
         V_Marca = Format(Val(retDado("Id_Marca").ToString), "000") & " - " & retDado("Marca").ToString
         txtpesquisa.Text = ""
