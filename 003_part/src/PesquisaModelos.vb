@@ -14,11 +14,11 @@ Public Class PesquisaModelos
         Dim dt As New DataTable
         Dim idy As Integer
 
-        ' The grid row index is used directly as the table row index.
+        ' The table row is taken from the item bound to the current grid row.
         idy = dgvModelos.CurrentRow.Index
         dt = dgvModelos.DataSource
 
-        retDado = dt.Rows(idy)
+        retDado = CType(dgvModelos.CurrentRow.DataBoundItem, DataRowView).Row
         ' Id_Modelo 12 with model "XYZ" gives "0012 - XYZ".
         V_Modelo = Format(Val(retDado("Id_Modelo").ToString), "0000") & " - " & retDado("Modelo").ToString
         txtpesquisa.Text = ""
