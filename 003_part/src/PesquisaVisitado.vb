@@ -27,13 +27,15 @@ Public Class PesquisaVisitado
         Try
             comando.Fill(dt)
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
         DataGridView1.DataSource = dt
-        DataGridView1.Columns(0).Width = 80
-        DataGridView1.Columns(1).Width = 250
-        DataGridView1.Columns(0).HeaderText = "Código"
-        DataGridView1.Columns(1).HeaderText = "Nome"
+        If DataGridView1.ColumnCount > 1 Then
+            DataGridView1.Columns(0).Width = 80
+            DataGridView1.Columns(1).Width = 250
+            DataGridView1.Columns(0).HeaderText = "Código"
+            DataGridView1.Columns(1).HeaderText = "Nome"
+        End If
 
         ' Columns 2 to 4 are only styled when the result has more than the code and name columns.
         If DataGridView1.ColumnCount > 2 Then
@@ -97,7 +99,7 @@ Public Class PesquisaVisitado
             i = DataGridView1.CurrentRow.Index
 
             dt = DataGridView1.DataSource
-            retDado = dt.Rows(i)
+            retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
             ' Fills the host as "CODIGO - NOME", for example "15 - " followed by the name.
             cad_visitas.txtvisitado.Text = retDado("CODIGO").ToString + " - " + retDado("NOME").ToString
             FecharBanco()
