@@ -20,7 +20,7 @@ Partial Public Class Cad_Visitantes
         ElseIf SalvarCaminhoFoto.EndsWith(".jpeg / .bmp") Then
             OpenFileDialog1.Filter = "Imagem | *.jpg;*.bmp"
         End If
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' The photo file is named by the code padded to eight digits, so code 42 gives
         ' 00000042.bmp. Any existing .bmp for this code is deleted before the new choice is shown.
         If Dir(CaminhoFoto & "\Fotos\" & Format(Val(txtcodigo.Text), "00000000") & ".bmp", FileAttribute.Normal) <> "" Then
@@ -57,11 +57,11 @@ Partial Public Class Cad_Visitantes
             End If
             Dim dt As New DataTable
             Dim index As Integer
-            ' The grid row index is used as the row index of the bound DataTable, so both must
-            ' keep the same row order.
+            ' The data row is taken from the bound item of the current grid row, so the grid's
+            ' sort order does not change which visitor is loaded.
             index = DataGridView1.CurrentRow.Index
             dt = DataGridView1.DataSource
-            retDado = dt.Rows(index)
+            retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
             txtcodigo.Text = retDado("Codigo").ToString()
             CarregaVisitante()
             FotoFuncionario.Image = funcoes.MostrarFotoFuncVis(Format(Val(txtcodigo.Text), "00000000"))
