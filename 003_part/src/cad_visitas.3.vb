@@ -83,7 +83,7 @@ Partial Public Class cad_visitas
         linha = DataGridVisitante.CurrentRow.Index
         dt = DataGridVisitante.DataSource
 
-        retDado = dt.Rows(linha)
+        retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = retDado("Codigo").ToString
         txtnome.Text = retDado("Nome").ToString
