@@ -92,7 +92,7 @@ Public Class PesquisaCracha
     Private Sub DataGridView1_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
         ' Without rows CurrentRow is Nothing, so the index read below would fail.
-        If DataGridView1.RowCount = 0 Then
+        If DataGridView1.RowCount = 0 OrElse e.RowIndex < 0 Then
             Exit Sub
         End If
 
@@ -101,11 +101,11 @@ Public Class PesquisaCracha
 
         index = DataGridView1.CurrentRow.Index
 
-        ' The grid is bound to the DataTable returned by retTabela, so the grid row index is used
-        ' to pick the table row.
+        ' The grid is bound to the DataTable returned by retTabela, and the table row is taken
+        ' from the item bound to the grid row, so a sorted grid still gives the row clicked.
         dt = DataGridView1.DataSource
 
-        funcoes.retDado = dt.Rows(index)
+        funcoes.retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 
         If (formAberto = "visitas") Then
 
@@ -125,7 +125,7 @@ Public Class PesquisaCracha
 
     Private Sub DataGridView1_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
-        If DataGridView1.RowCount = 0 Then
+        If DataGridView1.RowCount = 0 OrElse e.RowIndex < 0 Then
             Exit Sub
         End If
 
@@ -136,7 +136,7 @@ Public Class PesquisaCracha
 
         dt = DataGridView1.DataSource
 
-        funcoes.retDado = dt.Rows(index)
+        funcoes.retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 
         If (formAberto = "visitas") Then
 
