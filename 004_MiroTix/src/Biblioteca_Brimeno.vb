@@ -38,10 +38,10 @@ Module Biblioteca_Brimeno
 	''' This is the Windows millisecond counter since system start. It wraps after about 49.7 days,
 	''' so elapsed time comes from the difference between two readings.
 	''' </summary>
-	Public Declare Function GetTickCount Lib "kernel32.dll" () As Long
+	Public Declare Function GetTickCount Lib "kernel32.dll" () As UInteger
 	Public Declare Function DefinirPadraoCartao Lib "EasyInner.dll" (ByVal Padrao As Byte) As Byte
 
-	Public Declare Function ReceberQuantidadeBilhetes Lib "EasyInner.dll" (ByVal Inner As Long, ByRef Quantidade() As Integer) As Byte
+	Public Declare Function ReceberQuantidadeBilhetes Lib "EasyInner.dll" (ByVal Inner As Integer, ByRef Quantidade As Integer) As Byte
 
 	Public Declare Function AcionarRele1 Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
 	Public Declare Function AcionarRele2 Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
@@ -66,7 +66,7 @@ Module Biblioteca_Brimeno
 	Public Declare Function LiberarCatracaDoisSentidos Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
 	Public Declare Function DevolverCartao Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
 	Public Declare Function EngolirCartao Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
-	Public Declare Function LevantarParaOnLine Lib "EasyInner.dll" (ByVal Inner As Integer)
+	Public Declare Function LevantarParaOnLine Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
 	''' <summary>
 	''' None of the setters from here down to DefinirFuncaoDefaultSensorBiometria and
 	''' ConfigurarComportamentoIndexSearch takes a terminal number. EnviarConfiguracoes is the call
@@ -121,7 +121,7 @@ Module Biblioteca_Brimeno
 	''' </summary>
 	Public Declare Function DefinirMensagemApresentacaoEntrada Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
 	Public Declare Function DefinirMensagemApresentacaoSaida Lib "EasyInner.dll" (ByVal ExibirData As Byte, ByRef Mensagem As String) As Byte
-	Public Declare Function EnviarBufferEventosMudancaAuto Lib "EasyInner.dll" (ByVal Inner As Long) As Byte
+	Public Declare Function EnviarBufferEventosMudancaAuto Lib "EasyInner.dll" (ByVal Inner As Integer) As Byte
 	''' <summary>
 	''' Each call takes three hour and minute pairs, every part a separate Byte; for example, 7:30
 	''' is passed as 7 and 30.
