@@ -246,6 +246,7 @@ Module Funcoes
             Format(Val(Trim(Cartao)), "0000000000000000") & " - " & Left(Parametro.PadRight(200, " "c), 100) & IIf(Pula, vbCrLf, ""))
             FileClose(25)
         Catch ex As Exception
+            FileClose(25)
             FileOpen(20, Application.StartupPath & "\Logao_bkp.txt", OpenMode.Append)
             PrintLine(20, Today.ToShortDateString & " - " & Date.Now.ToLongTimeString & " - " & Equipamento & " - " & _
             Format(Val(Trim(Cartao)), "0000000000000000") & " - " & Left(Parametro.PadRight(200, " "c), 100) & IIf(Pula, vbCrLf, ""))
@@ -346,6 +347,8 @@ erro:
                 ACESSO = 3
             End Try
         End If
+        DR.Close()
+        Conexao.Close()
 
         If ACESSO = 3 Then
             Return False
