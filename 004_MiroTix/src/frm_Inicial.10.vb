@@ -433,8 +433,8 @@ Partial Public Class frm_Inicial
         ' Cleared so a value from the previous badge cannot reach the schedule checks.
         HorarioUsado = ""
         If DR.Read Then
-            Horario = DR.Item("Horario")
-            QtdAcessos = DR.Item("QtdAcessos")
+            Horario = DR.Item("Horario") & ""
+            QtdAcessos = DR.Item("QtdAcessos") & ""
             AntVeic = DR.Item("EscalaAcessoOuPonto") & ""
         Else
             Motivo(CInt(Relogio)) = "EQUIP. BLOQUEADO"
