@@ -30,8 +30,11 @@ Partial Public Class frm_Inicial
     Public Sub Log(ByVal Msg As String)
         'escreve em arquivo de Log os erro que ocorrem no sistema
         FileOpen(1, Application.StartupPath & "\Log.txt", OpenMode.Append)
-        PrintLine(1, Today.ToShortDateString & " - " & DateAndTime.Now.ToLongTimeString & " | " & Msg)
-        FileClose(1)
+        Try
+            PrintLine(1, Today.ToShortDateString & " - " & DateAndTime.Now.ToLongTimeString & " | " & Msg)
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
 
@@ -129,7 +132,12 @@ Partial Public Class frm_Inicial
             .SelectCommand = cmdADOtemp
 
 
-            .Fill(dsADOtemp)
+            Try
+                .Fill(dsADOtemp)
+            Catch
+                cnADOtemp.Close()
+                Throw
+            End Try
             .Dispose()
         End With
 
