@@ -79,9 +79,9 @@ Partial Public Class frm_Inicial
               Format(CDate("00:00").AddSeconds(My.Application.Info.Version.Revision * 2), "HHmm")
 
         If HoraInicial <> "" Then
-            dias = DateDiff("d", HoraInicial, Today.ToShortDateString & " " & Date.Now.ToLongTimeString)
-            horas = DateDiff("h", HoraInicial, Today.ToShortDateString & " " & Date.Now.ToLongTimeString) - (dias * 24)
-            minutos = DateDiff("n", HoraInicial, Today.ToShortDateString & " " & Date.Now.ToLongTimeString) - (dias * 1440) - (horas * 60)
+            dias = DateDiff("n", HoraInicial, Today.ToShortDateString & " " & Date.Now.ToLongTimeString) \ 1440
+            horas = (DateDiff("n", HoraInicial, Today.ToShortDateString & " " & Date.Now.ToLongTimeString) Mod 1440) \ 60
+            minutos = DateDiff("n", HoraInicial, Today.ToShortDateString & " " & Date.Now.ToLongTimeString) Mod 60
 
             txtTotalHoras.Text = dias & " Dia(s), " & horas & " Hora(s) e " & minutos & " Minuto(s)"
         Else
