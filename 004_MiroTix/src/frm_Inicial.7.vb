@@ -80,7 +80,7 @@ Partial Public Class frm_Inicial
             If EquipConfig(Relogio, 23) = "Sim" Then
                 If TimeValue(HoraGiro) >= TimeValue(HorarioInicialMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioInicialMaisTolerancia) Then
                     LiberaAcesso(Relogio) = True
-                ElseIf TimeValue(HoraGiro) >= TimeValue(HorarioInicialIMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioInicialIMaisTolerancia) Then
+                ElseIf HorarioInicialIMenosTolerancia <> "" AndAlso TimeValue(HoraGiro) >= TimeValue(HorarioInicialIMenosTolerancia) AndAlso TimeValue(HoraGiro) <= TimeValue(HorarioInicialIMaisTolerancia) Then
                     LiberaAcesso(Relogio) = True
                 ElseIf CDate(HoraGiro) >= CDate(HorarioFinalMenosTolerancia) And CDate(HoraGiro) <= CDate(HorarioFinalMaisTolerancia) Then
                     LiberaAcesso(Relogio) = True
@@ -92,7 +92,7 @@ Partial Public Class frm_Inicial
             Else
                 If TimeValue(HoraGiro) >= TimeValue(HorarioInicialMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioInicialMaisTolerancia) Then
                     LiberaAcesso(Relogio) = True
-                ElseIf TimeValue(HoraGiro) >= TimeValue(HorarioInicialIMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioInicialIMaisTolerancia) Then
+                ElseIf HorarioInicialIMenosTolerancia <> "" AndAlso TimeValue(HoraGiro) >= TimeValue(HorarioInicialIMenosTolerancia) AndAlso TimeValue(HoraGiro) <= TimeValue(HorarioInicialIMaisTolerancia) Then
                     LiberaAcesso(Relogio) = True
                 ElseIf TimeValue(HoraGiro) >= TimeValue(HorarioFinalMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioFinalMaisTolerancia) Then
                     LiberaAcesso(Relogio) = True
@@ -106,11 +106,11 @@ Partial Public Class frm_Inicial
                 ' This runs only when some window wraps past midnight. The bounds are compared as
                 ' text, which orders correctly only for zero-padded HH:MM.
                 If HorarioInicialMenosTolerancia > HorarioInicialMaisTolerancia Or HorarioInicialIMenosTolerancia > HorarioInicialIMaisTolerancia Or HorarioFinalMenosTolerancia > HorarioFinalMaisTolerancia Then
-                    If TimeValue(HoraGiro) <= TimeValue(HorarioInicialMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioInicialMaisTolerancia) Then
+                    If HorarioInicialMenosTolerancia > HorarioInicialMaisTolerancia AndAlso (TimeValue(HoraGiro) >= TimeValue(HorarioInicialMenosTolerancia) Or TimeValue(HoraGiro) <= TimeValue(HorarioInicialMaisTolerancia)) Then
                         LiberaAcesso(Relogio) = True
-                    ElseIf TimeValue(HoraGiro) <= TimeValue(HorarioInicialIMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioInicialIMaisTolerancia) Then
+                    ElseIf HorarioInicialIMenosTolerancia > HorarioInicialIMaisTolerancia AndAlso (TimeValue(HoraGiro) >= TimeValue(HorarioInicialIMenosTolerancia) Or TimeValue(HoraGiro) <= TimeValue(HorarioInicialIMaisTolerancia)) Then
                         LiberaAcesso(Relogio) = True
-                    ElseIf TimeValue(HoraGiro) <= TimeValue(HorarioFinalMenosTolerancia) And TimeValue(HoraGiro) <= TimeValue(HorarioFinalMaisTolerancia) Then
+                    ElseIf HorarioFinalMenosTolerancia > HorarioFinalMaisTolerancia AndAlso (TimeValue(HoraGiro) >= TimeValue(HorarioFinalMenosTolerancia) Or TimeValue(HoraGiro) <= TimeValue(HorarioFinalMaisTolerancia)) Then
                         LiberaAcesso(Relogio) = True
                     Else
                         LiberaAcesso(Relogio) = False
@@ -173,18 +173,22 @@ SETANOTURNO:
             CalculoTimeDiffDataHora = Today.ToShortDateString & " " & HoraGiro
 
             ' A pass at or before the rollover point belongs to the shift that began yesterday, so
-            ' the entry bounds get yesterday's date and the exit bounds get today's. A later pass
+            ' the entry window starts yesterday and the exit window ends today. A later pass
             ' belongs to a shift that begins today and exits tomorrow.
             If TimeValue(HoraGiro) <= TimeValue(V_ViradaDoDia) Then
                 'PROXIMO DIA
-                If TimeValue(HorarioFinalMenosTolerancia) <= TimeValue(HorarioFinalMaisTolerancia) Then
+                If TimeValue(HorarioInicialMenosTolerancia) <= TimeValue(HorarioInicialMaisTolerancia) Then
                     HorarioInicialMenosTolerancia = DateAdd("d", -1, Today.ToShortDateString) & " " & HorarioInicialMenosTolerancia
                     HorarioInicialMaisTolerancia = DateAdd("d", -1, Today.ToShortDateString) & " " & HorarioInicialMaisTolerancia
                 Else
                     HorarioInicialMenosTolerancia = DateAdd("d", -1, Today.ToShortDateString) & " " & HorarioInicialMenosTolerancia
                     HorarioInicialMaisTolerancia = Today.ToShortDateString & " " & HorarioInicialMaisTolerancia
                 End If
-                HorarioFinalMenosTolerancia = Today.ToShortDateString & " " & HorarioFinalMenosTolerancia
+                If TimeValue(HorarioFinalMenosTolerancia) <= TimeValue(HorarioFinalMaisTolerancia) Then
+                    HorarioFinalMenosTolerancia = Today.ToShortDateString & " " & HorarioFinalMenosTolerancia
+                Else
+                    HorarioFinalMenosTolerancia = DateAdd("d", -1, Today.ToShortDateString) & " " & HorarioFinalMenosTolerancia
+                End If
                 HorarioFinalMaisTolerancia = Today.ToShortDateString & " " & HorarioFinalMaisTolerancia
             Else
                 'DIA DE HOJE
