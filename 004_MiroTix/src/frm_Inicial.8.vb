@@ -170,8 +170,8 @@ Partial Public Class frm_Inicial
                     ' start 01/03. On 05/03 QtdDias = 5, the totals are 2 and then 5, so
                     ' Rev_Horario2 is used. On 06/03 QtdDias = 6, slots 3 to 30 add nothing,
                     ' the loop wraps to slot 1 and the total becomes 7, so Rev_Horario1 is
-                    ' used. The loop only ends once the filled slots make TotalDias reach
-                    ' QtdDias, so at least one slot must hold a positive number.
+                    ' used. If a full pass over the slots adds nothing, the loop ends and
+                    ' HorarioUsado stays empty.
                     While Funcoes.Contador2 <= 30
                         ' Fazer total dos dias até chegar na quantidade de dias entre as datas
                         If Funcoes.DR.Item("Rev_Dias" & Funcoes.Contador2) <> "" Then
@@ -195,6 +195,9 @@ Partial Public Class frm_Inicial
 
                         ' After slot 30 the scan returns to slot 1 for the next cycle.
                         If Funcoes.Contador2 = 31 Then
+                            If Val(Funcoes.TotalDias) <= 0 Then
+                                Exit While
+                            End If
                             Funcoes.Contador2 = 1
                         End If
 
@@ -311,7 +314,7 @@ Partial Public Class frm_Inicial
                 If Funcoes.CaminhoBancoSAP(1) = "SQL" Then
                     ' CONTAINING is not SQL Server syntax, so it becomes LIKE, and #
                     ' delimiters become quotes when the SAPEwin path points to SQL.
-                    Pesquisa = Pesquisa.Replace("#", "'").Replace("CONTAINING", "LIKE")
+                    Pesquisa = TrocaDelimitadorData(Pesquisa).Replace("CONTAINING", "LIKE")
                 End If
 
             End If
@@ -348,6 +351,22 @@ Partial Public Class frm_Inicial
         End If
 
     End Sub
+
+    Private Function TrocaDelimitadorData(ByVal Pesquisa As String) As String
+        Dim Resultado As New System.Text.StringBuilder(Pesquisa.Length)
+        Dim DentroTexto As Boolean = False
+        For Each Caractere As Char In Pesquisa
+            If Caractere = "'"c Then
+                DentroTexto = Not DentroTexto
+            End If
+            If Caractere = "#"c And Not DentroTexto Then
+                Resultado.Append("'"c)
+            Else
+                Resultado.Append(Caractere)
+            End If
+        Next
+        Return Resultado.ToString()
+    End Function
 
     Private Sub ExecutaPesquisaFireBird(ByVal Pesquisa As String)
 
