@@ -76,8 +76,10 @@ Partial Public Class frm_Inicial
                             ' the vehicle path below.
                             Dim TipoAcesso As String = ""
                             If NovoDR.Read = True Then
-                                TipoAcesso = NovoDR("TIPOVEICULO")
+                                TipoAcesso = NovoDR("TIPOVEICULO") & ""
                             End If
+                            NovoDR.Close()
+                            NovaConexao.Close()
                             Dim i As Integer
                             Dim Cancela As Boolean
                             Cancela = False
@@ -131,6 +133,8 @@ Partial Public Class frm_Inicial
 
                                             Call ExecutarComando(ComandoSql)
                                         End If
+                                        NovoDR.Close()
+                                        NovaConexao.Close()
                                     End If
                                 End If
                             End If
