@@ -94,32 +94,35 @@ Public Class frm_login
         sSenha = RetornaStrConexao()
 
         Dim oConexao As New OleDbConnection(sSenha)
-        oConexao.Open()
-
-        Dim oDS As New DataSet
-        Dim oCMD As OleDbCommand
-        Dim oDA As New OleDbDataAdapter
-
-        With oDA
-            .TableMappings.Add("Table", "CAD_SENHAS")
-
-            vSql = "Select * from CAD_SENHAS where LOGIN = ?"
-
-            oCMD = New OleDbCommand(vSql, oConexao)
-            oCMD.CommandType = CommandType.Text
-            oCMD.Parameters.AddWithValue("@LOGIN", UCase(Me.txtlogin.Text))
-            .SelectCommand = oCMD
-
-            .Fill(oDS)
-            .Dispose()
-        End With
-
-        oDS.AcceptChanges()
         Dim oTabela As DataTable
-        oTabela = oDS.Tables(0)
-        oDS.Dispose()
+        Try
+            oConexao.Open()
 
-        oConexao.Close()
+            Dim oDS As New DataSet
+            Dim oCMD As OleDbCommand
+            Dim oDA As New OleDbDataAdapter
+
+            With oDA
+                .TableMappings.Add("Table", "CAD_SENHAS")
+
+                vSql = "Select * from CAD_SENHAS where LOGIN = ?"
+
+                oCMD = New OleDbCommand(vSql, oConexao)
+                oCMD.CommandType = CommandType.Text
+                oCMD.Parameters.AddWithValue("@LOGIN", UCase(Me.txtlogin.Text))
+                .SelectCommand = oCMD
+
+                .Fill(oDS)
+                .Dispose()
+            End With
+
+            oDS.AcceptChanges()
+            oTabela = oDS.Tables(0)
+            oDS.Dispose()
+        Finally
+            oConexao.Close()
+            oConexao.Dispose()
+        End Try
 
         AcessoLiberado = 0
 
@@ -151,14 +154,9 @@ Public Class frm_login
     End Sub
 
     Private Sub KryptonButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If UCase(Me.txtlogin.Text) Like UCase("DORSANEX") And Me.txtsenha.Text = "<MASTER_PASSWORD>" Then
-            AcessoLiberado = 1
-            Me.Hide()
-        Else
 
-            VerificaLogin()
+        VerificaLogin()
 
-        End If
     End Sub
 
     Private Sub KryptonButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
