@@ -13,8 +13,11 @@ Public Class frm_SenhaAtivo
         P_Log = Application.StartupPath & "\Log.txt"
 
         FileOpen(1, P_Log, OpenMode.Append)
-        PrintLine(1, Today.ToShortDateString & " - " & DateTime.Now.ToLongTimeString & " | " & Msg)
-        FileClose(1)
+        Try
+            PrintLine(1, Today.ToShortDateString & " - " & DateTime.Now.ToLongTimeString & " | " & Msg)
+        Finally
+            FileClose(1)
+        End Try
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         VerificaLogin()
@@ -23,13 +26,6 @@ Public Class frm_SenhaAtivo
 
     Private Sub VerificaLogin()
 
-        If UCase(txtlogin.Text) = "DORSANEX" And txtsenha.Text = "<SENHA_MESTRE>" Then
-            SenhaOK = "S"
-            Log("Usuário: " & txtlogin.Text & " - Equipamento " & V_Eq & " " & V_HabDesab)
-            txtlogin.Text = ""
-            txtsenha.Text = ""
-            Me.Close()
-        Else
             If EquipConfigPadrao(3) = "N" Then
                 ExecutaPesquisa("Select * from CAD_SENHAS where LOGIN = " & "'" & Replace(UCase(txtlogin.Text), "'", "''") & "'")
             Else
@@ -47,12 +43,13 @@ Public Class frm_SenhaAtivo
                     Me.Close()
                 End If
             End If
+            DR.Close()
+            Conexao.Close()
             If SenhaOK = "N" Then
                 MsgBox("O Login ou a senha estão Incorretos , Atenção", MsgBoxStyle.Exclamation, "Atenção")
 
                 txtlogin.Focus()
             End If
-        End If
 
     End Sub
     Private Sub ExecutaPesquisa(ByVal Pesquisa As String)
