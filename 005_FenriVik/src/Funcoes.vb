@@ -248,8 +248,10 @@ Module Funcoes
 
         DRFotoFdb = CmdFotoFdb.ExecuteReader
         If DRFotoFdb.Read Then
+            DRFotoFdb.Close()
             Return True
         Else
+            DRFotoFdb.Close()
             Return False
         End If
     End Function
@@ -272,6 +274,10 @@ Module Funcoes
                 DBFotoSql.Open()
 
             Catch ex As Exception
+                If DBFotoFdb.State = ConnectionState.Open Then
+                    DBFotoFdb.Close()
+                End If
+                Try
                 DBFotoFdb.ConnectionString = "Provider=SQLOLEDB;Server=" & ArqIni()(LinhaIni.CaminhoBD) & ";Uid=" & ArqIni()(LinhaIni.Usuario) & ";Pwd=" & ArqIni()(LinhaIni.Senha) & ";"
                 DBFotoFdb.Open()
 
@@ -286,6 +292,9 @@ Module Funcoes
                 cmd.Dispose()
                 DBFotoSql.ConnectionString = "Server=" & ArqIni()(LinhaIni.CaminhoBD) & ";Database=Fotos;User Id=" & ArqIni()(LinhaIni.Usuario) & ";Password=" & ArqIni()(LinhaIni.Senha) & ";"
                 DBFotoSql.Open()
+                Catch ex2 As Exception
+                    Return False
+                End Try
             End Try
             Return True
         Else
@@ -355,6 +364,8 @@ Module Funcoes
                 local_cValores(LinhaIni.Usuario) = leitor.ReadLine()
             ElseIf Linha = LinhaIni.Senha Then
                 local_cValores(LinhaIni.Senha) = Encrypt(leitor.ReadLine(), True)
+            Else
+                leitor.ReadLine()
             End If
             Linha += 1
         Loop
