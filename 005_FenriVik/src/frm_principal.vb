@@ -554,18 +554,17 @@ Public Class frm_principal
         End While
 
         ' HABILITA O STATUS DAS CAIXAS DEPOIS DE INSERIDO NOMES E FOTOS 
-        Panel1.Visible = True
-        ' All ten bars are made visible here, including slots with no device, unlike Bloqueia,
-        ' which shows only the bound ones.
-        Panel2.Visible = True
-        Panel3.Visible = True
-        Panel4.Visible = True
-        Panel5.Visible = True
-        Panel6.Visible = True
-        Panel7.Visible = True
-        Panel8.Visible = True
-        Panel9.Visible = True
-        Panel10.Visible = True
+        Panel1.Visible = (txtEquipamento1.Text <> "")
+        ' Only the bars of slots with a device are made visible here, as in Bloqueia.
+        Panel2.Visible = (txtEquipamento2.Text <> "")
+        Panel3.Visible = (txtEquipamento3.Text <> "")
+        Panel4.Visible = (txtEquipamento4.Text <> "")
+        Panel5.Visible = (txtEquipamento5.Text <> "")
+        Panel6.Visible = (txtEquipamento6.Text <> "")
+        Panel7.Visible = (txtEquipamento7.Text <> "")
+        Panel8.Visible = (txtEquipamento8.Text <> "")
+        Panel9.Visible = (txtEquipamento9.Text <> "")
+        Panel10.Visible = (txtEquipamento10.Text <> "")
     End Sub
 
     Private Sub KryptonPanel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles KryptonPanel1.Paint
