@@ -164,7 +164,7 @@ Partial Class Principal
         'dtpIni
         '
         Me.dtpIni.CustomFormat = "dd/MM/yyyy"
-        Me.dtpIni.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtpIni.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpIni.Location = New System.Drawing.Point(796, 31)
         Me.dtpIni.Name = "dtpIni"
         Me.dtpIni.Size = New System.Drawing.Size(90, 21)
