@@ -3,7 +3,7 @@ Module Variaveis
     ''' <summary>
     ''' Milliseconds since Windows started, read from kernel32.
     ''' </summary>
-    Declare Function GetTickCount Lib "kernel32" () As Long
+    Declare Function GetTickCount Lib "kernel32" () As UInteger
 
     Public Global_TipoConexao As Byte
     Public Global_Mover As Integer = 0
