@@ -85,14 +85,9 @@ Public Class frm_login
     End Sub
 
     Private Sub btnLogin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLogin.Click
-        If UCase(txtLogin.Text) Like UCase("DORSANEX") And txtSenha.Text = "SENHA_MESTRE" Then
+        If VerificaLogin() = True Then
             Principal.Visible = True
             Me.Hide()
-        Else
-            If VerificaLogin() = True Then
-                Principal.Visible = True
-                Me.Hide()
-            End If
         End If
 
     End Sub
