@@ -527,6 +527,8 @@ Module funcoes
                     Retorno(4) = FileIni.ReadLine() 'Usuario
                 ElseIf lin = 5 Then
                     Retorno(5) = Encrypt(FileIni.ReadLine(), True) 'Password
+                Else
+                    FileIni.ReadLine()
                 End If
                 lin += 1
             End While

@@ -426,6 +426,8 @@ erro:
                     ' Decrypt=True subtracts 23 from each character code, which reverses Encrypt
                     ' with Decrypt=False.
                     vCaminho(LinhaIni.Senha) = Encrypt(oRead.ReadLine, True)
+                Else
+                    oRead.ReadLine()
                 End If
                 Acc = Acc + 1
 

@@ -97,6 +97,8 @@ Module Funcoes
                     Return_Renamed(4) = objReader.ReadLine()
                 ElseIf contador = 5 Then
                     Return_Renamed(5) = Encrypt(objReader.ReadLine(), True)
+                Else
+                    objReader.ReadLine()
                 End If
                 contador = contador + 1
             Loop
