@@ -91,25 +91,11 @@ Public Class frm_login
 
     Private Sub btnLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogin.Click
 
-        If UCase(txtlogin.Text) Like (UCase("DORSANEX")) And txtsenha.Text = "<SENHA_MASTER>" Then
-
-            'preparar para entrar usando o login master
-
-            'libera acesso para todos os usuários
-
-            frm_inicial.Visible = True
-            Me.Hide()
+        'verificar se existe usuarios e se a senha está correta e se o usuário está liberado para entras no sistema
+        frm_inicial.txtusuario.Text = "Usuario: " & txtlogin.Text
 
 
-        Else
-
-            'verificar se existe usuarios e se a senha está correta e se o usuário está liberado para entras no sistema
-            frm_inicial.txtusuario.Text = "Usuario: " & txtlogin.Text
-
-
-            VerificaLogin()
-
-        End If
+        VerificaLogin()
 
 
     End Sub
