@@ -748,7 +748,9 @@ Public Class Cad_Empresasvisitantes
     ''' Detaches itself, so each left press lets moverForm run once, on the first mouse move.
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkEmpresasVisitantes.MouseMove, AddressOf arrastaFormulario
     End Sub
 
@@ -758,6 +760,7 @@ Public Class Cad_Empresasvisitantes
     Private Sub hdkEmpresasVisitantes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkEmpresasVisitantes.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
+            RemoveHandler hdkEmpresasVisitantes.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkEmpresasVisitantes.MouseMove, AddressOf arrastaFormulario
 
         End If

@@ -1102,7 +1102,9 @@ Public Class Cad_EscalaAcesso
     ''' once.
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkEscalas.MouseMove, AddressOf arrastaFormulario
     End Sub
     ''' <summary>
@@ -1110,6 +1112,7 @@ Public Class Cad_EscalaAcesso
     ''' </summary>
     Private Sub hdkEscalas_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkEscalas.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkEscalas.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkEscalas.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

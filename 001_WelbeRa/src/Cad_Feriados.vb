@@ -962,7 +962,9 @@ Public Class Cad_Feriados
     ''' The handler detaches itself after the first move, so moverForm runs once per press.
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Call moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            Call moverForm(Me)
+        End If
         RemoveHandler hdkFeriados.MouseMove, AddressOf arrastaFormulario
     End Sub
 
@@ -972,6 +974,7 @@ Public Class Cad_Feriados
     ''' </summary>
     Private Sub hdkFeriados_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkFeriados.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkFeriados.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkFeriados.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

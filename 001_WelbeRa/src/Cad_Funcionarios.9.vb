@@ -937,12 +937,17 @@ Partial Public Class Cad_Funcionarios
     End Sub
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkFuncionarios.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub hdkFuncionarios_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles hdkFuncionarios.MouseDown
-        If e.Button = MouseButtons.Left Then AddHandler hdkFuncionarios.MouseMove, AddressOf arrastaFormulario
+        If e.Button = MouseButtons.Left Then
+            RemoveHandler hdkFuncionarios.MouseMove, AddressOf arrastaFormulario
+            AddHandler hdkFuncionarios.MouseMove, AddressOf arrastaFormulario
+        End If
     End Sub
 
 End Class

@@ -196,13 +196,16 @@ Public Class Cad_Marcas
 #Region " Mover Formulário sem Borda "
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkMarcas.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub hdkCartoes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkMarcas.MouseDown
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkMarcas.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkMarcas.MouseMove, AddressOf arrastaFormulario
         End If
 

@@ -226,7 +226,9 @@ Public Class Cad_Modelos
     End Sub
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         ' Removed after one move, so each left press subscribes exactly once and handlers do not
         ' pile up across presses.
         RemoveHandler Me.hdkModelos.MouseMove, AddressOf arrastaFormulario
@@ -234,6 +236,7 @@ Public Class Cad_Modelos
 
     Private Sub hdkCartoes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkModelos.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkModelos.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkModelos.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -614,7 +614,9 @@ Public Class Cad_Setor1
     ''' once, and repeated presses do not stack handlers.
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkSetores.MouseMove, AddressOf arrastaFormulario
     End Sub
 
@@ -623,6 +625,7 @@ Public Class Cad_Setor1
     ''' </summary>
     Private Sub hdkSetores_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkSetores.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkSetores.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkSetores.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -406,7 +406,9 @@ Partial Public Class Cad_Visitantes
 #Region "Botao arrastar panel cadastro de visitantes"
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkVisitantes.MouseMove, AddressOf arrastaFormulario
     End Sub
 
@@ -416,6 +418,7 @@ Partial Public Class Cad_Visitantes
     ''' </summary>
     Private Sub hdkVisitantes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkVisitantes.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkVisitantes.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkVisitantes.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -710,7 +710,9 @@ Public Class Cad_configuracoes
         End If
     End Sub
     Private Sub arrastaFormulario(sender As Object, e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         ' The handler removes itself after the first move, so each left press drives moverForm
         ' once.
         RemoveHandler hdkConfiguracoes.MouseMove, AddressOf arrastaFormulario
@@ -718,6 +720,7 @@ Public Class Cad_configuracoes
 
     Private Sub hdkConfiguracoes_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles hdkConfiguracoes.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkConfiguracoes.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkConfiguracoes.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -410,7 +410,9 @@ Public Class ChamaRelatorioEquipamentos
     ''' once per press.
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkRelEquipamentos.MouseMove, AddressOf arrastaFormulario
     End Sub
     ''' <summary>
@@ -418,6 +420,7 @@ Public Class ChamaRelatorioEquipamentos
     ''' </summary>
     Private Sub hdkRelEquipamentos_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkRelEquipamentos.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkRelEquipamentos.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkRelEquipamentos.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -406,13 +406,16 @@ Public Class ChamaRelatorioMonVisitantes
     ''' on the header.
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkRelVisitantes.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub hdkRelVisitantes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkRelVisitantes.MouseDown
         ' Only the left button starts a drag. Other buttons leave MouseMove unhooked.
         If e.Button <> Windows.Forms.MouseButtons.Left Then Return
+        RemoveHandler hdkRelVisitantes.MouseMove, AddressOf arrastaFormulario
         AddHandler hdkRelVisitantes.MouseMove, AddressOf arrastaFormulario
     End Sub
 

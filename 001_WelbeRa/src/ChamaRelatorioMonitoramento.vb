@@ -643,7 +643,9 @@ Public Class ChamaRelatorioMonitoramento
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler Me.hdkRelMonitoramento.MouseMove, AddressOf arrastaFormulario
     End Sub
 
@@ -652,6 +654,7 @@ Public Class ChamaRelatorioMonitoramento
     ''' </summary>
     Private Sub hdkRelMonitoramento_MouseDown(sender As Object, e As MouseEventArgs) Handles hdkRelMonitoramento.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler Me.hdkRelMonitoramento.MouseMove, AddressOf arrastaFormulario
             AddHandler Me.hdkRelMonitoramento.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

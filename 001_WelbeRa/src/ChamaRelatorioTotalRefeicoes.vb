@@ -430,11 +430,14 @@ Public Class ChamaRelatorioTotalRefeicoes
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' The MouseMove handler is removed after the first move, so it stays attached only between
         ' a left press and the next move.
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdKRelRefeitorio.MouseMove, AddressOf arrastaFormulario
     End Sub
     Private Sub hdKRelRefeitorio_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdKRelRefeitorio.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdKRelRefeitorio.MouseMove, AddressOf arrastaFormulario
             AddHandler hdKRelRefeitorio.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

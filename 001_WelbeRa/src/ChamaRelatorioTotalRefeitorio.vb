@@ -33,7 +33,9 @@ Public Class ChamaRelatorioTotalRefeitorio
         LimpaBDTemp()
     End Sub
     Private Sub arrastaFormulario(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         ' Unhooked after the first move, so each left press calls moverForm once and repeated
         ' presses never stack handlers.
         RemoveHandler hdKRelTotalRefEmpresa.MouseMove, AddressOf arrastaFormulario
@@ -41,6 +43,7 @@ Public Class ChamaRelatorioTotalRefeitorio
 
     Private Sub hdKRelTotalRefEmpresa_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdKRelTotalRefEmpresa.MouseDown
         If e.Button = MouseButtons.Left Then
+            RemoveHandler hdKRelTotalRefEmpresa.MouseMove, AddressOf arrastaFormulario
             AddHandler hdKRelTotalRefEmpresa.MouseMove, AddressOf arrastaFormulario
         End If
 

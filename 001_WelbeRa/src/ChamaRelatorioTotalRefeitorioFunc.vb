@@ -66,7 +66,9 @@ Public Class ChamaRelatorioTotalRefeitorioFunc
     End Sub
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         ' The handler is detached after one move, so dragging only restarts on the next left mouse
         ' down.
         RemoveHandler hdKTotalRefFunc.MouseMove, AddressOf arrastaFormulario
@@ -74,6 +76,7 @@ Public Class ChamaRelatorioTotalRefeitorioFunc
 
     Private Sub hdKTotalRefFunc_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdKTotalRefFunc.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdKTotalRefFunc.MouseMove, AddressOf arrastaFormulario
             AddHandler hdKTotalRefFunc.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -733,7 +733,9 @@ Public Class ChamaRelatoriodepresenca
 
 
     Private Sub arrastaFormulario(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         ' The handler detaches itself after one call, so each left press gives a single moverForm
         ' call.
         RemoveHandler hdkRelPresencaDiaria.MouseMove, AddressOf arrastaFormulario
@@ -742,6 +744,7 @@ Public Class ChamaRelatoriodepresenca
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             ' The form has no border, so the header is its drag handle. The move handler is
             ' attached only while the left button is down.
+            RemoveHandler hdkRelPresencaDiaria.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkRelPresencaDiaria.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

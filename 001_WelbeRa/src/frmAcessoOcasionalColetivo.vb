@@ -293,12 +293,15 @@ Public Class frmAcessoOcasionalColetivo
 
 
     Private Sub arrastaFormulario(sender As Object, e As MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdrBarra.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub hdrBarra_MouseDown(sender As Object, e As MouseEventArgs) Handles hdrBarra.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdrBarra.MouseMove, AddressOf arrastaFormulario
             AddHandler hdrBarra.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

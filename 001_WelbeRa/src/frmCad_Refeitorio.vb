@@ -650,7 +650,9 @@ Public Class frmCad_Refeitorio
     'Chamada do evento quando clica em qualquer lugar do cabeçalho 
     Private Sub arrastaFormulario(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         'Chamada do método quando o botão esquerdo do mouse está pressionado, e ele está se movendo 
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         'Remove o evento 
         RemoveHandler hdKRefeitorio.MouseMove, AddressOf arrastaFormulario
     End Sub
@@ -664,6 +666,7 @@ Public Class frmCad_Refeitorio
         'Se for o botão esquerdo do mouse, entra no If 
         If e.Button = Windows.Forms.MouseButtons.Left Then
             'Chama o evento 
+            RemoveHandler hdKRefeitorio.MouseMove, AddressOf arrastaFormulario
             AddHandler hdKRefeitorio.MouseMove, AddressOf arrastaFormulario
         End If
 

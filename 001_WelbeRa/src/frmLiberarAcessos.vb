@@ -651,13 +651,16 @@ Public Class frmLiberarAcessos
     ''' moves. Without the RemoveHandler, every mouse movement would call it again.
     ''' </summary>
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdkAcessos.MouseMove, AddressOf arrastaFormulario
     End Sub
     Private Sub hdkAcessos_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkAcessos.MouseDown
         ' Only the left button starts a drag. The handler is attached on each press and removed in
         ' arrastaFormulario.
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkAcessos.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkAcessos.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

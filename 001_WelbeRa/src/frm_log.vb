@@ -114,13 +114,16 @@ Public Class frm_log
     End Sub
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         ' The handler removes itself after its first call, so moverForm runs on the first move
         ' after a left press rather than on every move.
         RemoveHandler Me.hdkLog.MouseMove, AddressOf arrastaFormulario
     End Sub
     Private Sub hdkLog_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkLog.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdkLog.MouseMove, AddressOf arrastaFormulario
             AddHandler hdkLog.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -178,13 +178,16 @@ Public Class frm_login
     End Sub
 
     Private Sub arrastaFormulario(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler KryptonHeader1.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub KryptonHeader1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles KryptonHeader1.MouseDown
         If e.Button = MouseButtons.Left Then
 
+            RemoveHandler KryptonHeader1.MouseMove, AddressOf arrastaFormulario
             AddHandler KryptonHeader1.MouseMove, AddressOf arrastaFormulario
 
         End If

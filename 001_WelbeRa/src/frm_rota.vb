@@ -314,7 +314,9 @@ Public Class frm_rota
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         'Método Externo 
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
 
         ' The handler detaches itself after the first move, so each press drags the form only
         ' once.
@@ -327,6 +329,7 @@ Public Class frm_rota
     Private Sub hdkRotas_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdkRotas.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             'Captura controle do mouse
+            RemoveHandler Me.hdkRotas.MouseMove, AddressOf arrastaFormulario
             AddHandler Me.hdkRotas.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -23,13 +23,16 @@ Public Class frmListaFuncBioCatraca
     End Sub
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         ' Detached after one call, so each left MouseDown yields exactly one moverForm call.
         RemoveHandler hdrManutencao.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub hdkFuncionarios_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdrManutencao.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdrManutencao.MouseMove, AddressOf arrastaFormulario
             AddHandler hdrManutencao.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -110,11 +110,14 @@ Public Class frm_login
 
     End Function
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As MouseEventArgs)
-        Call moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            Call moverForm(Me)
+        End If
         RemoveHandler hdrManutencaoBio.MouseMove, AddressOf arrastaFormulario
     End Sub
     Private Sub hdrManutencaoBio_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdrManutencaoBio.MouseDown
         If e.Button = MouseButtons.Left Then
+            RemoveHandler hdrManutencaoBio.MouseMove, AddressOf arrastaFormulario
             AddHandler hdrManutencaoBio.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

@@ -329,12 +329,15 @@ Public Class Principal
     ''' This detaches after one move, so each left press drives moverForm once.
     ''' </summary>
     Private Sub arrastaFormulario(sender As Object, e As MouseEventArgs)
-        moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            moverForm(Me)
+        End If
         RemoveHandler hdrBaixa.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub hdrManutencaoBio_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles hdrBaixa.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler hdrBaixa.MouseMove, AddressOf arrastaFormulario
             AddHandler hdrBaixa.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub

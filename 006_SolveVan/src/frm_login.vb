@@ -123,12 +123,15 @@ Public Class frm_login
 
 
     Private Sub arrastaFormulario(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Funcoes.moverForm(Me)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            Funcoes.moverForm(Me)
+        End If
         RemoveHandler Me.hdrBaixa.MouseMove, AddressOf arrastaFormulario
     End Sub
 
     Private Sub hdrManutencaoBio_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles hdrBaixa.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
+            RemoveHandler Me.hdrBaixa.MouseMove, AddressOf arrastaFormulario
             AddHandler Me.hdrBaixa.MouseMove, AddressOf arrastaFormulario
         End If
     End Sub
