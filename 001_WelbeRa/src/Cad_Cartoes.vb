@@ -931,6 +931,7 @@ Public Class Cad_Cartoes
         Dim drawBrush As Brush
         drawBrush = New Drawing2D.LinearGradientBrush(drawRect, System.Drawing.Color.WhiteSmoke, System.Drawing.Color.LightBlue, Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(drawBrush, drawRect)
+        drawBrush.Dispose()
     End Sub
     Private Sub TabPage1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim drawRect As New Rectangle(0, 0, Me.Width, Me.Height)

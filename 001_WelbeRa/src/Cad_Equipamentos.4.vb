@@ -400,6 +400,7 @@ Partial Public Class Cad_Equipamentos
         Dim rec As Rectangle = New Rectangle(0, 0, Me.Width, Me.Height)
         Dim cor As Brush = New LinearGradientBrush(rec, Color.WhiteSmoke, Color.LightBlue, LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(cor, rec)
+        cor.Dispose()
 
     End Sub
 

@@ -713,6 +713,7 @@ Public Class Cad_Feriados
         (rect, Color.WhiteSmoke, Color.LightBlue, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
 
         e.Graphics.FillRectangle(myBrush, rect)
+        myBrush.Dispose()
     End Sub
 
     ''' <summary>

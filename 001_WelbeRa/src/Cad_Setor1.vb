@@ -458,6 +458,7 @@ Public Class Cad_Setor1
         Dim B As New Rectangle(0, 0, Me.Width, Me.Height)
         Dim LGB As New Drawing2D.LinearGradientBrush(B, Color.WhiteSmoke, Color.LightBlue, Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(LGB, B)
+        LGB.Dispose()
 
     End Sub
 

@@ -62,6 +62,7 @@ Public Class Exportar
         Dim rect As New Rectangle(0, 0, Me.Width, Me.Height)
         Dim brush As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.WhiteSmoke, Color.SteelBlue, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
         e.Graphics.FillRectangle(brush, rect)
+        brush.Dispose()
     End Sub
     
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
