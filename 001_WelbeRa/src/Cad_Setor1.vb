@@ -526,7 +526,7 @@ Public Class Cad_Setor1
         sql = ""
         If txtfiltro.SelectedIndex = 0 Then
             ' CONTAINING is the Firebird predicate that matches a substring regardless of case.
-            sql = "select Codigo,Descricao from  Cad_Setor1 where CodEmpresa = '" & Empresa & "' and Descricao CONTAINING '" & Replace(txtPesquisaSetor.Text, "'", "''") & "' or Codigo like '%" & Replace(txtPesquisaSetor.Text, "'", "''") & "%'  order by Codigo"
+            sql = "select Codigo,Descricao from  Cad_Setor1 where CodEmpresa = '" & Empresa & "' and (Descricao CONTAINING '" & Replace(txtPesquisaSetor.Text, "'", "''") & "' or Codigo like '%" & Replace(txtPesquisaSetor.Text, "'", "''") & "%')  order by Codigo"
         Else
             sql = "select Codigo,Descricao from  Cad_Setor1 where CodEmpresa = '" & Empresa & "' and Codigo CONTAINING '" & Replace(txtPesquisaSetor.Text, "'", "''") & "'  order by Codigo"
         End If
@@ -559,7 +559,7 @@ Public Class Cad_Setor1
         If e.KeyChar = Chr(13) Then
             sql = ""
             If txtfiltro.SelectedIndex = 0 Then
-                sql = "select Codigo,Descricao from  Cad_Setor1 where CodEmpresa = '" & Empresa & "' and Descricao CONTAINING '" & Replace(txtPesquisaSetor.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisaSetor.Text, "'", "''") & "%'  order by Codigo"
+                sql = "select Codigo,Descricao from  Cad_Setor1 where CodEmpresa = '" & Empresa & "' and (Descricao CONTAINING '" & Replace(txtPesquisaSetor.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisaSetor.Text, "'", "''") & "%')  order by Codigo"
             Else
                 sql = "select Codigo,Descricao from  Cad_Setor1 where CodEmpresa = '" & Empresa & "' and Codigo CONTAINING '" & Replace(txtPesquisaSetor.Text, "'", "''") & "'  order by Codigo"
             End If

@@ -342,7 +342,7 @@ Partial Public Class Cad_Visitantes
         ' Index 0 searches by name or code; any other index searches by code only. Single quotes
         ' are doubled before being placed in the SQL.
         If txtfiltro.SelectedIndex = 0 Then
-            sql = "select Codigo,Nome,RG from Cad_Visitantes where Nome CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%' and CodEmpresa = '" & Replace(Empresa, "'", "''") & "' order by Nome"
+            sql = "select Codigo,Nome,RG from Cad_Visitantes where (Nome CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' or Codigo Like '%" & Replace(txtPesquisa.Text, "'", "''") & "%') and CodEmpresa = '" & Replace(Empresa, "'", "''") & "' order by Nome"
         Else
             sql = "select Codigo,Nome,RG from Cad_Visitantes where Codigo CONTAINING '" & Replace(txtPesquisa.Text, "'", "''") & "' and CodEmpresa = '" & Replace(Empresa, "'", "''") & "' order by Codigo"
         End If
