@@ -228,7 +228,7 @@ Partial Public Class Cad_Funcionarios
 
             ' The code is compared as an 8-digit zero-padded string. For example, "123" becomes
             ' "00000123", and non-numeric text gives Val 0, so it becomes "00000000".
-            st = "Select Cad_Funcionarios.codigo, Cad_Visitantes.codigo from Cad_Funcionarios, Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' or Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
+            st = "Select Cad_Funcionarios.codigo from Cad_Funcionarios where Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' union all Select Cad_Visitantes.codigo from Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
 
             comando = New OleDbCommand(st, DbCon)
             comando.CommandType = CommandType.Text
@@ -252,6 +252,7 @@ Partial Public Class Cad_Funcionarios
 
                 txtCodigo.Text = AumentaCodigoParametros
                 VerificaCodigoCadastradoaumentado()
+                Exit For
             Next
         Else
             Dim StrConexao = funcoes.RetornaStrConexaoSAPEwin()
@@ -265,7 +266,7 @@ Partial Public Class Cad_Funcionarios
                 .TableMappings.Add("Table", "Cad_Funcionarios")
             End With
 
-            st = "Select Cad_Funcionarios.codigo, Cad_Visitantes.codigo from Cad_Funcionarios, Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' or Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
+            st = "Select Cad_Funcionarios.codigo from Cad_Funcionarios where Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' union all Select Cad_Visitantes.codigo from Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
 
             comando = New OleDbCommand(st, DbCon)
             comando.CommandType = CommandType.Text
@@ -287,6 +288,7 @@ Partial Public Class Cad_Funcionarios
 
                 txtCodigo.Text = AumentaCodigoParametros
                 VerificaCodigoCadastradoaumentado()
+                Exit For
             Next
         End If
 

@@ -440,10 +440,10 @@ Partial Public Class Cad_Visitantes
             Dim da As New OleDbDataAdapter
             da.TableMappings.Add("Table", "Cad_Funcionarios")
             ' A row comes back when the 8-digit code exists as a visitor or as an employee code.
-            ' The loop body runs once per returned row: it bumps AumentaCodigoParametros, writes
-            ' it to txtCodigo and re-checks recursively. Recursion stops only when the padded code
-            ' returns no rows.
-            Dim sql As String = "Select Cad_Funcionarios.codigo, Cad_Visitantes.codigo from Cad_Funcionarios, Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' or Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
+            ' The loop body runs for the first returned row only: it bumps AumentaCodigoParametros,
+            ' writes it to txtCodigo and re-checks recursively. Recursion stops only when the padded
+            ' code returns no rows.
+            Dim sql As String = "Select Cad_Funcionarios.codigo from Cad_Funcionarios where Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' union all Select Cad_Visitantes.codigo from Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
             Dim cmd As OleDbCommand
             cmd = New OleDbCommand(sql, con)
             cmd.CommandType = CommandType.Text
@@ -459,6 +459,7 @@ Partial Public Class Cad_Visitantes
                 AumentaCodigoParametros = AumentaCodigoParametros + 1
                 txtCodigo.Text = AumentaCodigoParametros
                 VerificaCodigoCadastradoaumentado()
+                Exit For
             Next
         Else
             Dim bd As String = RetornaStrConexaoSAPEwin()
@@ -467,7 +468,7 @@ Partial Public Class Cad_Visitantes
             Dim ds As New DataSet
             Dim da As New OleDbDataAdapter
             da.TableMappings.Add("Table", "Cad_Funcionarios")
-            Dim sql As String = "Select Cad_Funcionarios.codigo, Cad_Visitantes.codigo from Cad_Funcionarios, Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' or Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
+            Dim sql As String = "Select Cad_Funcionarios.codigo from Cad_Funcionarios where Cad_Funcionarios.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "' union all Select Cad_Visitantes.codigo from Cad_Visitantes where Cad_Visitantes.Codigo = '" & Format(Val(txtCodigo.Text), "00000000") & "'"
             Dim cmd As OleDbCommand
             cmd = New OleDbCommand(sql, con)
             cmd.CommandType = CommandType.Text
@@ -483,6 +484,7 @@ Partial Public Class Cad_Visitantes
                 AumentaCodigoParametros = AumentaCodigoParametros + 1
                 txtCodigo.Text = AumentaCodigoParametros
                 VerificaCodigoCadastradoaumentado()
+                Exit For
             Next
         End If
     End Sub
