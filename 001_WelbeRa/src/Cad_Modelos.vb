@@ -67,7 +67,7 @@ Public Class Cad_Modelos
                 ' in CarregaComboMarcas, so "007 - ..." gives 7. Doubling single quotes keeps the
                 ' typed text inside the SQL string literal.
                 ExecutarComando("Insert into Modelos (Modelo, Id_Marca) values ('" & Replace(Me.txtModelo.Text, "'", "''") & "', " & CInt(cmbMarca.Text.Substring(0, 3)) & ")")
-                LinhaSelecionada = Me.dgvModelos.Rows.Count + 1
+                LinhaSelecionada = retTabela("Select Max(Id_Modelo) from Modelos").Rows(0)(0).ToString
             Else
                 ExecutarComando("Update Modelos set Modelo = '" & Replace(Me.txtModelo.Text, "'", "''") & "', Id_Marca = " & CInt(cmbMarca.Text.Substring(0, 3)) & "  where Id_Modelo = " & Me.txtIdModelo.Text)
                 LinhaSelecionada = Me.txtIdModelo.Text
