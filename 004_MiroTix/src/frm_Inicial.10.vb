@@ -148,7 +148,7 @@ Partial Public Class frm_Inicial
 
                             NovoDR = NovoComando.ExecuteReader
                             If NovoDR.Read Then
-                                If NovoDR("TIPOVEICULO") <> "Nenhum" Then
+                                If NovoDR("TIPOVEICULO") & "" <> "Nenhum" Then
                                     If EquipConfig(CInt(Relogio), 11) = "1" Then
                                         DadosGiro(CInt(Relogio), 3) = "Ambos"
                                     ElseIf EquipConfig(CInt(Relogio), 11) = "2" Then
@@ -196,7 +196,7 @@ Partial Public Class frm_Inicial
 
                                 NovoDR = NovoComando.ExecuteReader
                                 If NovoDR.Read Then
-                                    If NovoDR("TIPOVEICULO") <> "Nenhum" Then
+                                    If NovoDR("TIPOVEICULO") & "" <> "Nenhum" Then
                                         Motivo(CInt(Relogio)) = "UTILIZE CANCELA"
                                         LiberaAcesso(CInt(Relogio)) = False
                                         TerminouPesquisa(CInt(Relogio)) = True
