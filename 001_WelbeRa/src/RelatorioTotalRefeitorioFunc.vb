@@ -134,6 +134,7 @@ Public Class RelatorioTotalRefeitorioFunc
             End If
         End If
 
+        Conexao.Dispose()
     End Sub
 
     ''' <summary>
