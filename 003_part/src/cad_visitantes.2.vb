@@ -264,15 +264,15 @@ Partial Public Class Cad_Visitantes
             txtnome.Text() = row("Nome").ToString
             txtempresa.Text() = row("Empresa").ToString
             Contador = 1
-            ' The counter runs from 1 to 9, so the columns read are Equipamento1 through
-            ' Equipamento9.
-            Do While Contador < 10
+            ' The counter runs from 1 to 10, so the columns read are Equipamento1 through
+            ' Equipamento10.
+            Do While Contador <= 10
                 If row("Equipamento" & Contador).ToString = "S" Then
                     ' Each equipment box is matched by the first four characters of its text
-                    ' against "000" plus the counter, so counter 3 looks for "0003". The ElseIf
+                    ' against the counter padded to four digits, so counter 3 looks for "0003". The ElseIf
                     ' chain ticks only the first box that matches.
-                    If Microsoft.VisualBasic.Left(Equipamento1.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    If Microsoft.VisualBasic.Left(Equipamento1.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         ' After the lookup for that code, the box stays enabled only when confirma
                         ' holds "S". It is ticked either way.
@@ -282,8 +282,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento1.Enabled = False
                         End If
                         Equipamento1.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento2.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento2.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento2.Enabled = True
@@ -291,8 +291,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento2.Enabled = False
                         End If
                         Equipamento2.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento3.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento3.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento3.Enabled = True
@@ -300,8 +300,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento3.Enabled = False
                         End If
                         Equipamento3.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento4.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento4.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento4.Enabled = True
@@ -309,8 +309,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento4.Enabled = False
                         End If
                         Equipamento4.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento5.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento5.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento5.Enabled = True
@@ -318,8 +318,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento5.Enabled = False
                         End If
                         Equipamento5.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento6.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento6.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento6.Enabled = True
@@ -327,8 +327,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento6.Enabled = False
                         End If
                         Equipamento6.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento7.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento7.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento7.Enabled = True
@@ -336,8 +336,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento7.Enabled = False
                         End If
                         Equipamento7.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento8.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento8.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento8.Enabled = True
@@ -345,8 +345,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento8.Enabled = False
                         End If
                         Equipamento8.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento9.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento9.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento9.Enabled = True
@@ -354,8 +354,8 @@ Partial Public Class Cad_Visitantes
                             Equipamento9.Enabled = False
                         End If
                         Equipamento9.Checked = True
-                    ElseIf Microsoft.VisualBasic.Left(Equipamento10.Text, 4) = "000" & Contador Then
-                        EQUIPAMENTOUSADO = "000" & Contador
+                    ElseIf Microsoft.VisualBasic.Left(Equipamento10.Text, 4) = Microsoft.VisualBasic.Right("000" & Contador, 4) Then
+                        EQUIPAMENTOUSADO = Microsoft.VisualBasic.Right("000" & Contador, 4)
                         ProcuraEquipamentosVisitantes()
                         If confirma = "S" Then
                             Equipamento10.Enabled = True
