@@ -623,7 +623,7 @@ Public Class Cad_Empresasvisitantes
         Dim i As Integer = dgvEmpresasVisitantesCadastradas.CurrentRow.Index
 
         dataTable = dgvEmpresasVisitantesCadastradas.DataSource
-        retDado = dataTable.Rows(i)
+        retDado = CType(dgvEmpresasVisitantesCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = (retDado("CodEmpresa").ToString)
         carregacampos()
     End Sub
@@ -644,7 +644,7 @@ Public Class Cad_Empresasvisitantes
         Dim i As Integer = dgvEmpresasVisitantesCadastradas.CurrentRow.Index
 
         dataTable = dgvEmpresasVisitantesCadastradas.DataSource
-        retDado = dataTable.Rows(i)
+        retDado = CType(dgvEmpresasVisitantesCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = (retDado("CodEmpresa").ToString)
         carregacampos()
     End Sub

@@ -432,7 +432,7 @@ Partial Public Class Cad_Equipamentos
         Dim item As Int32 = dgvEquipamentosCadastrados.CurrentRow.Index
 
         dt = dgvEquipamentosCadastrados.DataSource
-        funcoes.retDado = dt.Rows(item)
+        funcoes.retDado = CType(dgvEquipamentosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = funcoes.retDado.Item("Codigo").ToString
         CarregaTipoLeitor()
@@ -484,7 +484,7 @@ Partial Public Class Cad_Equipamentos
         Dim item As Int32 = dgvEquipamentosCadastrados.CurrentRow.Index
 
         dt = dgvEquipamentosCadastrados.DataSource
-        funcoes.retDado = dt.Rows(item)
+        funcoes.retDado = CType(dgvEquipamentosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = funcoes.retDado.Item("Codigo").ToString
         CarregaTipoLeitor()

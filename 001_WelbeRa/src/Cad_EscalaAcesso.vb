@@ -88,7 +88,7 @@ Public Class Cad_EscalaAcesso
         Dim retirar As New DataTable
         Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
         retirar = dgvEscalasCadastradas.DataSource
-        retDado = retirar.Rows(l)
+        retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
         txtDescricao.Text = retDado("Descricao").ToString
@@ -161,7 +161,7 @@ Public Class Cad_EscalaAcesso
         Dim retirar As New DataTable
         Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
         retirar = dgvEscalasCadastradas.DataSource
-        retDado = retirar.Rows(l)
+        retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
         txtDescricao.Text = retDado("Descricao").ToString
@@ -897,7 +897,7 @@ Public Class Cad_EscalaAcesso
         Dim retirar As New DataTable
         Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
         retirar = dgvEscalasCadastradas.DataSource
-        retDado = retirar.Rows(l)
+        retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
         txtDescricao.Text = retDado("Descricao").ToString
@@ -932,7 +932,7 @@ Public Class Cad_EscalaAcesso
         Dim retirar As New DataTable
         Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
         retirar = dgvEscalasCadastradas.DataSource
-        retDado = retirar.Rows(l)
+        retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
         txtDescricao.Text = retDado("Descricao").ToString
@@ -961,7 +961,7 @@ Public Class Cad_EscalaAcesso
         Dim retirar As New DataTable
         Dim l As Integer = dgvHorarios.CurrentRow.Index
         retirar = dgvHorarios.DataSource
-        retDado = retirar.Rows(l)
+        retDado = CType(dgvHorarios.CurrentRow.DataBoundItem, DataRowView).Row
         Codigo = Format(Val(retDado("CODESCALAACESSOHOR").ToString), "0000")
     End Sub
     ''' <summary>

@@ -730,7 +730,7 @@ Public Class Cad_Feriados
         i = dgvFeriadosCadastrados.CurrentRow.Index
         dt = dgvFeriadosCadastrados.DataSource
 
-        retDado = dt.Rows(i)
+        retDado = CType(dgvFeriadosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtDescricao.Text = retDado("Descricao").ToString
         If BaseFirebird = 1 Then
             txtData.Value = retDado("Dia")
@@ -758,11 +758,10 @@ Public Class Cad_Feriados
         Dim i As Integer
 
 
-        ' The grid row index is used as the DataTable row index, so the two must stay in the same
-        ' order.
+        ' The DataTable row is taken from the grid's current row, so the grid may be sorted.
         i = dgvFeriadosCadastrados.CurrentRow.Index
         dt = dgvFeriadosCadastrados.DataSource
-        retDado = dt.Rows(i)
+        retDado = CType(dgvFeriadosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtDescricao.Text = retDado("Descricao").ToString
 
         If BaseFirebird = 1 Then

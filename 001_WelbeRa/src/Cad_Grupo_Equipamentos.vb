@@ -567,7 +567,7 @@ Public Class Cad_Grupo_Equipamentos
                 dt = New DataTable
                 currentRow = dgvGruposCadastrados.CurrentRow.Index
                 dt = Me.dgvGruposCadastrados.DataSource
-                retDado = dt.Rows(currentRow)
+                retDado = CType(dgvGruposCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
                 txtCodigo.Text = retDado("Codigo").ToString()
                 txtDescricao.Text = retDado("Descricao").ToString()
                 If retDado("ANTIPASSBACK").ToString() = 1 Then

@@ -338,7 +338,7 @@ Public Class Cad_Setor1
         Dim dt As New DataTable
         Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
         dt = Me.dgvSetoresCadastrados.DataSource
-        retDado = dt.Rows(i)
+        retDado = CType(Me.dgvSetoresCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigoSetor.Text = retDado("Codigo").ToString
         txtDescricaoSetor.Text = retDado("Descricao").ToString
     End Sub
@@ -499,7 +499,7 @@ Public Class Cad_Setor1
         Dim dt As New DataTable
         Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
         dt = Me.dgvSetoresCadastrados.DataSource
-        retDado = dt.Rows(i)
+        retDado = CType(Me.dgvSetoresCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigoSetor.Text = retDado("Codigo").ToString
         txtDescricaoSetor.Text = retDado("Descricao").ToString
 
@@ -516,7 +516,7 @@ Public Class Cad_Setor1
         Dim dt As New DataTable
         Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
         dt = Me.dgvSetoresCadastrados.DataSource
-        retDado = dt.Rows(i)
+        retDado = CType(Me.dgvSetoresCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigoSetor.Text = retDado("Codigo").ToString
         txtDescricaoSetor.Text = retDado("Descricao").ToString
     End Sub

@@ -293,11 +293,11 @@ Partial Public Class Cad_Visitantes
 
         If dgvVisitantesCadastrados.RowCount = 0 Then Exit Sub
         Dim dt As New DataTable
-        ' Uses the grid's current row index as a row index into the bound DataTable. This holds
-        ' only while the grid rows keep the table's order.
+        ' Takes the bound DataTable row from the grid's current row, so the grid's sort order
+        ' does not matter.
         Dim i As Integer = dgvVisitantesCadastrados.CurrentRow.Index
         dt = dgvVisitantesCadastrados.DataSource
-        retDado = dt.Rows(i)
+        retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado.Item("Codigo").ToString
         CarregaVisitante()
 
@@ -533,7 +533,7 @@ Partial Public Class Cad_Visitantes
             Dim dt As New DataTable
             Dim i As Integer = dgvVisitantesCadastrados.CurrentRow.Index
             dt = dgvVisitantesCadastrados.DataSource
-            retDado = dt.Rows(i)
+            retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
             txtCodigo.Text = retDado.Item("Codigo").ToString
             CarregaVisitante()
 

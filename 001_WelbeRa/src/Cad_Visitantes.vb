@@ -196,7 +196,7 @@ Partial Public Class Cad_Visitantes
             Dim Ind As Integer
             Ind = dgvVisitantesCadastrados.CurrentRow.Index
             tab = dgvVisitantesCadastrados.DataSource
-            retDado = tab.Rows(Ind)
+            retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
 
             Funcao = "Alterar"
 

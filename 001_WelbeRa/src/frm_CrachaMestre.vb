@@ -281,7 +281,7 @@ Public Class frm_CrachaMestre
         Dim pos As Integer
         pos = Me.dgvCrachaMestre.CurrentRow.Index 'linha selecionada
         Dt = Me.dgvCrachaMestre.DataSource 'pega a tabela
-        retDado = Dt.Rows(pos)
+        retDado = CType(Me.dgvCrachaMestre.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado("CODCRACHAMESTRE").ToString
         txtDescricao.Text = retDado("Descricao").ToString
 

@@ -267,9 +267,8 @@ Public Class frm_rota
         Dim Lin As Integer
         Lin = Me.dgvRotasCadastradas.CurrentRow.Index
         dt = dgvRotasCadastradas.DataSource
-        ' The grid position is used as a row index into the table, so the grid rows must stay in
-        ' table order.
-        retDado = dt.Rows(Lin)
+        ' The table row is taken from the clicked grid row's bound item, so the grid may be sorted.
+        retDado = CType(dgvRotasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado.Item("Codrota").ToString
         txtDescricao.Text = retDado.Item("Descricao").ToString
 

@@ -869,7 +869,7 @@ Public Class Cad_Empresasvisitantes
         objds = DataGridView1.DataSource
 
         ' seleciona a linha que esta posicionado o grid
-        retDado = objds.Rows(Contador)
+        retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = retDado("CodEmpresa").ToString
 

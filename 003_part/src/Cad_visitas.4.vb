@@ -81,7 +81,7 @@ Partial Public Class cad_visitas
 
         tab = DataGridView1.DataSource
 
-        retDado = tab.Rows(LINHAS)
+        retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         txtdocumento.Text = retDado("DOC").ToString
         txtnome.Text = retDado("Nome").ToString
         txtempresa.Text = retDado("Empresa").ToString

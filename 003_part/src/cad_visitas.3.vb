@@ -140,7 +140,7 @@ Partial Public Class cad_visitas
         linha1 = DataGridVisitante.CurrentRow.Index
         dt1 = DataGridVisitante.DataSource
 
-        retDado = dt1.Rows(linha1)
+        retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 
         PictureBox3.Image = funcoes.MostrarFotoFuncVis(Format(Val(retDado("Codigo").ToString), "00000000"))
 

@@ -51,11 +51,11 @@ Public Class frm_Pesquisa_visita
             Exit Sub
         End If
 
-        ' The grid row index is used directly on the DataTable, so it matches only while the grid
-        ' keeps the table's order.
+        ' The DataTable row is taken from the current grid row's bound item, so it matches even
+        ' when the grid is sorted.
         idx = DataGridVisitante.CurrentRow.Index
         tb = DataGridVisitante.DataSource
-        retDado = tb.Rows(idx)
+        retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 
         cad_visitas.txtcodigo.Text = retDado("Codigo").ToString
         cad_visitas.txtnome.Text = retDado("Nome").ToString
@@ -87,7 +87,7 @@ Public Class frm_Pesquisa_visita
 
         idx = DataGridVisitante.CurrentRow.Index
         tb = DataGridVisitante.DataSource
-        retDado = tb.Rows(idx)
+        retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 
         cad_visitas.txtcodigo.Text = retDado("Codigo").ToString
         cad_visitas.txtnome.Text = retDado("Nome").ToString
