@@ -190,6 +190,28 @@ Public Class InicialTests
         Sql("insert into CAD_HORARIOS (CODIGO, CODEMPRESA, ""1PERIODOINI"", ""1PERIODOFIM"", ""2PERIODOINI"", ""2PERIODOFIM"", QUEBRA) values ('0005', '0001', '08:00', '12:00', '13:00', '17:00', '')")
         Assert.Equal("LIBERADO Entrada", Decide(f, "1001", hora:="08:05"))
         Assert.Equal(" FORA DO HORARIO  ", Decide(f, "1001", hora:="10:00"))
+        ' A one-period schedule: a pass outside its window is refused, its empty second period compared with nothing.
+        Sql("update CAD_HORARIOS set ""1PERIODOFIM"" = '17:00', ""2PERIODOINI"" = '', ""2PERIODOFIM"" = ''")
+        Assert.Equal(" FORA DO HORARIO  ", Decide(f, "1001", hora:="12:00"))
+    End Sub
+
+    ' A rotating schedule whose slots hold no days gives the day no schedule: the card is refused, the screen goes on.
+    <Fact>
+    Public Sub EscalaDeRevezamentoSemDiasRecusa()
+        Dim f = Abre()
+        Sql("update CAD_FUNCIONARIOS set ESCALA = '0003', FOLGA_FERIADOS = 'S' where CODIGO = '00000001'")
+        Sql("update CAD_FUNCIONARIOS_EQUIP set HORARIO = 'Con', ESCALAACESSOOUPONTO = 'Pont'")
+        Dim slots = Enumerable.Range(1, 30).Select(Function(i) "REV_DIAS" & i & ", REV_HORARIO" & i)
+        Sql("insert into CAD_ESCALAS (CODIGO, CODEMPRESA, TIPO, REV_INICIO, " & String.Join(", ", slots) & ") values ('0003', '0001', '2', @p0" & String.Concat(Enumerable.Repeat(", '', ''", 30)) & ")", Today.ToString("dd/MM/yyyy"))
+        Assert.NotEqual("LIBERADO Entrada", Decide(f, "1001"))
+    End Sub
+
+    ' A terminal row with neither schedule nor access limit (both left null) means free access.
+    <Fact>
+    Public Sub TerminalSemHorarioNemLimiteLibera()
+        Dim f = Abre()
+        Sql("update CAD_FUNCIONARIOS_EQUIP set HORARIO = null, QTDACESSOS = null")
+        Assert.Equal("LIBERADO Entrada", Decide(f, "1001"))
     End Sub
 
     <Fact>
