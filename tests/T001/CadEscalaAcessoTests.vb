@@ -23,6 +23,12 @@ Public Class CadEscalaAcessoTests
         Dim h = Sql("select HORA_INI, HORA_FIM, SEG, TER from CAD_ESCALADEACESSO_HOR where CODESCALAACESSO = '0001'")
         Assert.Equal(1, h.Rows.Count)
         Assert.Equal({"08:00", "12:00", "S", "N"}, h.Rows(0).ItemArray)
+        ' Its window chosen, then a new schedule: Retirar there leaves the first schedule's window alone.
+        f.dgvHorarios.CurrentCell = f.dgvHorarios.Rows(0).Cells(0)
+        Chama(f, "KryptonDataGridView1_CellContentClick", New DataGridViewCellEventArgs(0, 0))
+        f.btnNovo.PerformClick()
+        f.btnRetirar.PerformClick()
+        Assert.Equal(1, Sql("select * from CAD_ESCALADEACESSO_HOR").Rows.Count)
         Module1.CodigoEscalaAcessoparaTeste = "0001"
         Dim t = WelbeRa.My.MyProject.Forms.frm_pesquisa
         t.Show()

@@ -34,7 +34,9 @@ Public Class CadSenhasTests
         f.txtNome.Text = "Ana Maria"
         f.btnSalvar.PerformClick()
         Assert.Equal("Ana Maria", Sql("select NOME from CAD_SENHAS where CODIGO = '1'").Rows(0)(0))
-        Escolhe(f, 1)
+        ' Sorted by a click on the code's header, newest first: the row clicked is the one deleted.
+        f.dgvSenhasCadastradas.Sort(f.dgvSenhasCadastradas.Columns(0), ComponentModel.ListSortDirection.Descending)
+        Escolhe(f, 0)
         f.btnExcluir.PerformClick()
         Assert.Equal({"1"}, Sql("select CODIGO from CAD_SENHAS").Rows.Cast(Of DataRow).Select(Function(x) x(0)).ToArray())
         Assert.Equal(4, Sql("select * from LOG where TELA = 'Cad. Senhas'").Rows.Count)
@@ -65,6 +67,13 @@ Public Class CadSenhasTests
         For Each c In {"UTIL_LOG", "CONFIGURACOES", "EXFUNCVIS", "CAD_ROTA", "REL_CRACHAS", "TODASOPCOES"}
             Assert.Equal("S", r(c))
         Next
+        ' Every right but the two biometric deletions: "Todas as Opções" stays unticked, and saving keeps both denied.
+        Sql("update CAD_SENHAS set EXBIOEQUIP = 'N', EXBIOBD = 'N', TODASOPCOES = 'N'")
+        f.btn_Acessos.PerformClick()
+        a = WelbeRa.My.MyProject.Forms.frmLiberarAcessos
+        Assert.False(a.checkTodasOpcoes.Checked)
+        a.btnSalvar.PerformClick()
+        Assert.Equal({"N", "N"}, Sql("select EXBIOEQUIP, EXBIOBD from CAD_SENHAS").Rows(0).ItemArray)
         InicioTests.Encerra()
     End Sub
 

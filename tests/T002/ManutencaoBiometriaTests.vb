@@ -62,6 +62,8 @@ Public Class ManutencaoBiometriaTests
         Sql("insert into CAD_SENHAS (CODIGO, LOGIN, SENHA, MANUTENCAOBIO) values ('1', 'ANA', 's1', 'S')")
         Sql("drop table DIGITAIS")
         File.Copy(Path.Combine(Banco.Pasta, "WelbeRa.ini"), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WelbeRa.ini"), True)
+        ' Lines past the fifth (user and password left empty, then one more) are read past, not waited on.
+        File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WelbeRa.ini"), vbCrLf & vbCrLf & vbCrLf)
         Dim p = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WelbeRa - Manutenção de Biometria.exe") & """ torrazo_liberado") With {.UseShellExecute = False})
         Dim fim = Now.AddSeconds(30)
         While Now < fim AndAlso Sql("select * from RDB$RELATIONS where RDB$RELATION_NAME = 'DIGITAIS'").Rows.Count = 0

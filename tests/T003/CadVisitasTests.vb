@@ -65,6 +65,11 @@ Public Class CadVisitasTests
         Assert.Equal(1, v.DataGridView1.RowCount)
         Chama(v, "DataGridView1_Click", EventArgs.Empty)
         Assert.Equal({"Ana", "0000000000000007", "Fiat"}, {v.txtnome.Text, v.txtcracha.Text, v.txtMarca.Text})
+        ' Found again through the search box, the visit reads the same.
+        v.txtpesquisa.Text = "Ana"
+        Chama(v, "DataGridView1_Click", EventArgs.Empty)
+        Assert.Equal({"Ana", "Fiat", "Entrega"}, {v.txtnome.Text, v.txtMarca.Text, v.txtAssunto.Text})
+        Assert.Equal(3, v.DataGridView1.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.Visible))
         p.Close()
     End Sub
 
