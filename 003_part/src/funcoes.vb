@@ -520,38 +520,38 @@ Module funcoes
                     End If
 
                 ElseIf lin = 2 Then
-                    Retorno(2) = Mid(FileIni.ReadLine(), 31, 200) 'Caminho foto
+                    Retorno(LinhaIni.CaminhoFoto) = Mid(FileIni.ReadLine(), 31, 200) 'Caminho foto
                 ElseIf lin = 3 Then
-                    Retorno(3) = Mid(FileIni.ReadLine(), 31, 200)
+                    Retorno(LinhaIni.CaminhoSAPEwin) = Mid(FileIni.ReadLine(), 31, 200)
                 ElseIf lin = 4 Then
-                    Retorno(4) = FileIni.ReadLine() 'Usuario
+                    Retorno(LinhaIni.Usuario) = FileIni.ReadLine() 'Usuario
                 ElseIf lin = 5 Then
-                    Retorno(5) = Encrypt(FileIni.ReadLine(), True) 'Password
+                    Retorno(LinhaIni.Senha) = Encrypt(FileIni.ReadLine(), True) 'Password
                 Else
                     FileIni.ReadLine()
                 End If
                 lin += 1
             End While
             FileIni.Close()
-            If Retorno(4) = "" Then
-                If Retorno(0) = "SQL" Then
-                    Retorno(4) = "sa"
-                    Retorno(5) = "<SQL_PASSWORD>"
+            If Retorno(LinhaIni.Usuario) = "" Then
+                If Retorno(LinhaIni.TipoBD) = "SQL" Then
+                    Retorno(LinhaIni.Usuario) = "sa"
+                    Retorno(LinhaIni.Senha) = "<SQL_PASSWORD>"
                 Else
-                    Retorno(4) = "SYSDBA"
-                    Retorno(5) = "masterkey"
+                    Retorno(LinhaIni.Usuario) = "SYSDBA"
+                    Retorno(LinhaIni.Senha) = "masterkey"
                 End If
             End If
 
             Return Retorno
 
         Else
-            Retorno(1) = ""
-            Retorno(0) = ""
-            Retorno(2) = ""
-            Retorno(3) = ""
-            Retorno(5) = ""
-            Retorno(4) = ""
+            Retorno(LinhaIni.CaminhoBD) = ""
+            Retorno(LinhaIni.TipoBD) = ""
+            Retorno(LinhaIni.CaminhoFoto) = ""
+            Retorno(LinhaIni.CaminhoSAPEwin) = ""
+            Retorno(LinhaIni.Senha) = ""
+            Retorno(LinhaIni.Usuario) = ""
             Return Retorno
         End If
     End Function

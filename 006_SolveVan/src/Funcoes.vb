@@ -73,7 +73,7 @@ Module Funcoes
     End Function
 
     Public Function ArqIni() As String()
-        Dim Return_Renamed(6) As String
+        Dim Retorno(6) As String
         If Dir(Application.StartupPath & "\WelbeRa.ini") <> "" Then
             Dim objReader As New System.IO.StreamReader(Application.StartupPath & "\WelbeRa.ini")
             Dim contador As Integer
@@ -83,20 +83,20 @@ Module Funcoes
                     Dim temp As String = Mid(objReader.ReadLine(), 31, 200)
                     Dim arrDados As String() = Split(temp, "|")
                     If arrDados.Length > 1 Then
-                        Return_Renamed(1) = arrDados(0)
-                        Return_Renamed(0) = arrDados(1)
+                        Retorno(LinhaIni.CaminhoBD) = arrDados(0)
+                        Retorno(LinhaIni.TipoBD) = arrDados(1)
                     Else
-                        Return_Renamed(1) = arrDados(0)
-                        Return_Renamed(0) = "FDB"
+                        Retorno(LinhaIni.CaminhoBD) = arrDados(0)
+                        Retorno(LinhaIni.TipoBD) = "FDB"
                     End If
                 ElseIf contador = 2 Then
-                    Return_Renamed(2) = Mid(objReader.ReadLine(), 31, 200)
+                    Retorno(LinhaIni.CaminhoFoto) = Mid(objReader.ReadLine(), 31, 200)
                 ElseIf contador = 3 Then
-                    Return_Renamed(3) = Mid(objReader.ReadLine(), 31, 200)
+                    Retorno(LinhaIni.CaminhoSAPEwin) = Mid(objReader.ReadLine(), 31, 200)
                 ElseIf contador = 4 Then
-                    Return_Renamed(4) = objReader.ReadLine()
+                    Retorno(LinhaIni.Usuario) = objReader.ReadLine()
                 ElseIf contador = 5 Then
-                    Return_Renamed(5) = Encrypt(objReader.ReadLine(), True)
+                    Retorno(LinhaIni.Senha) = Encrypt(objReader.ReadLine(), True)
                 Else
                     objReader.ReadLine()
                 End If
@@ -105,30 +105,29 @@ Module Funcoes
 
             objReader.Close()
 
-            If Return_Renamed(4) = "" Then
-                If Return_Renamed(0) = "SQL" Then
-                    Return_Renamed(4) = "sa"
-                    Return_Renamed(5) = "YOUR_PASSWORD"
+            If Retorno(LinhaIni.Usuario) = "" Then
+                If Retorno(LinhaIni.TipoBD) = "SQL" Then
+                    Retorno(LinhaIni.Usuario) = "sa"
+                    Retorno(LinhaIni.Senha) = "YOUR_PASSWORD"
                 Else
-                    Return_Renamed(4) = "SYSDBA"
-                    Return_Renamed(5) = "masterkey"
+                    Retorno(LinhaIni.Usuario) = "SYSDBA"
+                    Retorno(LinhaIni.Senha) = "masterkey"
                 End If
             End If
 
-            Return Return_Renamed
+            Return Retorno
         Else
-            Return_Renamed(1) = ""
-            Return_Renamed(0) = ""
-            Return_Renamed(2) = ""
-            Return_Renamed(3) = ""
-            Return_Renamed(5) = ""
-            Return_Renamed(4) = ""
-            Return Return_Renamed
+            Retorno(LinhaIni.CaminhoBD) = ""
+            Retorno(LinhaIni.TipoBD) = ""
+            Retorno(LinhaIni.CaminhoFoto) = ""
+            Retorno(LinhaIni.CaminhoSAPEwin) = ""
+            Retorno(LinhaIni.Senha) = ""
+            Retorno(LinhaIni.Usuario) = ""
+            Return Retorno
         End If
     End Function
 
     Public Function Encrypt(ByVal EncryptString As String, ByVal Decrypt As Boolean) As String
-        Dim Return_Renamed As String
         Dim UserKey As Integer
         Dim Ctr As Integer
         Dim tmp As String = String.Empty
@@ -147,9 +146,7 @@ Module Funcoes
             End If
         Next Ctr
 
-        Return_Renamed = NewString
-
-        Return Return_Renamed
+        Return NewString
     End Function
 
     Public Function converterCartao(ByVal cartao As String, ByVal tipoCartao As TipoCartao, ByVal TipoRetorno As TipoCartao) As String
