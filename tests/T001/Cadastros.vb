@@ -1,4 +1,4 @@
-' Shared steps of the register screens' tests (issue 6): the state 001's main window leaves after login, and the clean-up.
+' Shared steps of the register screens' tests: the state 001's main window leaves after login, and the clean-up.
 Friend Module Cadastros
 
     ' A fresh database, company 0001 chosen in the main window and Module1.oDB open on the main database.
