@@ -35,7 +35,7 @@ Public Class BD
 
     Public Shared Function retTabela(ByVal sql As String) As DataTable
         Dim i As Integer
-        If funcoes.ArqIni(0) = "SQL" Then
+        If funcoes.ArqIni(LinhaIni.TipoBD) = "SQL" Then
             If InStr(sql, "CONTAINING", vbTextCompare) > 0 Then
                 i = sql.IndexOf("'", sql.IndexOf("'", sql.IndexOf("CONTAINING", StringComparison.OrdinalIgnoreCase)) + 1)
                 sql = Replace(Left(sql, i), "CONTAINING '", "LIKE '%", , , CompareMethod.Text) & "%'" & Right(sql, Len(sql) - i - 1)

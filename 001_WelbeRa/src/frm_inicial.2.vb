@@ -265,7 +265,7 @@ Partial Public Class frm_inicial
             ExecutarComando("Update Parametros set DataVisitas = 'S'")
         End If
 
-        If ArqIni()(0) = "SQL" Then
+        If ArqIni()(LinhaIni.TipoBD) = "SQL" Then
 
 
             ' SQL Server fills an IDENTITY column for existing rows when it is added. Dropping and
@@ -406,7 +406,7 @@ Partial Public Class frm_inicial
         ' branches below. It runs on every start.
         ExecutarComando("DROP TABLE CAD_HORARIOS")
 
-        If ArqIni()(0) = "SQL" Then
+        If ArqIni()(LinhaIni.TipoBD) = "SQL" Then
             ExecutarComando("CREATE TABLE CAD_PACIENTE (ID_PACIENTE INT IDENTITY, ID_EMPRESA INT, COD_PACIENTE VARCHAR(20), NOME_PACIENTE VARCHAR(70), NUMERO_CONVENIO VARCHAR(20), ID_CONVENIO INT, ID_TIPO_CONVENIO INT, ID_MODALIDADE_CONVENIO INT, ID_ATENDIMENTO_CONVENIO INT, DOCUMENTO VARCHAR(20), DATA_EXPEDICAO_DOC DATETIME, FONE1 VARCHAR(15), FONE2 VARCHAR(15), CELULAR VARCHAR(15), INTERNACAO_INICIO DATETIME, INTERNACAO_ALTA DATETIME, ID_ALA_MEDICA INT, ID_QUARTO INT, ID_LEITO INT, ID_MEDICO1 INT, OBS1 VARCHAR(300), ID_MEDICO2 INT, OBS2 VARCHAR(300), RECEBE_VISITA VARCHAR(1), QTD_VISITA INT, ID_HORARIO1 INT, ID_HORARIO2 INT, ID_HORARIO3 INT, ID_HORARIO4 INT)")
 
             ExecutarComando("CREATE TABLE CAD_ACOMPANHANTE (ID_ACOMPANHANTE INT IDENTITY, ID_PACIENTE INT, ID_EMPRESA INT, NOME_ACOMPANHANTE VARCHAR(70), ID_PARENTESCO INT, CARTAO_ACOMPANHANTE VARCHAR(20), ATIVAANTIPASSBACK VARCHAR(1))")
@@ -763,7 +763,7 @@ Partial Public Class frm_inicial
 
         ' AUTONUME is an IDENTITY on SQL Server. On Firebird it is an INTEGER fed by
         ' GEN_AUX_MONITORAMENTO_ID through the trigger built below.
-        If ArqIni()(0) = "SQL" Then
+        If ArqIni()(LinhaIni.TipoBD) = "SQL" Then
             ExecutarComando("ALTER TABLE AUX_MONITORAMENTO ADD AUTONUME INT IDENTITY")
 
         Else

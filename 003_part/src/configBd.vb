@@ -12,16 +12,16 @@ Public Class configBd
         ' Setting Text raises SelectedIndexChanged, which clears the photo box for SqlServer. The
         ' stored values are assigned afterwards. An unknown type leaves nothing selected, so
         ' saving is blocked until one is chosen.
-        If funcoes.ArqIni(0) = "SQL" Then
+        If funcoes.ArqIni(LinhaIni.TipoBD) = "SQL" Then
             Me.cmbTipoBanco.Text = "SqlServer"
-        ElseIf funcoes.ArqIni(0) = "FDB" Then
+        ElseIf funcoes.ArqIni(LinhaIni.TipoBD) = "FDB" Then
             Me.cmbTipoBanco.Text = "Firebird"
         End If
 
-        Me.txtCaminho.Text = funcoes.ArqIni(1)
-        Me.txtCaminhoFoto.Text = funcoes.ArqIni(2)
-        Me.txtUsuario.Text = funcoes.ArqIni(4)
-        Me.txtSenha.Text = funcoes.ArqIni(5)
+        Me.txtCaminho.Text = funcoes.ArqIni(LinhaIni.CaminhoBD)
+        Me.txtCaminhoFoto.Text = funcoes.ArqIni(LinhaIni.CaminhoFoto)
+        Me.txtUsuario.Text = funcoes.ArqIni(LinhaIni.Usuario)
+        Me.txtSenha.Text = funcoes.ArqIni(LinhaIni.Senha)
 
     End Sub
 

@@ -96,8 +96,8 @@ Partial Public Class frm_Inicial
         comando = bd.CreateCommand
 
         ' ArqIni() is read again for each value placed in the string.
-        bdConnection.ConnectionString = "Provider=SQLOLEDB;Server=" & ArqIni()(1) & ";Database=Receita;" & _
-                                        "Uid=" & ArqIni()(4) & ";Pwd=" & ArqIni()(5) & ";"
+        bdConnection.ConnectionString = "Provider=SQLOLEDB;Server=" & ArqIni()(LinhaIni.CaminhoBD) & ";Database=Receita;" & _
+                                        "Uid=" & ArqIni()(LinhaIni.Usuario) & ";Pwd=" & ArqIni()(LinhaIni.Senha) & ";"
 
         bdConnection.Open()
 
