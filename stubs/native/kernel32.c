@@ -7,9 +7,9 @@ void Sleep(int ms)
 	nanosleep(&t, 0);
 }
 
-long long GetTickCount(void)
+unsigned int GetTickCount(void)
 {
 	struct timespec t;
 	clock_gettime(CLOCK_MONOTONIC, &t);
-	return t.tv_sec * 1000LL + t.tv_nsec / 1000000;
+	return (unsigned int)(t.tv_sec * 1000LL + t.tv_nsec / 1000000);
 }
