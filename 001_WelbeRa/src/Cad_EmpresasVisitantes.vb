@@ -619,10 +619,7 @@ Public Class Cad_Empresasvisitantes
         If dgvEmpresasVisitantesCadastradas.RowCount = 0 Then
             Exit Sub
         End If
-        Dim dataTable As New DataTable
-        Dim i As Integer = dgvEmpresasVisitantesCadastradas.CurrentRow.Index
 
-        dataTable = dgvEmpresasVisitantesCadastradas.DataSource
         retDado = CType(dgvEmpresasVisitantesCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = (retDado("CodEmpresa").ToString)
         carregacampos()
@@ -640,10 +637,7 @@ Public Class Cad_Empresasvisitantes
         If dgvEmpresasVisitantesCadastradas.CurrentRow Is Nothing Then
             Exit Sub
         End If
-        Dim dataTable As New DataTable
-        Dim i As Integer = dgvEmpresasVisitantesCadastradas.CurrentRow.Index
 
-        dataTable = dgvEmpresasVisitantesCadastradas.DataSource
         retDado = CType(dgvEmpresasVisitantesCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = (retDado("CodEmpresa").ToString)
         carregacampos()

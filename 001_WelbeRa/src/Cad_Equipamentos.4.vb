@@ -428,10 +428,6 @@ Partial Public Class Cad_Equipamentos
 
         If dgvEquipamentosCadastrados.RowCount = 0 Then Exit Sub
 
-        Dim dt As DataTable = New DataTable("tabela")
-        Dim item As Int32 = dgvEquipamentosCadastrados.CurrentRow.Index
-
-        dt = dgvEquipamentosCadastrados.DataSource
         funcoes.retDado = CType(dgvEquipamentosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = funcoes.retDado.Item("Codigo").ToString
@@ -480,10 +476,6 @@ Partial Public Class Cad_Equipamentos
 
         If dgvEquipamentosCadastrados.CurrentRow Is Nothing Then Exit Sub
 
-        Dim dt As DataTable = New DataTable("tabela")
-        Dim item As Int32 = dgvEquipamentosCadastrados.CurrentRow.Index
-
-        dt = dgvEquipamentosCadastrados.DataSource
         funcoes.retDado = CType(dgvEquipamentosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = funcoes.retDado.Item("Codigo").ToString

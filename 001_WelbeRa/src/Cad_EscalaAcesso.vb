@@ -85,9 +85,6 @@ Public Class Cad_EscalaAcesso
             Exit Sub
         End If
 
-        Dim retirar As New DataTable
-        Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
-        retirar = dgvEscalasCadastradas.DataSource
         retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
@@ -158,9 +155,6 @@ Public Class Cad_EscalaAcesso
             Exit Sub
         End If
 
-        Dim retirar As New DataTable
-        Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
-        retirar = dgvEscalasCadastradas.DataSource
         retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
@@ -894,9 +888,6 @@ Public Class Cad_EscalaAcesso
             Exit Sub
         End If
 
-        Dim retirar As New DataTable
-        Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
-        retirar = dgvEscalasCadastradas.DataSource
         retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
@@ -929,9 +920,6 @@ Public Class Cad_EscalaAcesso
             Exit Sub
         End If
 
-        Dim retirar As New DataTable
-        Dim l As Integer = dgvEscalasCadastradas.CurrentRow.Index
-        retirar = dgvEscalasCadastradas.DataSource
         retDado = CType(dgvEscalasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtCodigo.Text = Format(Val(retDado("Codigo").ToString), "0000")
@@ -958,9 +946,6 @@ Public Class Cad_EscalaAcesso
             Exit Sub
         End If
 
-        Dim retirar As New DataTable
-        Dim l As Integer = dgvHorarios.CurrentRow.Index
-        retirar = dgvHorarios.DataSource
         retDado = CType(dgvHorarios.CurrentRow.DataBoundItem, DataRowView).Row
         Codigo = Format(Val(retDado("CODESCALAACESSOHOR").ToString), "0000")
     End Sub

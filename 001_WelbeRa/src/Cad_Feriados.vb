@@ -723,13 +723,6 @@ Public Class Cad_Feriados
 
         If dgvFeriadosCadastrados.RowCount = 0 Then Exit Sub
 
-        Dim dt As New DataTable
-        Dim i As Integer
-
-
-        i = dgvFeriadosCadastrados.CurrentRow.Index
-        dt = dgvFeriadosCadastrados.DataSource
-
         retDado = CType(dgvFeriadosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtDescricao.Text = retDado("Descricao").ToString
         If BaseFirebird = 1 Then
@@ -754,13 +747,7 @@ Public Class Cad_Feriados
 
         If dgvFeriadosCadastrados.CurrentRow Is Nothing Then Exit Sub
 
-        Dim dt As New DataTable
-        Dim i As Integer
-
-
         ' The DataTable row is taken from the grid's current row, so the grid may be sorted.
-        i = dgvFeriadosCadastrados.CurrentRow.Index
-        dt = dgvFeriadosCadastrados.DataSource
         retDado = CType(dgvFeriadosCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtDescricao.Text = retDado("Descricao").ToString
 

@@ -529,15 +529,10 @@ Public Class Cad_Grupo_Equipamentos
     End Sub
 
     Private Sub KryptonDataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvGruposCadastrados.CellClick
-        Dim dt As DataTable
-        Dim currentRow As Integer
 
         If Me.dgvGruposCadastrados.RowCount = 0 Then
 
         Else
-            dt = New DataTable
-            currentRow = dgvGruposCadastrados.CurrentRow.Index
-            dt = Me.dgvGruposCadastrados.DataSource
             retDado = CType(dgvGruposCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
             txtCodigo.Text = retDado("Codigo").ToString()
             txtDescricao.Text = retDado("Descricao").ToString()
@@ -554,8 +549,6 @@ Public Class Cad_Grupo_Equipamentos
     End Sub
 
     Private Sub KryptonDataGridView1_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvGruposCadastrados.SelectionChanged
-        Dim dt As DataTable
-        Dim currentRow As Integer
         ' Set to 1 only while btn_salvar_Click selects the saved row from code.
         If carregagrid = 1 Then
 
@@ -564,9 +557,6 @@ Public Class Cad_Grupo_Equipamentos
             If Me.dgvGruposCadastrados.CurrentRow Is Nothing Then
                 Exit Sub
             Else
-                dt = New DataTable
-                currentRow = dgvGruposCadastrados.CurrentRow.Index
-                dt = Me.dgvGruposCadastrados.DataSource
                 retDado = CType(dgvGruposCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
                 txtCodigo.Text = retDado("Codigo").ToString()
                 txtDescricao.Text = retDado("Descricao").ToString()

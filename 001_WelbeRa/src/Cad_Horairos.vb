@@ -383,10 +383,6 @@ Public Class Cad_Horairos
 
     Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         If DataGridView1.RowCount = 0 Then Exit Sub
-        Dim rowIndex As Integer
-        Dim tabeladados As New DataTable
-        rowIndex = DataGridView1.CurrentRow.Index
-        tabeladados = DataGridView1.DataSource
         funcoes.retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         txtcodigo.Text = funcoes.retDado("CODIGO").ToString
 

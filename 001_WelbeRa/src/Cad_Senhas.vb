@@ -370,13 +370,6 @@ Partial Public Class Cad_Senhas
             Exit Sub
         End If
 
-        Dim dt As New DataTable
-
-        Dim Linha As Integer
-        Linha = dgvSenhasCadastradas.CurrentRow.Index
-
-        dt = dgvSenhasCadastradas.DataSource
-
         funcoes.retDado = CType(dgvSenhasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtcodigo.Text = funcoes.retDado("Codigo").ToString
 

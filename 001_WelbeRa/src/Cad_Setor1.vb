@@ -335,9 +335,6 @@ Public Class Cad_Setor1
             Exit Sub
         End If
 
-        Dim dt As New DataTable
-        Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
-        dt = Me.dgvSetoresCadastrados.DataSource
         retDado = CType(Me.dgvSetoresCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigoSetor.Text = retDado("Codigo").ToString
         txtDescricaoSetor.Text = retDado("Descricao").ToString
@@ -496,9 +493,6 @@ Public Class Cad_Setor1
         If Me.dgvSetoresCadastrados.RowCount = 0 Then
             Exit Sub
         End If
-        Dim dt As New DataTable
-        Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
-        dt = Me.dgvSetoresCadastrados.DataSource
         retDado = CType(Me.dgvSetoresCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigoSetor.Text = retDado("Codigo").ToString
         txtDescricaoSetor.Text = retDado("Descricao").ToString
@@ -513,9 +507,6 @@ Public Class Cad_Setor1
         If Me.dgvSetoresCadastrados.CurrentRow Is Nothing Then
             Exit Sub
         End If
-        Dim dt As New DataTable
-        Dim i As Integer = Me.dgvSetoresCadastrados.CurrentRow.Index
-        dt = Me.dgvSetoresCadastrados.DataSource
         retDado = CType(Me.dgvSetoresCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigoSetor.Text = retDado("Codigo").ToString
         txtDescricaoSetor.Text = retDado("Descricao").ToString

@@ -361,12 +361,7 @@ Partial Public Class Cad_Visitantes
         Equipamento10.Checked = False
         ' With an empty grid, all boxes end up unchecked and the other fields stay as they were.
         If dgvVisitantesCadastrados.RowCount = 0 Then Exit Sub
-        Dim dados As New DataTable
-        Dim pos As Integer
-        pos = dgvVisitantesCadastrados.CurrentRow.Index
-        ' The grid's DataSource must be a DataTable, or the assignment fails. The current row's
-        ' bound item gives the matching table row, whatever the grid's sort order.
-        dados = dgvVisitantesCadastrados.DataSource
+        ' The current row's bound item gives the matching table row, whatever the grid's sort order.
         retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado("Codigo").ToString
         Call CarregaVisitante()

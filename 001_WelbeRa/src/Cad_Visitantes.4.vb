@@ -292,11 +292,8 @@ Partial Public Class Cad_Visitantes
         Equipamento10.Checked = False
 
         If dgvVisitantesCadastrados.RowCount = 0 Then Exit Sub
-        Dim dt As New DataTable
         ' Takes the bound DataTable row from the grid's current row, so the grid's sort order
         ' does not matter.
-        Dim i As Integer = dgvVisitantesCadastrados.CurrentRow.Index
-        dt = dgvVisitantesCadastrados.DataSource
         retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado.Item("Codigo").ToString
         CarregaVisitante()
@@ -530,9 +527,6 @@ Partial Public Class Cad_Visitantes
             Equipamento10.Checked = False
 
             If dgvVisitantesCadastrados.RowCount = 0 Then Exit Sub
-            Dim dt As New DataTable
-            Dim i As Integer = dgvVisitantesCadastrados.CurrentRow.Index
-            dt = dgvVisitantesCadastrados.DataSource
             retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
             txtCodigo.Text = retDado.Item("Codigo").ToString
             CarregaVisitante()

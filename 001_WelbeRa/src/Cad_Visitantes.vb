@@ -192,10 +192,6 @@ Partial Public Class Cad_Visitantes
         If dgvVisitantesCadastrados.RowCount = 0 Then
         Else
 
-            Dim tab As New DataTable
-            Dim Ind As Integer
-            Ind = dgvVisitantesCadastrados.CurrentRow.Index
-            tab = dgvVisitantesCadastrados.DataSource
             retDado = CType(dgvVisitantesCadastrados.CurrentRow.DataBoundItem, DataRowView).Row
 
             Funcao = "Alterar"

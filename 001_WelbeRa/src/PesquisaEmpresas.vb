@@ -21,10 +21,7 @@ Public Class PesquisaEmpresas
         If DataGridView1.RowCount = 0 Then
             Exit Sub
         End If
-        Dim dt As New DataTable
         ' The row is taken from the item bound to the grid row, so it follows the grid's sort order.
-        Dim index As Integer = DataGridView1.CurrentRow.Index  'Retorna a linha selecionada
-        dt = CType(DataGridView1.DataSource, DataTable) 'Passa o conteudo do grid para a tabela
         retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         ' Any value other than 1 fills the service company field instead.
         If EmpresaCadastrada = 1 Then

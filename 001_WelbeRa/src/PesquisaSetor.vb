@@ -40,11 +40,8 @@ Public Class PesquisaSetor
         ' An empty grid has no CurrentRow, so the double click does nothing.
         If DataGridView1.RowCount = 0 Then
         Else
-            Dim dt As New DataTable
             ' The selected row is read through its bound item, so the grid may be sorted
             ' in any order.
-            Dim index As Integer = DataGridView1.CurrentRow.Index  'Retorna a linha selecionada
-            dt = CType(DataGridView1.DataSource, DataTable) 'Passa o conteudo do grid para a tabela
             retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
             ' Example: Codigo 3 and Descricao Portaria give "3 - Portaria" in cmbSetor.
             Cad_Funcionarios.cmbSetor.Text = retDado.Item("Codigo").ToString & " - " & retDado.Item("Descricao").ToString

@@ -31,12 +31,8 @@ Public Class PesquisaVisitado
         If Me.DataGridView1.RowCount = 0 Then
             Exit Sub
         End If
-        Dim dt As New DataTable
         ' The record is taken from the grid row's bound item, so a sorted grid still returns
         ' the row that was clicked.
-        Dim idselecionado As Integer = Me.DataGridView1.CurrentRow.Index
-
-        dt = Me.DataGridView1.DataSource
         funcoes.retDado = CType(Me.DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         Me.Close()
 

@@ -277,10 +277,6 @@ Public Class frm_CrachaMestre
             Exit Sub
         End If
         'Exibe os Dados no Form
-        Dim Dt As New DataTable
-        Dim pos As Integer
-        pos = Me.dgvCrachaMestre.CurrentRow.Index 'linha selecionada
-        Dt = Me.dgvCrachaMestre.DataSource 'pega a tabela
         retDado = CType(Me.dgvCrachaMestre.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado("CODCRACHAMESTRE").ToString
         txtDescricao.Text = retDado("Descricao").ToString

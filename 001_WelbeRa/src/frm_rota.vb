@@ -263,10 +263,6 @@ Public Class frm_rota
         If Me.dgvRotasCadastradas.RowCount = 0 Then
             Exit Sub
         End If
-        Dim dt As New DataTable
-        Dim Lin As Integer
-        Lin = Me.dgvRotasCadastradas.CurrentRow.Index
-        dt = dgvRotasCadastradas.DataSource
         ' The table row is taken from the clicked grid row's bound item, so the grid may be sorted.
         retDado = CType(dgvRotasCadastradas.CurrentRow.DataBoundItem, DataRowView).Row
         txtCodigo.Text = retDado.Item("Codrota").ToString

@@ -822,17 +822,10 @@ Public Class Cad_Empresasvisitantes
             Exit Sub
         End If
 
-
-        Dim objds As New DataTable
-        Dim Contador As Integer
-
         ' BUSCA O CODIGO DA EMPRESA
-
-        Contador = DataGridView1.CurrentRow.Index
 
         ' The data row is taken from the clicked grid row itself, so the grid's sort order does
         ' not matter.
-        objds = DataGridView1.DataSource
 
         ' seleciona a linha que esta posicionado o grid
         retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
@@ -858,15 +851,7 @@ Public Class Cad_Empresasvisitantes
             Exit Sub
         End If
 
-
-        Dim objds As New DataTable
-        Dim Contador As Integer
-
         ' BUSCA O CODIGO DA EMPRESA
-
-        Contador = DataGridView1.CurrentRow.Index
-
-        objds = DataGridView1.DataSource
 
         ' seleciona a linha que esta posicionado o grid
         retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row

@@ -62,7 +62,6 @@ Partial Public Class cad_visitas
         DataGridView1.Columns(17).Visible = False
     End Sub
     Private Sub DataGridView1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.Click
-        Dim LINHAS As Integer
 
         If DataGridView1.RowCount = 0 Then Exit Sub
         btn_gravar.Enabled = False
@@ -74,12 +73,6 @@ Partial Public Class cad_visitas
 
         btnPesquisaMarca.Enabled = False
         btnPesquisaModelo.Enabled = False
-
-        Dim tab As New DataTable
-
-        LINHAS = DataGridView1.CurrentRow.Index()
-
-        tab = DataGridView1.DataSource
 
         retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         txtdocumento.Text = retDado("DOC").ToString

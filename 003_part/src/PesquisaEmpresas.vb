@@ -97,13 +97,6 @@ Public Class PesquisaEmpresas
             Exit Sub
         End If
 
-        Dim dt As New DataTable
-        ' The grid row index matches the DataTable row index only while rows are shown in table
-        ' order.
-        Dim i As Integer = DataGridView1.CurrentRow.Index
-        ' The grid's data source must be a DataTable for this assignment to work.
-        dt = DataGridView1.DataSource
-
         retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         ' A value of 1 fills the visitor's company field. Any other value fills the service
         ' company field, even when the visit screen opened this window.

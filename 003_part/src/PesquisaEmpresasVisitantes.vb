@@ -156,11 +156,8 @@ Public Class PesquisaEmpresasVisitantes
             Exit Sub
         End If
 
-        Dim rTemp As New DataTable
         ' The chosen row is read from the grid row's bound item, so it does not depend on grid order
         ' matching table order.
-        Dim nlinha As Integer = DataGridView1.CurrentRow.Index
-        rTemp = DataGridView1.DataSource
 
         retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 

@@ -13,12 +13,7 @@ Public Class PesquisaMarcas
 
         If dgvMarcas.RowCount = 0 Then Exit Sub
 
-        Dim dt As New DataTable
-        Dim idy As Integer
-
-        idy = dgvMarcas.CurrentRow.Index
         ' The table row is taken from the item bound to the grid row, so sorting does not matter.
-        dt = dgvMarcas.DataSource
 
         retDado = CType(dgvMarcas.CurrentRow.DataBoundItem, DataRowView).Row
         ' Id_Marca 7 with brand "ABC" gives "007 - ABC".

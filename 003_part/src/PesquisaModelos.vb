@@ -11,12 +11,7 @@ Public Class PesquisaModelos
     Private Sub dgvModelos_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvModelos.CellDoubleClick
         If dgvModelos.RowCount = 0 Then Exit Sub
 
-        Dim dt As New DataTable
-        Dim idy As Integer
-
         ' The table row is taken from the item bound to the current grid row.
-        idy = dgvModelos.CurrentRow.Index
-        dt = dgvModelos.DataSource
 
         retDado = CType(dgvModelos.CurrentRow.DataBoundItem, DataRowView).Row
         ' Id_Modelo 12 with model "XYZ" gives "0012 - XYZ".

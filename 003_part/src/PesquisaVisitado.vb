@@ -94,11 +94,7 @@ Public Class PesquisaVisitado
 
         ' With no rows there is no current row to read.
         If DataGridView1.RowCount <> 0 Then
-            Dim dt As New DataTable
-            Dim i As Integer
-            i = DataGridView1.CurrentRow.Index
 
-            dt = DataGridView1.DataSource
             retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
             ' Fills the host as "CODIGO - NOME", for example "15 - " followed by the name.
             cad_visitas.txtvisitado.Text = retDado("CODIGO").ToString + " - " + retDado("NOME").ToString

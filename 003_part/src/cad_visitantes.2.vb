@@ -55,12 +55,8 @@ Partial Public Class Cad_Visitantes
             If DataGridView1.RowCount = 0 Then
                 Exit Sub
             End If
-            Dim dt As New DataTable
-            Dim index As Integer
             ' The data row is taken from the bound item of the current grid row, so the grid's
             ' sort order does not change which visitor is loaded.
-            index = DataGridView1.CurrentRow.Index
-            dt = DataGridView1.DataSource
             retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
             txtcodigo.Text = retDado("Codigo").ToString()
             CarregaVisitante()

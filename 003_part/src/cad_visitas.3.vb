@@ -77,12 +77,6 @@ Partial Public Class cad_visitas
     Private Sub DataGridVisitante_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridVisitante.CellDoubleClick
         If DataGridVisitante.RowCount = 0 Then Exit Sub
 
-        Dim dt As New DataTable
-        Dim linha As Integer
-
-        linha = DataGridVisitante.CurrentRow.Index
-        dt = DataGridVisitante.DataSource
-
         retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 
         txtcodigo.Text = retDado("Codigo").ToString
@@ -133,12 +127,6 @@ Partial Public Class cad_visitas
 
     Private Sub DataGridVisitante_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles DataGridVisitante.SelectionChanged
         If DataGridVisitante.RowCount = 0 Then Exit Sub
-
-        Dim dt1 As New DataTable
-        Dim linha1 As Integer
-
-        linha1 = DataGridVisitante.CurrentRow.Index
-        dt1 = DataGridVisitante.DataSource
 
         retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 

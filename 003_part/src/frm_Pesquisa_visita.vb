@@ -44,8 +44,6 @@ Public Class frm_Pesquisa_visita
 
  
     Private Sub DataGridVisitante_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridVisitante.CellDoubleClick
-        Dim tb As New DataTable
-        Dim idx As Integer
         ' With no rows CurrentRow is Nothing, so this return must come before it is read.
         If DataGridVisitante.RowCount = 0 Then
             Exit Sub
@@ -53,8 +51,6 @@ Public Class frm_Pesquisa_visita
 
         ' The DataTable row is taken from the current grid row's bound item, so it matches even
         ' when the grid is sorted.
-        idx = DataGridVisitante.CurrentRow.Index
-        tb = DataGridVisitante.DataSource
         retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 
         cad_visitas.txtcodigo.Text = retDado("Codigo").ToString
@@ -79,14 +75,10 @@ Public Class frm_Pesquisa_visita
     ''' This also fires when the grid is rebound, so a match can be copied before any click.
     ''' </summary>
     Private Sub DataGridVisitante_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridVisitante.SelectionChanged
-        Dim tb As New DataTable
-        Dim idx As Integer
         If DataGridVisitante.RowCount = 0 Then
             Exit Sub
         End If
 
-        idx = DataGridVisitante.CurrentRow.Index
-        tb = DataGridVisitante.DataSource
         retDado = CType(DataGridVisitante.CurrentRow.DataBoundItem, DataRowView).Row
 
         cad_visitas.txtcodigo.Text = retDado("Codigo").ToString

@@ -91,20 +91,13 @@ Public Class PesquisaCracha
 
     Private Sub DataGridView1_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
 
-        ' Without rows CurrentRow is Nothing, so the index read below would fail.
+        ' Without rows CurrentRow is Nothing, so the row read below would fail.
         If DataGridView1.RowCount = 0 OrElse e.RowIndex < 0 Then
             Exit Sub
         End If
 
-        Dim dt As New DataTable
-        Dim index As Integer
-
-        index = DataGridView1.CurrentRow.Index
-
         ' The grid is bound to the DataTable returned by retTabela, and the table row is taken
         ' from the item bound to the grid row, so a sorted grid still gives the row clicked.
-        dt = DataGridView1.DataSource
-
         funcoes.retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 
         If (formAberto = "visitas") Then
@@ -128,13 +121,6 @@ Public Class PesquisaCracha
         If DataGridView1.RowCount = 0 OrElse e.RowIndex < 0 Then
             Exit Sub
         End If
-
-        Dim dt As New DataTable
-        Dim index As Integer
-
-        index = DataGridView1.CurrentRow.Index
-
-        dt = DataGridView1.DataSource
 
         funcoes.retDado = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
 
