@@ -69,19 +69,11 @@ Public Class frm_login
         System.Diagnostics.Process.Start("www.fornecedor.example")
     End Sub
     Private Sub btnLogin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLogin.Click
-        Dim loginValido As Boolean = VerificaLogin()
-        If loginValido AndAlso UCase(txtLogin.Text) Like UCase("SUPORTE") Then
+        If (VerificaLogin()) Then
             frmManutencaoBiometria.Visible = True
-            Usuario = "SUPORTE"
+            Usuario = txtLogin.Text.ToUpper()
             Senha = txtSenha.Text
             Me.Hide()
-        Else
-            If (loginValido) Then
-                frmManutencaoBiometria.Visible = True
-                Usuario = txtLogin.Text.ToUpper()
-                Senha = txtSenha.Text
-                Me.Hide()
-            End If
         End If
 
     End Sub
