@@ -89,6 +89,7 @@ Partial Public Class frm_inicial
             vsql = ""
             vsql = vsql & " UPDATE Cad_Config_Catraca"
             vsql = vsql & " SET NaoUsaCatraca = 'N'"
+            vsql = vsql & " WHERE NaoUsaCatraca is null"
             ExecutarComando(vsql)
 
         End If
@@ -144,7 +145,7 @@ Partial Public Class frm_inicial
         ExecutarComando("ALTER TABLE Cad_Rota_Equip ADD Ordem VARCHAR(100)")
         ExecutarComando("ALTER TABLE Cad_Rota_Equip ADD Equip VARCHAR(100)")
 
-        ExecutarComando("ALTER TABLE PARAMETROS ADD Equip ROTA(100)")
+        ExecutarComando("ALTER TABLE PARAMETROS ADD ROTA VARCHAR(100)")
         ExecutarComando("ALTER TABLE PARAMETROS ADD SOLICITALOGIN VARCHAR(100)")
         ExecutarComando("ALTER TABLE PARAMETROS ADD ONLINEAUTO VARCHAR(1)")
 

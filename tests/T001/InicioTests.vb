@@ -90,6 +90,25 @@ Public Class InicioTests
         End Try
     End Sub
 
+    ' An older base: the start adds PARAMETROS.ROTA, and gives NaoUsaCatraca only to the settings rows that lack it.
+    <Fact>
+    Public Sub InicioCompletaABaseAntigaSemMudarOQueEstaGravado()
+        Banco.Novo()
+        Sql("alter table PARAMETROS drop ROTA")
+        Sql("update CAD_CONFIG_CATRACA set NAOUSACATRACA = 'S'")
+        Sql("insert into CAD_CONFIG_CATRACA (EQUIPAMENTO) values ('2')")
+        Dim ini = Inicia(Sub(f)
+                             If TypeOf f Is Cad_licencas Then CType(f, Cad_licencas).Button1.PerformClick()
+                             If TypeOf f Is msgdemonstracao Then Clica(f, "msgdemonstracao_Click")
+                         End Sub)
+        Try
+            Assert.Equal({"1|S", "2|N"}, Sql("select EQUIPAMENTO, NAOUSACATRACA from CAD_CONFIG_CATRACA order by EQUIPAMENTO").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+            Assert.Equal("0", Sql("select ROTA from PARAMETROS").Rows(0)(0))
+        Finally
+            Encerra()
+        End Try
+    End Sub
+
     ' Trial over: the program says so, blocks the base and opens the licence screen without "Demonstração".
     <Fact>
     Public Sub DemonstracaoVencidaBloqueiaEPedeLicenca()
