@@ -194,7 +194,7 @@ Public Class Cad_Setor1
         sql = sql & " DELETE FROM  Cad_Setor1"
         ' When filled from a grid row, txtCodigoSetor already holds the stored padded code, so it
         ' is compared as is, without Format.
-        sql = sql & " WHERE Codigo    = '" & Replace(txtCodigoSetor.Text, "'", "''") & "'  "
+        sql = sql & " WHERE Codigo    = '" & Replace(txtCodigoSetor.Text, "'", "''") & "' and CodEmpresa = '" & Empresa & "'  "
         ExecutarComando(sql)
         txtCodigoSetor.Text = ""
         txtDescricaoSetor.Text = ""

@@ -15,8 +15,10 @@ Public Class CadSetor1Tests
         f.txtPesquisaSetor.Text = "gar"
         Chama(f, "KryptonTextBox1_KeyPress", New KeyPressEventArgs(ChrW(13)))
         Assert.Equal(1, f.dgvSetoresCadastrados.RowCount)
+        ' Another company's sector under the same code stays.
+        Sql("insert into CAD_SETOR1 (CODIGO, DESCRICAO, CODEMPRESA) values ('000002', 'Deposito', '0002')")
         f.btnExcluir.PerformClick()
-        Assert.Equal(0, Sql("select * from CAD_SETOR1 where DESCRICAO = 'Garagem'").Rows.Count)
+        Assert.Equal({"Deposito"}, Sql("select DESCRICAO from CAD_SETOR1 where CODIGO = '000002'").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Fecha(f)
     End Sub
 
