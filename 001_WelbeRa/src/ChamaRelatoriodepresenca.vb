@@ -337,7 +337,7 @@ Public Class ChamaRelatoriodepresenca
             .TableMappings.Add("Table", "CAD_FUNCIONARIOS")
             ' LIKE with wildcards on both sides matches any badge or proximity code that contains
             ' the value, not only an exact match.
-            mySqlstring = "Select * from CAD_FUNCIONARIOS where CRACHA like '%" & EscapaSql(CrachaCadastrado) & "%' or CODPROXIMIDADE like '%" & EscapaSql(CrachaCadastrado) & " %'"
+            mySqlstring = "Select * from CAD_FUNCIONARIOS where CRACHA like '%" & EscapaSql(CrachaCadastrado) & "%' or CODPROXIMIDADE like '%" & EscapaSql(CrachaCadastrado) & "%'"
             mycmd = New OleDb.OleDbCommand(mySqlstring, mycn)
             mycmd.CommandType = CommandType.Text
             .SelectCommand = mycmd
@@ -485,7 +485,7 @@ Public Class ChamaRelatoriodepresenca
 
         ' The connection built above is replaced: duplicates are looked up in the temporary
         ' Relatorios.fdb file, where SalvaBaseTEMP writes, not in the main database.
-        myst = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
+        myst = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha)
 
         mycn = New OleDb.OleDbConnection(myst)
         mycn.Open()

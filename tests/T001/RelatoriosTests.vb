@@ -85,6 +85,9 @@ Public Class RelatoriosTests
 
     <Fact>
     Public Sub PresencaMostraAPrimeiraMarcacaoDeCadaFuncionario()
+        ' Bia passed with her proximity card, which finds her as her badge does.
+        Sql("update CAD_FUNCIONARIOS set CODPROXIMIDADE = '7777' where NOME = 'Bia'")
+        Sql("update EQUIPAMENTO set CRACHA = '7777' where NOME = 'Bia'")
         Dim f = WelbeRa.My.MyProject.Forms.ChamaRelatoriodepresenca
         Assert.Equal({"Ana|07:30", "Bia|12:00"}, Linhas(Mostrado(f), "NOME", "HORA"))
     End Sub
