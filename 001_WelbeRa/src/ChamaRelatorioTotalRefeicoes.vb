@@ -314,7 +314,7 @@ Public Class ChamaRelatorioTotalRefeicoes
 
 
         Dim stringexconexao As String
-        stringexconexao = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
+        stringexconexao = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha)
         Dim aplicavel As OleDbConnection
         aplicavel = New OleDbConnection(stringexconexao) 'passando como parametro, a stringexconexao
         aplicavel.Open()

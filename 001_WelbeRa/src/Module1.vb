@@ -121,7 +121,7 @@ Module Module1
         ' Closing first is required, because an OleDbConnection's ConnectionString cannot be
         ' changed while it is open.
         FecharBanco()
-        oDB.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
+        oDB.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha)
         oDB.Open()
     End Sub
 #End Region
@@ -1212,7 +1212,7 @@ Module Module1
     ''' </summary>
     Public Sub ExecultaPesquisaFireBird2(ByVal Pesquisa As String)
         Conexao2.Close()
-        Conexao2.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
+        Conexao2.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha)
 
         Comando2.Connection = Conexao2
         Comando2.CommandText = Pesquisa

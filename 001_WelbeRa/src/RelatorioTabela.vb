@@ -5,7 +5,7 @@ Public Class RelatorioTabela
     Public Tabela As String
 
     Private Sub RelatorioTabela_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim cn As New OleDb.OleDbConnection("Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey")
+        Dim cn As New OleDb.OleDbConnection("Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha))
         Dim da As New OleDb.OleDbDataAdapter
         Dim dt As New DataTable(Tabela)
         Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument

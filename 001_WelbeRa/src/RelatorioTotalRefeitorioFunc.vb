@@ -81,7 +81,7 @@ Public Class RelatorioTotalRefeitorioFunc
         ' Closed before the connection string is replaced, because ADO.NET refuses the change on
         ' an open connection.
         Conexao2.Close()
-        Conexao2.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
+        Conexao2.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha)
 
         Comando2.Connection = Conexao2
 
@@ -309,7 +309,7 @@ Public Class RelatorioTotalRefeitorioFunc
         verificaequipR()
         ArmazenarTabelaTotalRefeitorioFunc(relRelatorio)
 
-        strConn = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=sysdba;password=masterkey"
+        strConn = "Provider=ZStyle IBOLE Provider;Data Source=C:\Torrazo\WELBERA\BD\Relatorios.fdb;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha)
         dbConn = New OleDb.OleDbConnection(strConn)
         dbConn.Open()
 

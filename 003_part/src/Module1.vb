@@ -216,7 +216,7 @@ Module Module1
 
     Public Sub GeraRelatorio()
         FecharBanco()
-        oDB.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\RELATORIOS.FDB;UID=sysdba;password=masterkey"
+        oDB.ConnectionString = "Provider=ZStyle IBOLE Provider;Data Source=C:\RELATORIOS.FDB;UID=" & ArqIni(LinhaIni.Usuario) & ";password=" & ArqIni(LinhaIni.Senha)
         oDB.Open()
     End Sub
 
