@@ -445,7 +445,7 @@ Module funcoes
         CaminhoBase = CaminhoBancoSAP(0)
         If CaminhoBancoSAP.Length = 2 Then
             If CaminhoBancoSAP(1) = "SQL" Then
-                Return "Provider=SQLOLEDB;Server=" & CaminhoBancoSAP(0) & ";Database=SAP;Uid=sa;Pwd=<SQL_PASSWORD>;"
+                Return "Provider=SQLOLEDB;Server=" & CaminhoBancoSAP(0) & ";Database=SAP;Uid=" & ArqIni(LinhaIni.Usuario) & ";Pwd=" & ArqIni(LinhaIni.Senha) & ";"
             Else
                 Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & CaminhoBancoSAP(0) & "; Jet OLEDB:database Password = <JET_PASSWORD>"
             End If
