@@ -234,7 +234,7 @@ Partial Public Class frm_Inicial
                             LiberaAcesso(Equip) = False
                             Exit Sub
                         Else
-                            DadosGiro(Equip, 3) = "Saida"
+                            DadosGiro(Equip, 3) = "Entrada"
                         End If
                     Else
                         'verifica se é o sensor de saida
@@ -243,7 +243,7 @@ Partial Public Class frm_Inicial
                             LiberaAcesso(Equip) = False
                             Exit Sub
                         Else
-                            DadosGiro(Equip, 3) = "Entrada"
+                            DadosGiro(Equip, 3) = "Saida"
                         End If
                     End If
                     'Verifica se o Antipassback não e output

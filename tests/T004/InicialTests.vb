@@ -230,6 +230,9 @@ Public Class InicialTests
         Sql("update CAD_GRUPOEQUIPAMENTO set ANTIPASSBACK = '1'")
         Sql("insert into CONTROLE (CODFUNCIONARIO, DATA, QTD_ACESSO, EQUIPAMENTO, SENTIDO, GRUPOSENTIDO) values ('00000001', @p0, '1', '0001', 'Entrada', '0001')", Today)
         Assert.Equal("AC. JA CONCEDIDO", Decide(f, "1001"))
+        ' Out last time: the entry reader lets in and records an entry.
+        Sql("update CONTROLE set SENTIDO = 'Saida'")
+        Assert.Equal("LIBERADO Entrada", Decide(f, "1001"))
     End Sub
 
     <Fact>
