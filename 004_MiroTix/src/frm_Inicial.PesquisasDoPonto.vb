@@ -117,12 +117,12 @@ Partial Public Class frm_Inicial
             ExecutaPesquisaFireBird("Select * from CAD_ROTA_EQUIP where CODROTA = '" & ROTA & "' AND ORDEM = '0001' AND EQUIP = '" & Relogio & "'")
             If DR.Read Then ' Funcionario não começou a Rota, mas é setor inicial da rota 
                 ComandoRota = "Insert Into ROTA(CODFUNCIONARIO, ULTIMAORDEM) values ('" & DadosFunc(2) & "', '0001')"
+                Motivo(Relogio) = ""
+                LiberaAcesso(Relogio) = True
             Else ' Funcionario não começou a Rota, e o setor não é inicial da rota
                 LiberaAcesso(Relogio) = False
                 Motivo(Relogio) = "  FORA DA ROTA  "
             End If
-            Motivo(Relogio) = ""
-            LiberaAcesso(Relogio) = True
             Exit Sub
         ElseIf DR("ULTIMAORDEM") = "0000" Then
             ExecutaPesquisaFireBird("Select * from CAD_ROTA_EQUIP where CODROTA = '" & ROTA & "' AND ORDEM = '0001' AND EQUIP = '" & Relogio & "'")
