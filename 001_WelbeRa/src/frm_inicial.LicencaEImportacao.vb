@@ -297,10 +297,9 @@ Partial Public Class frm_inicial
                 ' "12A4" becomes "0000000000000012".
                 Comando = Comando + " '" & IIf(Len(Linha("NUM_CARTAO").ToString) = 16, Replace(Linha("NUM_CARTAO").ToString, "'", "''"), Format((Val(Linha("NUM_CARTAO").ToString)), "0000000000000000")) & "')   "
                 ExecutarComando(Comando)
-                ' The counter is written back only while confirma holds 1, which in this file
-                ' CarregaConfigEquipamentos sets when CAD_EQUIPAMENTO has at least one row.
-                ' Without that write, each AumentaCodigo call in this loop re-reads the same
-                ' stored value and yields the same next code.
+                ' The counter is written back only while confirma holds 1, which ExecutarComando
+                ' sets when the insert above succeeded. Without that write, each AumentaCodigo
+                ' call in this loop re-reads the same stored value and yields the same next code.
                 If confirma = 1 Then
                     Comando = ""
                     Comando = Comando + " UPDATE Parametros"
