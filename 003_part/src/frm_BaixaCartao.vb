@@ -95,6 +95,9 @@ Public Class frm_BaixaCartao
         ' All three labels must differ from their LimpaCampos placeholders, which proves a search
         ' succeeded.
         If lblNome.Text <> "Não está em uso." And lblDataHoraEntrada.Text <> "00/00/0000  -  00:00" And lblCartao.Text <> "0000000000000000" Then
+            ' Apostrophes are doubled because the name goes inside a quoted SQL literal. It is
+            ' read before the question below, whose closing activates the form and clears the labels.
+            Dim nomeSql As String = Replace(lblNome.Text, "'", "''")
             ' Compares codes in the same 16-digit form. For example, "123" becomes
             ' "0000000000000123". Val of non-numeric text gives 0.
             If CodigoParaBaixa <> Format(Val(txtpesquisa.Text), "0000000000000000") Then
@@ -102,8 +105,6 @@ Public Class frm_BaixaCartao
             End If
             Dim dados3 As DataTable
             Dim Comando As String = ""
-            ' Apostrophes are doubled because the name goes inside a quoted SQL literal.
-            Dim nomeSql As String = Replace(lblNome.Text, "'", "''")
 
             ' Must run before the CAD_VISITANTES update below clears Cracha, because it matches on
             ' Cracha.
