@@ -194,8 +194,10 @@ Public Class Cad_Setor1
         sql = sql & " DELETE FROM  Cad_Setor1"
         ' When filled from a grid row, txtCodigoSetor already holds the stored padded code, so it
         ' is compared as is, without Format.
-        sql = sql & " WHERE Codigo    = '" & Replace(txtCodigoSetor.Text, "'", "''") & "' and CodEmpresa = '" & Empresa & "'  "
-        ExecutarComando(sql)
+        sql = sql & " WHERE Codigo    = '" & Replace(txtCodigoSetor.Text, "'", "''") & "' and CodEmpresa = ?  "
+        Dim cmd As New OleDb.OleDbCommand(sql, oDB)
+        cmd.Parameters.AddWithValue("?", Empresa)
+        cmd.ExecuteNonQuery()
         txtCodigoSetor.Text = ""
         txtDescricaoSetor.Text = ""
         Module1.sql = ""
