@@ -286,6 +286,13 @@ Public Class Principal
                 ' DarBaixa then acts on whichever row is selected.
                 txtPesquisa.Text = converterCartao(txtPesquisa.Text, TipoCartaoLido, ConverterCartaoPara)
             End If
+            ' With all visits listed the selected first row can be an earlier, closed visit; the
+            ' first open one is taken instead.
+            If dgvLista.CurrentRow IsNot Nothing AndAlso dgvLista.CurrentRow.Cells(8).Value.ToString <> "" Then
+                For Each drw As DataGridViewRow In dgvLista.Rows
+                    If drw.Cells(8).Value.ToString = "" Then dgvLista.CurrentCell = drw.Cells(0) : Exit For
+                Next
+            End If
             DarBaixa()
             ' The text is selected so the next scan or entry replaces it.
             txtPesquisa.SelectAll()

@@ -122,6 +122,27 @@ Public Class PrincipalTests
         Assert.Equal(1, Sql("select * from BAIXABALANCA where DATASAIDA is null").Rows.Count)
     End Sub
 
+    ' With all visits listed, Enter closes the badge's open visit, not its earlier closed one listed first.
+    <Fact>
+    Public Sub EnterEmTodasFechaAVisitaAbertaDoCracha()
+        Banco.Novo()
+        Entrada("0000000000000101", "JOAO", "ABC1234", Today.AddDays(-1), Today.AddDays(-1))
+        Sql("insert into BAIXABALANCA (CRACHA, NOME, PLACA, MARCA, MODELO, DATAENTRADA, HORAENTRADA) values ('0000000000000101', 'JOAO', 'ABC1234', 'VW', 'Gol', @p0, '09:00')", Today)
+        Dim f = Abre()
+        f.rdbTodos.PerformClick()
+        f.txtPesquisa.Text = "101"
+        Banco.Responder(DialogResult.Yes)
+        f.GetType().GetMethod("txtPesquisa_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.txtPesquisa, New KeyPressEventArgs(Chr(13))})
+        Assert.Equal(0, Sql("select * from BAIXABALANCA where DATASAIDA is null").Rows.Count)
+    End Sub
+
+    ' A serial shorter than ten hex digits keeps its last four as the Wiegand number; facility code and number give the number alone.
+    <Fact>
+    Public Sub ConverteSerialCurtoEFacilityCodeParaWiegand()
+        Assert.Equal("15437", converterCartao("1A2B3C4D", TipoCartao.CartaoSerial, TipoCartao.CartaoWiegand))
+        Assert.Equal("24910", converterCartao("18824910", TipoCartao.CartaoWiegandFC, TipoCartao.CartaoWiegand))
+    End Sub
+
     <Fact>
     Public Sub MinimizaEArrastaPeloCabecalho()
         Banco.Novo()
