@@ -606,7 +606,7 @@ Module funcoes
 
                     Case funcoes.TipoCartao.CartaoWiegand
                         If cartao.Length < 4 Then Return ""
-                        Dim last3Bytes As Int32 = Convert.ToInt32(cartao.Substring(6, 4), 16)
+                        Dim last3Bytes As Int32 = Convert.ToInt32(cartao.PadLeft(10, "0").Substring(6, 4), 16)
                         Return last3Bytes.ToString.PadLeft(5, "0")
 
                     Case funcoes.TipoCartao.CartaoWiegandFC
@@ -626,7 +626,7 @@ Module funcoes
         ElseIf tipoCartao = funcoes.TipoCartao.CartaoWiegandFC Then
             Select Case TipoRetorno
                 Case funcoes.TipoCartao.CartaoWiegand
-                    Return cartao.Substring(2)
+                    Return cartao.Substring(3)
 
                 Case Else
                     Return cartao

@@ -186,7 +186,7 @@ Module Funcoes
                             Return CStr(Convert.ToInt32(cartao.Substring(4), 16))
                         Case TipoCartao.CartaoWiegand
                             If cartao.Length < 4 Then Return ""
-                            Return System.Convert.ToInt32(cartao.Substring(6, 4), 16).ToString.PadLeft(5, "0"c)
+                            Return System.Convert.ToInt32(cartao.PadLeft(10, "0"c).Substring(6, 4), 16).ToString.PadLeft(5, "0"c)
                         Case TipoCartao.CartaoWiegandFC
                             If cartao.Length < 10 Then Return ""
                             Return (System.Convert.ToInt32(cartao.Substring(4, 2), 16).ToString + _
@@ -200,7 +200,7 @@ Module Funcoes
             Case TipoCartao.CartaoWiegandFC
                 Select Case TipoRetorno
                     Case TipoCartao.CartaoWiegand
-                        Return cartao.Substring(2)
+                        Return cartao.Substring(3)
                     Case Else
                         Return cartao
                 End Select

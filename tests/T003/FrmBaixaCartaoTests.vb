@@ -20,4 +20,11 @@ Public Class FrmBaixaCartaoTests
         p.Close()
     End Sub
 
+    ' A serial shorter than ten hex digits keeps its last four as the Wiegand number; facility code and number give the number alone.
+    <Fact>
+    Public Sub ConverteSerialCurtoEFacilityCodeParaWiegand()
+        Assert.Equal("15437", funcoes.converterCartao("1A2B3C4D", funcoes.TipoCartao.CartaoSerial, funcoes.TipoCartao.CartaoWiegand))
+        Assert.Equal("24910", funcoes.converterCartao("18824910", funcoes.TipoCartao.CartaoWiegandFC, funcoes.TipoCartao.CartaoWiegand))
+    End Sub
+
 End Class
