@@ -123,6 +123,7 @@ Partial Public Class frm_Inicial
         restComand.Parameters.AddWithValue("@HoraSaida", If(HoraSaida, ""))
         restComand.ExecuteNonQuery()
         restComand.Dispose()
+        bdConnection.Close()
 
     End Sub
 
@@ -434,8 +435,8 @@ Partial Public Class frm_Inicial
 
             EquipConfigPadrao(7) = DR.Item("FACILITYCODE")
 
-            ' An empty QtdDigitos keeps the previous value in slot 8.
-            If DR.Item("QtdDigitos") <> "" Then
+            ' An empty or null QtdDigitos keeps the previous value in slot 8.
+            If DR.Item("QtdDigitos") & "" <> "" Then
                 EquipConfigPadrao(8) = DR.Item("QtdDigitos")
             End If
 

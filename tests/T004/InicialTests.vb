@@ -73,6 +73,10 @@ Public Class InicialTests
         Dim f = Abre()
         Assert.Equal(1, f.GridEquipamentos.RowCount)
         Assert.Equal({"0001", "Portaria", True}, {f.GridEquipamentos.Rows(0).Cells(1).Value, f.GridEquipamentos.Rows(0).Cells(2).Value, f.GridEquipamentos.Rows(0).Cells(3).Value})
+        ' A settings row without a digit count keeps the count read before.
+        Sql("update CAD_CONFIG_CATRACA set QTDDIGITOS = null, FORMACOMUNICACAO = '3'")
+        Chama(f, "CarregaConfiguracoesEquipamentoPadrao")
+        Assert.Equal({"3", "06"}, {Funcoes.EquipConfigPadrao(1), Funcoes.EquipConfigPadrao(8)})
     End Sub
 
     <Fact>
