@@ -82,8 +82,8 @@ Public Class Cad_Feriados
 
             Call ExecutarComando(sql)
 
-            ' The Parametros counter only moves forward when confirma is 1. The date search also
-            ' sets that flag, so its value here follows the last search run.
+            ' The Parametros counter only moves forward when confirma is 1, which ExecutarComando
+            ' sets when the insert succeeds.
             If confirma = 1 Then
                 sql = ""
                 sql &= " UPDATE Parametros"
@@ -111,7 +111,7 @@ Public Class Cad_Feriados
                 sql &= "     Data = '" & txtData.Text & "', "
                 sql &= "     Codigo = '" & txtcodigo.Text & "' "
                 ' The other base takes dates between # marks.
-                sql &= " WHERE Data    = #" & Format(CDate(txtData.Text), "dd/MM/yyyy") & "#  "
+                sql &= " WHERE Data    = #" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "#  "
 
             End If
 
@@ -218,7 +218,7 @@ Public Class Cad_Feriados
             Else
                 sql = ""
                 sql &= " DELETE FROM Cad_Feriados"
-                sql &= " WHERE Dia    = #" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "#"
+                sql &= " WHERE Data    = #" & Format(CDate(txtData.Text), "MM/dd/yyyy") & "#"
 
                 Call ExecutarComando(sql)
 
@@ -371,9 +371,9 @@ Public Class Cad_Feriados
 
             sql = ""
 
-            ' The other base filters Dia by the year text alone and hides rows described as
-            ' 'usuarioteste'.
-            sql = "select Descricao,Data from Cad_Feriados where Descricao <> 'usuarioteste'  and Dia = '" & txtAno2.Text & "'"
+            ' The other base filters Data by the same year range, between # marks, and hides rows
+            ' described as 'usuarioteste'.
+            sql = "select Descricao,Data from Cad_Feriados where Descricao <> 'usuarioteste'  and Data >= #" & Format(CDate("01/01/" & txtAno2.Text), "MM/dd/yyyy") & "# and Data <= #" & Format(CDate("31/12/" & txtAno2.Text), "MM/dd/yyyy") & "#"
 
             dgvFeriadosCadastrados.DataSource = retTabela(sql)
             dgvFeriadosCadastrados.Columns.Item(0).Width = 190
