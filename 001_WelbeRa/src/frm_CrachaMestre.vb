@@ -186,6 +186,8 @@ Public Class frm_CrachaMestre
     Private Sub btn_cancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         Bloqueia()
         Limpa()
+        ' A code that Novo gave is no saved badge, so Alterar must not act on it.
+        txtCodigo.Text = ""
         ArrumaBotoes()
     End Sub
 

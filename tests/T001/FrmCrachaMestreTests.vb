@@ -30,6 +30,11 @@ Public Class FrmCrachaMestreTests
         f.btnExcluir.PerformClick()
         Assert.Equal(0, Sql("select * from CAD_CRACHAMESTRE_EQUIP").Rows.Count + Sql("select * from CAD_CRACHAMESTRE").Rows.Count)
         Assert.Equal("N", Sql("select USADO from CAD_CRACHAS where CODIGOCRACHA = '0000000000000005'").Rows(0)(0))
+        ' The code of a new badge given up is nothing to change.
+        f.btnNovo.PerformClick()
+        f.btnCancelar.PerformClick()
+        f.btnAlterar.PerformClick()
+        Assert.False(f.btnSalvar.Enabled)
         Fecha(f)
     End Sub
 
