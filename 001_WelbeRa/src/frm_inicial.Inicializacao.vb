@@ -126,6 +126,7 @@ Partial Public Class frm_inicial
 
         vsql = ""
         vsql = "ALTER TABLE Cad_empresas ADD Ramal VARCHAR(100)"
+        ExecutarComando(vsql)
 
         ' Tables are created with a single column and everything else is added with ALTER. Older
         ' databases where the table already exists then receive the same columns as new ones. On

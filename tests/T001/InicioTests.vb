@@ -95,6 +95,7 @@ Public Class InicioTests
     Public Sub InicioCompletaABaseAntigaSemMudarOQueEstaGravado()
         Banco.Novo()
         Sql("alter table PARAMETROS drop ROTA")
+        Sql("alter table CAD_EMPRESAS drop RAMAL")
         Sql("update CAD_CONFIG_CATRACA set NAOUSACATRACA = 'S'")
         Sql("insert into CAD_CONFIG_CATRACA (EQUIPAMENTO) values ('2')")
         Dim ini = Inicia(Sub(f)
@@ -104,6 +105,7 @@ Public Class InicioTests
         Try
             Assert.Equal({"1|S", "2|N"}, Sql("select EQUIPAMENTO, NAOUSACATRACA from CAD_CONFIG_CATRACA order by EQUIPAMENTO").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
             Assert.Equal("0", Sql("select ROTA from PARAMETROS").Rows(0)(0))
+            Assert.Equal(1, Sql("select * from RDB$RELATION_FIELDS where RDB$RELATION_NAME = 'CAD_EMPRESAS' and RDB$FIELD_NAME = 'RAMAL'").Rows.Count)
         Finally
             Encerra()
         End Try
