@@ -424,7 +424,8 @@ Partial Public Class cad_visitas
             SrsCod = ""
 
 
-            ExecutarComando(" Delete From Cad_Visitas where Codigo = '" & EscaparSql(txtcodigo.Text) & "' ")
+            ' CodigoFuncionario holds the CODIGO_VIS of the visit clicked in the list.
+            ExecutarComando(" Delete From Cad_Visitas where Codigo_Vis = '" & EscaparSql(CodigoFuncionario) & "' ")
 
 
             SrsCod = SrsCod & " UPDATE Cad_Visitantes"
