@@ -213,14 +213,15 @@ Public Class Cad_Cartoes
 
             sqlcad = ""
             sqlcad += " UPDATE Cad_Crachas"
-            ' The edit branch rewrites CodigoCracha and Referencia_Cracha padded to 16 digits.
-            ' Alterar disables txtCodigodeBarras, so an edit normally changes only the description
-            ' and the reference.
-            sqlcad += " SET CodigoCracha  = '" & Format(Val(txtCodigodeBarras.Text), "0000000000000000") & "', "
+            ' The edit branch rewrites CodigoCracha as the insert wrote it (16 characters as they
+            ' are, else padded to 16 digits) and Referencia_Cracha padded to 16 digits. Alterar
+            ' disables txtCodigodeBarras, so an edit normally changes only the description and the
+            ' reference.
+            sqlcad += " SET CodigoCracha  = '" & IIf(Len(txtCodigodeBarras.Text) = 16, Replace(txtCodigodeBarras.Text, "'", "''"), Format(Val(txtCodigodeBarras.Text), "0000000000000000")) & "', "
             sqlcad += "     Codigo = '" & Format(Val(txtcodigo.Text), "0000") & "', "
             sqlcad += "     Descricao = '" & Replace(cmbTipoCrachaCad.Text, "'", "''") & "', "
             sqlcad += " Referencia_Cracha = " & IIf(txtNumReferenciaCracha.Text = "", "Null", "'" & Format(Val(txtNumReferenciaCracha.Text), "0000000000000000") & "'")
-            sqlcad += " WHERE Codigo  = '" & Replace(txtcodigo.Text, "'", "''") & " ' "
+            sqlcad += " WHERE Codigo  = '" & Replace(txtcodigo.Text, "'", "''") & "' "
             ExecutarComando(sqlcad)
             Salva_Log(frm_inicial.txtusuario.Text, "Cad. Cartões", "Foi Aletara a Descrição do Cracha : " & txtCodigodeBarras.Text)
         End If

@@ -270,7 +270,7 @@ Public Class Cad_HorarioOcasional
     Private Sub btn_excluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_excluir.Click
         Dim sqlComando As String = ""
         sqlComando &= " DELETE FROM Cad_Funcionarios_Oca"
-        sqlComando &= " WHERE Codigo    = '" & Replace(txtcodigo.Text, "'", "''") & " ' "
+        sqlComando &= " WHERE Codigo    = '" & Replace(txtcodigo.Text, "'", "''") & "' "
         ExecutarComando(sqlComando)
         sql = "select Data,Horario,Codigo,Funcionario from Cad_Funcionarios_Oca where Funcionario= '" & Replace(txtcracha2.Text, "'", "''") & "'"
         DataGridView1.DataSource = BD.retTabela(sql)

@@ -32,4 +32,18 @@ Public Class CadCartoesTests
         Fecha(f)
     End Sub
 
+    ' A new description keeps a 16-character code as it was stored.
+    <Fact>
+    Public Sub AlterarMantemOCodigoDe16Caracteres()
+        Prepara()
+        Sql("insert into CAD_CRACHAS (CODIGO, CODIGOCRACHA, REFERENCIA_CRACHA, DESCRICAO, USADO) values ('0001', '04A1B2C3D4E5F601', '0000000000001234', 'Cartao', 'N')")
+        Dim f = WelbeRa.My.MyProject.Forms.Cad_Cartoes
+        f.Show()
+        f.btnAlterar.PerformClick()
+        f.cmbTipoCrachaCad.Text = "Visitante"
+        f.btnSalvar.PerformClick()
+        Assert.Equal({"04A1B2C3D4E5F601", "Visitante"}, Sql("select CODIGOCRACHA, DESCRICAO from CAD_CRACHAS").Rows(0).ItemArray)
+        Fecha(f)
+    End Sub
+
 End Class
