@@ -32,6 +32,8 @@ Public Class Cad_Setor1
 
         If Funcao = "Novo" Then
             Call ProcuraSetores()
+        Else
+            MostraSetorCadastrado = 0
         End If
 
         ' MostraSetorCadastrado is 1 when the code was found by ProcuraSetores. The message has

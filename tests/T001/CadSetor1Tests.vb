@@ -19,6 +19,16 @@ Public Class CadSetor1Tests
         Sql("insert into CAD_SETOR1 (CODIGO, DESCRICAO, CODEMPRESA) values ('000002', 'Deposito', '0002')")
         f.btnExcluir.PerformClick()
         Assert.Equal({"Deposito"}, Sql("select DESCRICAO from CAD_SETOR1 where CODIGO = '000002'").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+        ' A new code refused as taken, then given up, leaves the next change to be saved.
+        f.btnNovo.PerformClick()
+        f.txtCodigoSetor.Text = "1"
+        f.txtDescricaoSetor.Text = "Outra"
+        f.btnSalvar.PerformClick()
+        f.btnCancelar.PerformClick()
+        f.btnAlterar.PerformClick()
+        f.txtDescricaoSetor.Text = "Recepcao"
+        f.btnSalvar.PerformClick()
+        Assert.Equal("Recepcao", Sql("select DESCRICAO from CAD_SETOR1 where CODIGO = '000001'").Rows(0)(0))
         Fecha(f)
     End Sub
 
