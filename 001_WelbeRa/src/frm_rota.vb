@@ -79,6 +79,7 @@ Public Class frm_rota
         ' zero-padded to four digits, text order and numeric order agree, so "0010" sorts after
         ' "0009".
         ExecutarComando("Delete from CAD_ROTA_ORDEM where Codrota = '" & Format(Val(txtCodigo.Text), "0000") & "' and ORDEM >= '" & TextoSql(Strings.Left(txtOrdem.Text, 4)) & "'")
+        Consulta("Delete from CAD_ROTA_EQUIP where Codrota = ? and ORDEM >= ?", Format(Val(txtCodigo.Text), "0000"), Strings.Left(txtOrdem.Text, 4))
         ExecultaPesquisa("Select Ordem,Descricao from CAD_ROTA_ORDEM where Codrota = '" & Format(Val(txtCodigo.Text), "0000") & "' and CODEMPRESA = '" & TextoSql(Strings.Left(frm_inicial.txtempresa.Text, 4)) & "' ")
         txtOrdem.Items.Clear()
         While DR.Read
@@ -210,6 +211,8 @@ Public Class frm_rota
     End Sub
 
     Private Sub btn_cancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
+        ' Stops and devices are written as they are added, so those of a route never saved go.
+        If Funcao = "Novo" Then ApagaParadas()
         Bloqueia()
         Limpa()
         ArrumaBotoes()
@@ -245,8 +248,18 @@ Public Class frm_rota
             MsgBox("Selecione Algum para Alterar , Atenção", 64 + 0, "Atenção")
         Else
             ExecutarComando("Delete from CAD_ROTA where CodEmpresa = '" & TextoSql(Strings.Left(frm_inicial.txtempresa.Text, 4)) & "' and CodRota = '" & Format(Val(txtCodigo.Text), "0000") & "'")
+            ApagaParadas()
         End If
         Carrega()
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the stops and devices of the route in txtCodigo.
+    ''' </summary>
+    Private Sub ApagaParadas()
+        For Each tabela As String In {"CAD_ROTA_ORDEM", "CAD_ROTA_EQUIP"}
+            Consulta("Delete from " & tabela & " where CodEmpresa = ? and CodRota = ?", Strings.Left(frm_inicial.txtempresa.Text, 4), Format(Val(txtCodigo.Text), "0000"))
+        Next
     End Sub
 
     Private Sub txtordem_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtOrdem.MouseClick

@@ -30,9 +30,13 @@ Public Class FrmRotaTests
             f.txtEquipamentos.SelectedIndex = 0
             f.btnRemEquipamento.PerformClick()
             Assert.Empty(tabela("CAD_ROTA_EQUIP"))
+            ' A stop removed takes its devices with it.
             f.txtOrdem.SelectedIndex = 1
+            Cadastros.Chama(f, "txtordem_MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            f.btnAddEquipamento.PerformClick()
             f.btnRemOrdem.PerformClick()
             Assert.Equal({"0001|0001|0001|Portaria"}, tabela("CAD_ROTA_ORDEM"))
+            Assert.Empty(tabela("CAD_ROTA_EQUIP"))
             f.txtDescricao.Text = "Rota B"
             f.btnSalvar.PerformClick()
             Assert.Equal({"0001|0001|Rota B|"}, tabela("CAD_ROTA"))
@@ -50,6 +54,12 @@ Public Class FrmRotaTests
             Cadastros.Chama(f, "GridPesquisa_CellClick", New DataGridViewCellEventArgs(0, 0))
             f.btnExcluir.PerformClick()
             Assert.Equal({"0001|0002|Rota C|"}, tabela("CAD_ROTA"))
+            ' The deleted route's stops go with it, and so do those of a new route given up.
+            f.btnNovo.PerformClick()
+            f.txtDescricaoOrdem.Text = "Saida"
+            f.btnAddOrdem.PerformClick()
+            f.btnCancelar.PerformClick()
+            Assert.Equal({"0001|0002|0001|Portao", "0001|0002|0002|Doca"}, tabela("CAD_ROTA_ORDEM"))
         Finally
             InicioTests.Encerra()
         End Try
