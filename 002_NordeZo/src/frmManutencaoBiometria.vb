@@ -164,7 +164,11 @@ Public Class frmManutencaoBiometria
             lstResultados.SelectedIndex = lstResultados.Items.Count - 1
 
         Catch
+            ' A failure frees the port and the controls and says so.
+            FinalizaConexao()
             FecharArqTerminou()
+            desabilitarControles(True)
+            MsgBox("O processo não pôde ser concluído.", MsgBoxStyle.Information, "Atenção")
         End Try
     End Sub
 
@@ -286,7 +290,11 @@ Public Class frmManutencaoBiometria
             lstResultados.Items.Add("Biometrias de " + qtdebio.ToString + " (de " & qtdefunc & ")" & IIf(qtdebio = 1, " Funcionário", " Funcionários") & " foram enviadas com sucesso.")
             lstResultados.SelectedIndex = lstResultados.Items.Count - 1
         Catch
+            ' A failure frees the port and the controls and says so.
+            FinalizaConexao()
             FecharArqTerminou()
+            desabilitarControles(True)
+            MsgBox("O processo não pôde ser concluído.", MsgBoxStyle.Information, "Atenção")
         End Try
     End Sub
 
@@ -376,7 +384,11 @@ Public Class frmManutencaoBiometria
             lstResultados.Items.Add("Biometrias de " + qtdebio.ToString + " (de " & qtdefunc & ")" & IIf(qtdebio = 1, " Funcionário", " Funcionários") & " foram excluídas do Equipamento com sucesso.")
             lstResultados.SelectedIndex = lstResultados.Items.Count - 1
         Catch
+            ' A failure frees the port and the controls and says so.
+            FinalizaConexao()
             FecharArqTerminou()
+            desabilitarControles(True)
+            MsgBox("O processo não pôde ser concluído.", MsgBoxStyle.Information, "Atenção")
         End Try
     End Sub
 
@@ -841,7 +853,11 @@ Public Class frmManutencaoBiometria
             End If
             desabilitarControles(True)
         Catch
+            ' A failure frees the port and the controls and says so.
+            FinalizaConexao()
             FecharArqTerminou()
+            desabilitarControles(True)
+            MsgBox("O processo não pôde ser concluído.", MsgBoxStyle.Information, "Atenção")
         End Try
     End Sub
 End Class
