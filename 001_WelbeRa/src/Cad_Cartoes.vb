@@ -93,7 +93,7 @@ Public Class Cad_Cartoes
             DtbContador = dgvCartoesCadastrados.DataSource
             retDado = DtbContador.Rows(linha)
             txtCodigodeBarras.Text = retDado("CodigoCracha").ToString
-            txtNumReferenciaCracha.Text = retDado("CodigoCracha").ToString
+            txtNumReferenciaCracha.Text = retDado("Referencia_Cracha").ToString
             cmbTipoCrachaCad.Text = retDado("Descricao").ToString
             txtcodigo.Text = retDado("Codigo").ToString
             lblEmUso.Text = retDado("Usado").ToString

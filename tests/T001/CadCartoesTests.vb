@@ -32,7 +32,7 @@ Public Class CadCartoesTests
         Fecha(f)
     End Sub
 
-    ' A new description keeps a 16-character code as it was stored.
+    ' A new description keeps a 16-character code and the reference as they were stored.
     <Fact>
     Public Sub AlterarMantemOCodigoDe16Caracteres()
         Prepara()
@@ -42,7 +42,7 @@ Public Class CadCartoesTests
         f.btnAlterar.PerformClick()
         f.cmbTipoCrachaCad.Text = "Visitante"
         f.btnSalvar.PerformClick()
-        Assert.Equal({"04A1B2C3D4E5F601", "Visitante"}, Sql("select CODIGOCRACHA, DESCRICAO from CAD_CRACHAS").Rows(0).ItemArray)
+        Assert.Equal({"04A1B2C3D4E5F601", "0000000000001234", "Visitante"}, Sql("select CODIGOCRACHA, REFERENCIA_CRACHA, DESCRICAO from CAD_CRACHAS").Rows(0).ItemArray)
         Fecha(f)
     End Sub
 
