@@ -195,9 +195,8 @@ Public Class Cad_Cartoes
             ExecutarComando(sqlcad)
             Salva_Log(frm_inicial.txtusuario.Text, "Cad. Cartões", "Foi Incluso o Cartão : " & txtCodigodeBarras.Text)
 
-            ' confirma is whatever the last ProcuraCrachaCadastradoparabaixa call left, not
-            ' something this save sets. The value written is AumentaCodigoParametros, which
-            ' AumentaCodigo set and stored just before.
+            ' confirma is 1 when ExecutarComando ran the insert above. The value written is
+            ' AumentaCodigoParametros, which AumentaCodigo set and stored just before.
             If confirma = 1 Then
                 sqlcad = ""
 
