@@ -90,7 +90,7 @@ Public Class InicioTests
         End Try
     End Sub
 
-    ' An older base: the start adds PARAMETROS.ROTA, and gives NaoUsaCatraca only to the settings rows that lack it.
+    ' An older base: the start adds PARAMETROS.ROTA and CAD_EMPRESAS.RAMAL, and gives NaoUsaCatraca only to the settings rows that lack it.
     <Fact>
     Public Sub InicioCompletaABaseAntigaSemMudarOQueEstaGravado()
         Banco.Novo()
