@@ -324,11 +324,11 @@ Public Class RelatorioTotalRefeitorioFunc
 
             ' Reads the totals back from Relatorios.fdb. Rows coded 'OFF-LINE' are kept whatever
             ' the employee range, and rows with TOTAL '0' are left out, so employees with no
-            ' counted meal do not appear. Quotes in the range boxes are doubled to keep the
-            ' literals closed.
+            ' counted meal do not appear. Quotes in the code boxes are doubled to keep the
+            ' literals closed; the sectors are padded to six digits, as in the counting query.
             aStr = "SELECT * FROM RELATORIO_TOTALREFEITORIOFUNC where (((CODIGOFUNC >= '" & Replace(ChamaRelatorioTotalRefeitorioFunc.txtCodigoIni.Text, "'", "''") & "' AND CODIGOFUNC <= '" & Replace(ChamaRelatorioTotalRefeitorioFunc.txtCodigoFim.Text, "'", "''") & "') OR " & _
                                                                 "CODIGOFUNC='OFF-LINE') AND " & _
-                                                                "(CODIGOSETOR >= '" & Replace(ChamaRelatorioTotalRefeitorioFunc.txtSetorIni.Text, "'", "''") & "' AND CODIGOSETOR <= '" & Replace(ChamaRelatorioTotalRefeitorioFunc.txtSetorFim.Text, "'", "''") & "') AND " & _
+                                                                "(CODIGOSETOR >= '" & Format(Val(ChamaRelatorioTotalRefeitorioFunc.txtSetorIni.Text), "000000") & "' AND CODIGOSETOR <= '" & Format(Val(ChamaRelatorioTotalRefeitorioFunc.txtSetorFim.Text), "000000") & "') AND " & _
                                                                 "(TOTAL <> '0'))"
             comScript = New OleDbCommand(aStr, dbConn)
             comScript.CommandType = CommandType.Text

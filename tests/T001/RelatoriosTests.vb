@@ -139,5 +139,11 @@ Public Class RelatoriosTests
         f.dtpDataIni.Value = Today
         Dim ds As DataSet = DirectCast(Mostrado(f), CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource
         Assert.Equal({"00000001|Bia|0|1|0|0|1", "00000002|Ana|1|0|0|0|1"}, Linhas(ds.Tables("RELATORIO_TOTALREFEITORIOFUNC"), "CODIGOFUNC", "NOME", "DESJEJUM", "REFEICAO", "CAFE", "JANTA", "TOTAL").OrderBy(Function(l) l))
+        ' A first sector typed without its zeros, Gerar clicked while its box still has the focus.
+        f = WelbeRa.My.MyProject.Forms.ChamaRelatorioTotalRefeitorioFunc
+        f.dtpDataIni.Value = Today
+        f.txtSetorIni.Text = "2"
+        ds = DirectCast(Mostrado(f), CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource
+        Assert.Equal({"00000002|Ana"}, Linhas(ds.Tables("RELATORIO_TOTALREFEITORIOFUNC"), "CODIGOFUNC", "NOME"))
     End Sub
 End Class
