@@ -51,6 +51,11 @@ Public Class CadFeriadosTests
         f.txtDescricao.Text = "Dia de Tiradentes"
         f.btnSalvar.PerformClick()
         Assert.Equal(codigo, Sql("select CODIGO from CAD_FERIADOS where DESCRICAO = @p0", "Dia de Tiradentes").Rows(0)(0))
+        ' The search button finds by description with the flag as no command has set it yet.
+        WelbeRa.Module1.confirma = Nothing
+        f.txtPesquisa.Text = "Tiradentes"
+        Chama(f, "btn_pesquisa_Click", EventArgs.Empty)
+        Assert.Equal(1, f.dgvFeriadosCadastrados.RowCount)
         Fecha(f)
     End Sub
 
